@@ -1,0 +1,300 @@
+Option Compare Text
+Imports System.IO
+Partial Public Class RBForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ComboSelectareCarte As System.Windows.Forms.ListBox
+    Friend WithEvents PanelSelectareCarte As System.Windows.Forms.Panel
+    Friend WithEvents LabelSelectareCarte As System.Windows.Forms.Label
+    Friend WithEvents PanelCautare As System.Windows.Forms.Panel
+    Friend WithEvents LabelCautare As System.Windows.Forms.Label
+    Friend WithEvents PanelAfisare As System.Windows.Forms.Panel
+    Friend WithEvents LabelAfisare As System.Windows.Forms.Label
+    Friend WithEvents PanelOptiuni As System.Windows.Forms.Panel
+    Friend WithEvents LabelOptiuni As System.Windows.Forms.Label
+    Friend WithEvents PanelModulLectura As System.Windows.Forms.Panel
+    Friend WithEvents LabelModulLectura As System.Windows.Forms.Label
+    Friend WithEvents PanelSectiune As System.Windows.Forms.Panel
+    Friend WithEvents LabelSectiune As System.Windows.Forms.Label
+    Friend WithEvents StatusStripLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents TT As System.Windows.Forms.ToolTip
+    Friend WithEvents PanelCapitole As System.Windows.Forms.Panel
+    Friend WithEvents DivisionDepth As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxGoBack As System.Windows.Forms.CheckBox
+    Friend WithEvents LayoutView2C As System.Windows.Forms.CheckBox
+
+    ' The following function is used to retrieve the value of the specified key under the specified section
+    ' of the windows ini file
+    Public Function ReadIniData(ByVal FileName As String, ByVal Section As String, ByVal Key As String) As String
+        Dim strTemp As String
+        Dim lLen As Integer
+        ' The 1024-character buffer caps each value; longer values come back cut off. A missing
+        ' key and an empty value both end up as String.Empty.
+        strTemp = Space(1024) '' allocate some room
+        lLen = GetPrivateProfileString(Section, Key, "", strTemp, strTemp.Length, FileName)
+        If lLen > 0 Then
+            ' The API returns the count of characters copied without the terminating null, so only
+            ' that many leading characters of the padded buffer are kept.
+            ReadIniData = strTemp.Substring(0, lLen)
+        Else
+            ReadIniData = String.Empty
+        End If
+
+    End Function
+    ' The following function is used to create a new entry in the specified section of
+    ' the windows ini file
+    Public Sub WriteIniData(ByVal FileName As String, ByVal Section As String, ByVal Key As String, ByVal Value As String)
+        ' Win32 creates the file, section or key when it does not exist yet.
+        WritePrivateProfileString(Section, Key, Value, FileName)
+    End Sub
+    ''' <summary>
+    ''' On failure this returns String.Empty and puts the message in ErrInfo. An empty file also
+    ''' returns String.Empty, so callers must test ErrInfo, not the result, to detect failure.
+    ''' </summary>
+    Public Function GetFileContents(ByVal FullPath As String, _
+   Optional ByRef ErrInfo As String = Nothing) As String
+
+        Dim strContents As String
+        Dim objReader As StreamReader
+        Try
+
+            objReader = New StreamReader(FullPath)
+            strContents = objReader.ReadToEnd()
+            objReader.Close()
+            Return strContents
+        Catch Ex As Exception
+            ErrInfo = Ex.Message
+
+            Return String.Empty
+        End Try
+    End Function
+
+    Private Sub RBForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim TempText As String
+        Dim dirInfo As String()
+        Dim contor As Integer = 0
+        Dim T1 As String
+        Dim Verificare As Integer = 0
+        cale = (My.Application.Info.DirectoryPath + "\Bible\")
+        IniFile = cale + "Configuration.ini"
+        NumeFont = ReadIniData(IniFile, "Fonts", "Name")
+        If NumeFont = String.Empty Then
+            NumeFont = "Arial"
+        End If
+        ' Val takes the leading number, so "12pt" gives 12; a missing or non-numeric value gives 0
+        ' and falls back to 14.
+        DimFont = Val(ReadIniData(IniFile, "Fonts", "Size"))
+        If DimFont = 0 Then
+            DimFont = 14
+        End If
+        ItalicFont = ReadIniData(IniFile, "Fonts", "Italic")
+        BoldFont = ReadIniData(IniFile, "Fonts", "Bold")
+        StilFont = "font-family:" & NumeFont & "; font-size:" & DimFont & "pt;"
+        ' Option Compare Text makes this comparison ignore case, so "True" and "TRUE" also turn
+        ' italic on.
+        If ItalicFont = "true" Then
+            StilFont = StilFont + "font-style:italic;"
+        End If
+        If BoldFont = "true" Then
+            StilFont = StilFont + "font-weight:bold;"
+        End If
+        StilFont = StilFont + "}"
+
+        Try
+            ' With a three-character extension pattern, GetFiles also matches longer extensions
+            ' that start with .ROB.
+            dirInfo = Directory.GetFiles(cale + "Bibles\", "*.ROB")
+        Catch ex As Exception
+            MsgBox(Microsoft.VisualBasic.ChrW(32) & "N" & "u " & "am g" & "a" & "sit " & "can" & "tit" _
+ & "atile " & "Bi" & "blie", MsgBoxStyle.Exclamation, "R" & "oBible" & Microsoft.VisualBasic.ChrW(32) & "En" & "gl" & "is" & "h")
+            ' With no Bibles folder there is nothing to list, so loading stops before any later
+            ' setup.
+            Exit Sub
+        End Try
+        Dim szItem As String
+        flg = 0
+        For Each szItem In dirInfo
+            ' Example: "kjv.rob" gives "KJV" in column 1 and "kjv.rob" in column 0. contor is the
+            ' next free row of BibTab.
+            T1 = Trim(UCase(Path.GetFileNameWithoutExtension(szItem)))
+            BibTab(contor, 0) = Path.GetFileName(szItem)
+            BibTab(contor, 1) = T1
+            contor += 1
+            ComboSelectareCarte.Items.Add(T1)
+            If T1 = "KJV" Then
+                flg = 1
+            End If
+            If T1 = "ASV" Then
+                Verificare = 1
+            End If
+        Next
+        ' KJV is the required translation; without it the form closes. This also guarantees the
+        ' "KJV" default below names an installed file.
+        If flg = 0 Then
+            MsgBox(Microsoft.VisualBasic.ChrW(32) & "N" & "u " & "am g" & "a" & "sit " & "tr" _
+ & "ad" & "u" & "ce" & "rea " & "Re" & "gi" & "s" & "t" & "ru" _
+ & "l " & "K" & "J" & "V " & "i" & "n" & "c" _
+ & "lu" & "sa " & "a" & "sh" & "ez" & "at" & "a " & "Bi" & "bl" _
+ & "i" & "a " & "R" & "o" & "B" & "i" & "b" & "le", MsgBoxStyle.Exclamation, "RoBi" _
+ & "ble" & Microsoft.VisualBasic.ChrW(32) & "En" & "gl" & "ish")
+            Me.Close()
+            Exit Sub
+        End If
+
+        tr = ReadIniData(IniFile, "Fonts", "LastBibleSelected")
+        If tr = String.Empty Then
+            tr = "KJV"
+        End If
+
+        TempText = String.Empty
+        JScontent = GetFileContents(cale + "PopTitle.ini", TempText)
+        ' Failure is detected through TempText, which GetFileContents fills only when reading
+        ' throws.
+        If TempText <> String.Empty Then
+            MsgBox(Microsoft.VisualBasic.ChrW(32) & "N" & "u " & "am g" & "a" & "sit " & "fi" _
+ & "si" & "ce" & "l" & "e " & "RB" & " n" & "ec" & "es" & "ar" _
+ & "e " & "RoB" & "i" & "bl" & "e", MsgBoxStyle.Exclamation, "R" & "oBible" & Microsoft.VisualBasic.ChrW(32) & "En" & "gl" & "is" & "h")
+            Me.Close()
+            Exit Sub
+        End If
+
+        Dim LaunchSplash As String = ReadIniData(IniFile, "Fonts", "LaunchSplash")
+        Dim LaunchSearchHelp As String = ReadIniData(IniFile, "Fonts", "LaunchHelpSearch")
+        Dim LaunchReadingHelp As String = ReadIniData(IniFile, "Fonts", "HelpReadingLaunch")
+        If LaunchSplash = String.Empty Then LaunchSplash = "true"
+        If LaunchSearchHelp = String.Empty Then LaunchSearchHelp = "true"
+        If LaunchReadingHelp = String.Empty Then LaunchReadingHelp = "true"
+        DivisionDepth.Checked = Not (Val(LaunchSplash) = 0)
+        CheckBoxGoBack.Checked = Not (Val(LaunchSearchHelp) = 0)
+        LayoutView2C.Checked = Not (Val(LaunchReadingHelp) = 0)
+        If (Me.WebBrowser1.Document Is Nothing) Then
+            Me.WebBrowser1.DocumentText = "<html>"
+        End If
+        Me.TestamentList.Items.Add("Quick selection")
+        Me.TestamentList.Items.Add("Only Old Test.")
+        Me.TestamentList.Items.Add("Only New Test.")
+        Me.TestamentList.Items.Add("All Bible")
+        ' SelectedIndex = 0 is valid only after the items above are added; on an empty list it
+        ' throws.
+        Me.TestamentList.SelectedIndex = 0
+        Me.cursuri.Items.Add("Higher")
+        Me.cursuri.Items.Add("Middle")
+        Me.cursuri.Items.Add("Elementary")
+        Me.cursuri.SelectedIndex = 0
+        ' The second argument is the initial checked state of each collection entry.
+        Me.ColList.Items.Add("Dictionary", True)
+        Me.ColList.Items.Add("Commentates BC", False)
+        Me.ColList.Items.Add("Commentates HR", False)
+        Me.ColList.Items.Add("Bible History", True)
+        Me.ColList.Items.Add("Atlas BC", False)
+        Me.ColList.Items.Add("Treasure of wisdom RG", False)
+        Me.ColList.Items.Add("Treasure of wisdom FR", True)
+        Me.ColList.Items.Add("Overview of the Bible RJ", True)
+        Me.ColList.Items.Add("Synopsis 2v", False)
+
+        ' Handlers called directly here get Nothing for sender and e, so they must not rely on
+        ' either.
+        ModulLectura_Click(Nothing, Nothing)
+        Me.TT.SetToolTip(Me.ComboSelectareCarte, "Choose the target translation to read")
+        Me.TT.SetToolTip(Me.DivisionDepth, "Launch RoBible with splash")
+        Me.TT.SetToolTip(Me.CheckBoxGoBack, "Launch RoBible with help page on search")
+        Me.TT.SetToolTip(Me.LayoutView2C, "Launch RoBible with help page on reading")
+        Me.TT.SetToolTip(Me.Print, "Print current page")
+        Me.TT.SetToolTip(Me.Help, "Help on using this appliaction")
+        Me.TT.SetToolTip(Me.Bookslist, "Select a bible book")
+        Me.TT.SetToolTip(Me.ChapterList, "Select a chapter to open")
+        Me.TT.SetToolTip(Me.Verset, "Type the verse to start reading")
+        Me.TT.SetToolTip(Me.Findb, "Start searching text")
+        Me.TT.SetToolTip(Me.SearchB, "Save your favorites bible book to a file")
+        Me.TT.SetToolTip(Me.GoPage, "Goto a certain Page from last search")
+        Me.TT.SetToolTip(Me.TextSearch, "Type the text to search for")
+        Me.TT.SetToolTip(Me.readB, "Start reading")
+        Me.TT.SetToolTip(Me.Bookleft, "Open the next bible book")
+        Me.TT.SetToolTip(Me.TestamentList, "Choose the Bible Test. to search on")
+        Me.TT.SetToolTip(Me.BookFav, "Save your favorites bible book to a file")
+        Me.TT.SetToolTip(Me.Bookright, "Open the previous bible book")
+        Me.TT.SetToolTip(Me.PageLeft, "Go to the previous chapter")
+        Me.TT.SetToolTip(Me.PageRight, "Go to the next chapter")
+        Me.TT.SetToolTip(Me.cursuri, " Choose between SDA teaching levels")
+        Me.TT.SetToolTip(Me.fav, "Active the favorites bible book")
+        Me.TT.SetToolTip(Me.Fav2, "Active the second favorites bible book")
+        Me.TT.SetToolTip(Me.ColList, "Select the Quick find colection")
+        Me.TT.SetToolTip(Me.StudyB, "Download the current Sabbath School Lesson")
+        Me.TT.SetToolTip(Me.PosVersetInLectie, "Type the verse's position in the SDA lesson")
+        Me.TT.SetToolTip(Me.PosLectie, "Shows the current SDA Lesson")
+        Me.TT.SetToolTip(Me.Lectie, "Read availible SDA Lessons")
+        Me.TT.SetToolTip(Me.CountComent, "Jump to a certain comment")
+        Me.TT.SetToolTip(Me.Optiune1, "")
+        Me.TT.SetToolTip(Me.Optiune2, "")
+        Me.TT.SetToolTip(Me.Optiune3, "")
+        Me.TT.SetToolTip(Me.Optiune4, "")
+        Me.TT.SetToolTip(Me.Optiune5, "")
+        Me.TT.SetToolTip(Me.Optiune6, "")
+        Me.TT.SetToolTip(Me.Optiune7, "")
+        Me.TT.SetToolTip(Me.Optiune8, "")
+        Me.TT.SetToolTip(Me.Optiune9, "")
+
+
+        ' A missing LastBookCol reads as 0 through Val, which takes the first-run path.
+        T = Val(ReadIniData(IniFile, "Fonts", "LastBookCol"))
+        If T < 1 Then
+            'No collection exist in the ini file
+            PanelOptiuni_Click(Nothing, Nothing)
+            setTranslation()
+            Me.Help.Text = "Default"
+        Else
+            ' When an ASV file is installed, this branch replaces the saved translation with ASV
+            ' and calls CautareCarti_Click instead of showing the passage.
+            If Verificare = 1 Then
+                tr = "ASV"
+                setTranslation()
+                setBook()
+                ' The saved chapter and verse are restored only when R is not -1 after setBook.
+                If R <> -1 Then
+                    Me.Bookslist.Text = col
+                    Me.ChapterList.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.Verset.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                End If
+                CautareCarti_Click(Nothing, Nothing)
+            Else
+                setTranslation()
+                setBook()
+                If R <> -1 Then
+                    Me.Bookslist.Text = col
+                    Me.ChapterList.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.Verset.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                    ' readB is passed as sender, so the handler sees this call as coming from the
+                    ' read button.
+                    Me.afiseaza_Click(Me.readB, Nothing)
+                End If
+            End If
+        End If
+        System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet
+        Me.WebBrowser1.Focus()
+
+    End Sub
+    Private Sub RBForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Any exception jumps to the empty Catch, skipping every later write and suma.Close. Keep
+        ' the most needed settings first.
+        Try
+
+            WriteIniData(IniFile, "Fonts", "LastBibleSelected", tr)
+            ' SelectedIndex is -1 when no book is selected. In that case the index is outside
+            ' Cartile's range, the line throws, and none of the settings below are saved.
+            WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.Bookslist.SelectedIndex, 4))
+            WriteIniData(IniFile, "Fonts", "LastChapterSaved", Me.ChapterList.Text)
+            WriteIniData(IniFile, "Fonts", "LastVerseSaved", Me.Verset.Text)
+            WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.DivisionDepth.Checked))
+            WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.CheckBoxGoBack.Checked))
+            WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.LayoutView2C.Checked))
+            suma.Close()
+
+        Catch ex As Exception
+
+        End Try
+        System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet
+    End Sub
+    Sub iesire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Me.Close()
+    End Sub
+End Class

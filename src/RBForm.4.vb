@@ -1,0 +1,337 @@
+Option Compare Text
+
+Imports System.Text.RegularExpressions
+
+Partial Public Class RBForm
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Wide-character INI file calls. GetPrivateProfileString fills lpReturnedString in place, so
+    ''' the caller must pass a string already at least nSize characters long. The return value is
+    ''' the count of characters copied.
+    ''' </summary>
+    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
+    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Int32
+
+    Public protocol As String
+    ''' <summary>
+    ''' FoundTab and HistTab need at least 2000 rows and BmkTab at least 2001. The callers index
+    ''' them directly by list count without growing them.
+    ''' </summary>
+    Public poz As Integer
+    Public gasite As Integer
+    Public MaxCarti As Integer
+
+    ''' <summary>
+    ''' Runs a search over translation tr and renders every hit as one HTML page. It also records
+    ''' the search in the history list.
+    ''' </summary>
+    Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim k As Integer = 0, i As Integer, j As Integer, h As String, topag As String, tosag As String, keyw As Integer, cheie As String
+        Dim gol As Boolean = False
+        ' Four typed characters are mapped to bracket, semicolon and apostrophe. The result is
+        ' written back so the box shows the text that was searched.
+        cuv = Trim(cuvint.Text)
+        keyw = 530
+        cuv = cuv.Replace(ChrW(keyw + 7), "[")
+        cuv = cuv.Replace(ChrW(keyw + 9), "]")
+        cuv = cuv.Replace(ChrW(keyw + 6), ";")
+        cuv = cuv.Replace(ChrW(keyw + 8), "'")
+        cuvint.Text = cuv
+        If cuv = String.Empty Then
+        Else
+            text_status.Text = "Cautare " & tr & " : " & cuv & " ..."
+            ' Cache key for the last search, for example "A" & "lumina" & "1" & "False" & "True" &
+            ' "False". Under Option Compare Text, a repeat that differs only in letter case also
+            ' matches. In that case the query is skipped and the previous SrcTxt is redrawn.
+            cheie = tr & cuv & CStr(cale_vec.SelectedIndex) & CStr(ordine.Checked) & CStr(orig_sens.Checked) & CStr(cuvint_exact.Checked)
+            If cheie = SrcOld Then
+            Else
+                SrcOld = cheie
+                ' tosag becomes the table name in the query and topag the regex pattern. They get
+                ' different rewrites, and the rewrites also depend on exact-match mode.
+                tosag = cuv : topag = cuv
+                tosag = Replace(tosag, Chr(34), ChrW(ascii(0)))
+                tosag = Replace(tosag, Chr(39), ChrW(ascii(1)))
+                topag = Replace(topag, Chr(34), ChrW(ascii(0)))
+                topag = Replace(topag, ChrW(ascii(33)), ChrW(ascii(34)))
+                topag = Replace(topag, ChrW(ascii(2)), ChrW(ascii(3)))
+                topag = Replace(topag, ChrW(ascii(36)), ChrW(ascii(37)))
+                topag = Replace(topag, ChrW(ascii(6)), ChrW(ascii(7)))
+                topag = Replace(topag, ChrW(ascii(8)), ChrW(ascii(9)))
+                topag = Replace(topag, ChrW(ascii(10)), ChrW(ascii(11)))
+                If cuvint_exact.Checked = True Then
+                    tosag = Replace(tosag, ChrW(ascii(12)), ChrW(ascii(13)))
+                    tosag = Replace(tosag, ChrW(ascii(14)), ChrW(ascii(38)))
+                    tosag = Replace(tosag, ChrW(ascii(16)), ChrW(ascii(38)))
+                    tosag = Replace(tosag, ChrW(ascii(39)), ChrW(ascii(38)))
+                    topag = Replace(topag, ChrW(ascii(12)), ChrW(ascii(33)))
+                    topag = Replace(topag, ChrW(ascii(14)), ChrW(ascii(40)))
+                    topag = Replace(topag, ChrW(ascii(16)), ChrW(ascii(5)))
+                    topag = Replace(topag, ChrW(ascii(39)), ChrW(ascii(5)))
+                Else
+                    tosag = Replace(tosag, ChrW(ascii(13)), ChrW(ascii(15)))
+                    tosag = Replace(tosag, ChrW(ascii(38)), ChrW(ascii(41)))
+                    topag = Replace(topag, ChrW(ascii(12)), ChrW(ascii(42)))
+                    topag = Replace(topag, ChrW(ascii(14)), ChrW(ascii(43)))
+                End If
+                ' Row columns used: 1 is the book number, 2 the chapter, 3 the verse and 4 the
+                ' verse text.
+                dx = New OleDb.OleDbCommand("Select * FROM [" & tosag & "]", dw)
+                dy = dx.ExecuteReader
+                If dy.HasRows Then
+                    While dy.Read
+                        ' Only the first 2000 accepted rows are stored. Later rows are still read
+                        ' but dropped.
+                        If k <= 1999 Then
+                            b = Val(dy.Item(1))
+                            ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
+                            ' and 3 keeps 67 and above.
+                            If cale_vec.SelectedIndex = 1 And b > 39 Then Continue While
+                            If cale_vec.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
+                            If cale_vec.SelectedIndex = 3 And b < 67 Then Continue While
+                            If cuvint_exact.Checked = False Then
+                                If orig_sens.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
+                                If ordine.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                            Else
+                                If Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                            End If
+                            FoundTab(k, 0) = dy.Item(1).ToString : FoundTab(k, 1) = dy.Item(2).ToString : FoundTab(k, 2) = dy.Item(3).ToString : FoundTab(k, 3) = dy.Item(4).ToString
+                            k += 1
+                        End If
+                    End While
+                End If
+                gasite = k.ToString
+                dy.Close()
+                Progres.Visible = True
+                SrcTxt = String.Empty
+                If gasite > 0 Then
+                    For i = 0 To gasite - 1
+                        ' Percent done, for example row 5 of 20 gives 25.
+                        Progres.Value = i * 100 / gasite
+                        script = FoundTab(i, 3)
+                        If orig_sens.Checked = True And cuvint_exact.Checked = False Then
+                            topag = ChrW(ascii(5)) & topag & ChrW(ascii(5))
+                        End If
+                        ' Each pass reruns the regex on the already-marked text, so positions
+                        ' include the markers inserted earlier. Each hit is wrapped as vbLf & hit
+                        ' & ChrW(2). For example, "abc xyz" with hit "xyz" at 4 becomes "abc " &
+                        ' vbLf & "xyz" & ChrW(2).
+                        For k = 0 To Regex.Matches(script, topag, RegexOptions.IgnoreCase).Count - 1
+                            poz = Regex.Matches(script, topag, RegexOptions.IgnoreCase).Item(k).Index
+                            h = Regex.Matches(script, topag, RegexOptions.IgnoreCase).Item(k).Captures.Item(0).Value
+                            script = Strings.Left(script, poz) & vbLf & h & ChrW(2) & Strings.Right(script, Len(script) - Len(h) - poz)
+                        Next
+                        ' Maps the book number to its display name. With no match, bk keeps its
+                        ' previous value.
+                        For j = 0 To MaxCarti
+                            If FoundTab(i, 0) = Cartile(j, 4) Then
+                                bk = Cartile(j, 0)
+                                Exit For
+                            End If
+                        Next
+                        ' The book, chapter and verse triple joined by ascii(4) is the same key
+                        ' later used to find the element to scroll to.
+                        SrcTxt &= ChrW(ascii(17)) & tr & ChrW(ascii(4)) & FoundTab(i, 0) & ChrW(ascii(4)) & FoundTab(i, 1) & ChrW(ascii(4)) & FoundTab(i, 2) & ChrW(ascii(20)) & FoundTab(i, 0) & ChrW(ascii(4)) & FoundTab(i, 1) & ChrW(ascii(4)) & FoundTab(i, 2) & ChrW(ascii(21)) & bk & ChrW(ascii(22)) & FoundTab(i, 1) & ChrW(ascii(4)) & FoundTab(i, 2) & ChrW(ascii(19)) & script & ChrW(ascii(23))
+                    Next
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(24)), ChrW(ascii(22)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(25)), ChrW(ascii(22)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(44)), String.Empty)
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(18)), String.Empty)
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(23)), ChrW(ascii(24)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(26)), ChrW(ascii(22)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(45)), ChrW(ascii(24)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(14)), String.Empty)
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(19)), ChrW(ascii(27)))
+                    SrcTxt = Replace(SrcTxt, ChrW(ascii(24)), ChrW(ascii(28)))
+
+                    ' No history is recorded while status is "first_load". History is capped at
+                    ' 2000 entries.
+                    If status <> "first_load" And cautari.Items.Count < 2000 Then
+                        HistTab(cautari.Items.Count, 0) = "s" : HistTab(cautari.Items.Count, 1) = cuv : HistTab(cautari.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(cale_vec.SelectedIndex) & ChrW(ascii(4)) & CStr(orig_sens.Checked) & ChrW(ascii(4)) & CStr(ordine.Checked) & ChrW(ascii(4)) & CStr(cuvint_exact.Checked)
+                        cautari.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
+                        cautari.SelectedIndex = cautari.Items.Count - 1
+                    End If
+                    ' Remembers which translation produced the shown results.
+                    tr_src = tr
+                Else
+                    gol = True
+                End If
+            End If
+            If Not gol Then
+                Me.SuspendLayout()
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc.Write("<html dir=ltr><head><meta content=" & ChrW(ascii(29)) & "text/html; charset=utf-16" & ChrW(ascii(29)) & " http-equiv=" & ChrW(ascii(29)) & "Content-Type" & ChrW(ascii(29)) & ">" & cale & "<style>body {font-family: " & StilFont & " }</style></head><body>" & SrcTxt & "</body></html>")
+                Me.ResumeLayout()
+                ' A missing element for the current book, chapter and verse is ignored, leaving
+                ' the page at its top.
+                Try
+                    text_afisat.Document.All.Item(Cartile(cartea.SelectedIndex, 4) & ChrW(ascii(4)) & capitol.Text & ChrW(ascii(4)) & verset.Text).ScrollIntoView(True)
+                Catch ex As Exception
+                    Exit Try
+                End Try
+                Select Case gasite
+                    Case 1 : h = " capitolul ]"
+                    Case 2 To 19, 101 To 119, 201 To 219, 301 To 319, 401 To 419, 501 To 519, 601 To 619, 701 To 719, 801 To 819, 901 To 919, 1001 To 1019, 1101 To 1119, 1201 To 1219, 1301 To 1319, 1401 To 1419, 1501 To 1519, 1601 To 1619, 1701 To 1719, 1801 To 1819, 1901 To 1919 : h = " capitole ]"
+                    Case Else : h = " capitole ]"
+                End Select
+                ' Reaching the 2000-row cap shows the limit message instead of the count.
+                If gasite = 2000 Then
+                    text_search.Text = "Mai mult de 2000 de verset corespund criteriilor impuse !"
+                Else
+                    text_search.Text = "Cautare completa ! [ " & CStr(gasite) & h
+                End If
+                status = "done" : cauta.Text = "Afiseaza" : close_found.Enabled = True
+            Else
+                text_search.Text = "Nici un verset corespunde criteriilor impuse !"
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc.Write("<html dir=ltr><head><title></title></head><body></body></html>")
+            End If
+            Progres.Visible = False
+            text_afisat.Focus()
+            ' Setting the working-set limit, even to its current value, asks Windows to trim the
+            ' process working set.
+            Process.GetCurrentProcess().MaxWorkingSet = Process.GetCurrentProcess().MaxWorkingSet
+        End If
+    End Sub
+
+    '---- Browser ----
+
+    Private Sub text_completed(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
+        text_search.Text = ""
+        If status = "load-retry" Then
+            ' At most four parts are taken: translation, book, chapter and verse. An empty
+            ' translation keeps the current one.
+            Dim parti() As String = Split(UrlAdr, ChrW(ascii(4)), 4, CompareMethod.Text)
+            If (parti(0) <> String.Empty) Then
+                tr = parti(0) : setTranslation()
+            End If
+            b = Val(parti(1)) : setBook()
+            ' When r is -1, a blank page is shown instead of the chapter.
+            If r <> -1 Then
+                cartea.Text = bk : capitol.Text = parti(2) : verset.Text = parti(3) : afiseaza_Click(afiseaza, Nothing)
+            Else
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc.Write("<html dir=ltr><head><title></title></head><body></body></html>")
+            End If
+            ' Pairs with the SuspendLayout done in text_browsing when "load-retry" was set.
+            Me.ResumeLayout()
+        End If
+        text_afisat.Focus()
+        Process.GetCurrentProcess().MaxWorkingSet = Process.GetCurrentProcess().MaxWorkingSet
+    End Sub
+
+    Private Sub text_browsing(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs)
+        ' protocol is the first four characters of the URL. UrlAdr drops the first six.
+        UrlStr = e.Url.ToString : protocol = Strings.Left(UrlStr, 4) : UrlAdr = Strings.Right(UrlStr, UrlStr.Length - 6)
+        ' An internal "text" link marks the load for text_completed to parse.
+        If protocol = "text" And UrlAdr <> "blank" Then
+            status = "load-retry" : Me.SuspendLayout()
+        End If
+        If protocol = "http" Then
+            If status <> "first_load" And cautari.Items.Count < 2000 Then
+                HistTab(cautari.Items.Count, 0) = "w" : HistTab(cautari.Items.Count, 1) = UrlStr : cautari.Items.Add(UrlStr) : cautari.SelectedIndex = cautari.Items.Count - 1
+            End If
+            status = "running"
+        End If
+    End Sub
+
+    Private Sub cuvint_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        Dim key As String = String.Empty, pos As String = String.Empty, lung As String
+        ' The button caption is replaced on every key press.
+        cauta.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
+        ' Enter starts the search and is not typed into the box.
+        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : cauta_Click(cauta, Nothing)
+        cuv = cuvint.Text : pos = cuvint.SelectionStart : lung = cuvint.SelectionLength
+        ' Ctrl with these keys inserts a substitute character, and Shift selects the second one.
+        If e.Control = True Then
+            Select Case e.KeyValue
+                Case 219
+                    If (e.Shift = False) Then key = ChrW(ascii(46))
+                    If (e.Shift = True) Then key = ChrW(ascii(30))
+                Case 221
+                    If (e.Shift = False) Then key = ChrW(ascii(31))
+                    If (e.Shift = True) Then key = ChrW(ascii(32))
+                Case 186
+                    If (e.Shift = False) Then key = "["
+                    If (e.Shift = True) Then key = ";"
+                Case 222
+                    If (e.Shift = False) Then key = "]"
+                    If (e.Shift = True) Then key = "'"
+                Case 220
+                    If (e.Shift = False) Then key = ChrW(ascii(35))
+                    If (e.Shift = True) Then key = ChrW(ascii(47))
+            End Select
+            If key <> String.Empty Then
+                ' Replaces the selection with key and puts the caret after it. For example, "abcd"
+                ' with pos 1, lung 2 and key "x" gives "axd" with the caret at 2.
+                cuvint.Text = Strings.Left(cuv, pos) & key & Strings.Right(cuv, Len(cuv) - pos - lung)
+                cuvint.SelectionStart = pos + 1 : e.SuppressKeyPress = True
+            End If
+        End If
+    End Sub
+
+    Private Sub bmk_add_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If cartea.SelectedIndex = -1 Then Exit Sub
+        Bmks = marcaje.Items.Count
+        ' Allows indexes 0 to 2000 in BmkTab.
+        If Bmks < 2001 Then
+            cp = capitol.Text : vs = verset.Text : vers = vs
+            ' A verse of 0 is left out of the label, so the bookmark names the whole chapter.
+            If Val(vs) <> 0 Then vers = ChrW(ascii(4)) & vs
+            ' Columns are translation, book number, chapter and verse. Row index equals list
+            ' index.
+            BmkTab(Bmks, 0) = tr : BmkTab(Bmks, 1) = Cartile(cartea.SelectedIndex, 4) : BmkTab(Bmks, 2) = cp : BmkTab(Bmks, 3) = vs
+            marcaje.Items.Add(Cartile(cartea.SelectedIndex, 3) & ChrW(ascii(22)) & cp & vers & " ; " & tr & ChrW(ascii(2)))
+            marcaje.SelectedIndex = Bmks
+            bmk_del.Enabled = True : bmk_clr.Enabled = True : bmk_wr.Enabled = True : bmk_rd.Enabled = True
+        End If
+    End Sub
+
+    Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim k As Integer, bmk As String
+        ' Setting "first_load" stops history entries from being recorded while the selection
+        ' moves.
+        status = "first_load" : bmk = marcaje.SelectedIndex
+        If marcaje.Items.Count > 0 And bmk <> -1 Then
+            If bmk < marcaje.Items.Count - 1 Then
+                ' Shifts later rows up one place so BmkTab indexes stay aligned with the list
+                ' after RemoveAt.
+                For k = bmk To marcaje.Items.Count - 1
+                    BmkTab(k, 0) = BmkTab(k + 1, 0) : BmkTab(k, 1) = BmkTab(k + 1, 1) : BmkTab(k, 2) = BmkTab(k + 1, 2) : BmkTab(k, 3) = BmkTab(k + 1, 3)
+                Next
+            End If
+            marcaje.Items.RemoveAt(bmk)
+            ' Keeps the same position selected, or the new last item if the last one was removed.
+            If bmk < marcaje.Items.Count Then
+                marcaje.SelectedIndex = bmk
+            Else
+                If marcaje.Items.Count > 0 Then
+                    marcaje.SelectedIndex = bmk - 1
+                End If
+            End If
+        End If
+        If marcaje.Items.Count = 0 Then
+            bmk_del.Enabled = False : bmk_clr.Enabled = False : bmk_wr.Enabled = False : bmk_rd.Enabled = False
+        End If
+    End Sub
+
+    Private Sub bmk_clear(ByVal sender As Object, ByVal e As System.EventArgs)
+        If marcaje.Items.Count > 0 Then
+            r = MsgBox("Stergeti toate `CARTILE DE VEGHERE` ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "RoBible")
+            ' Cancel keeps everything. Both Yes and No clear the list, and only Yes runs
+            ' bmk_del_Click first.
+            If r = vbCancel Then
+                text_afisat.Focus() : Exit Sub
+            ElseIf r = vbYes Then
+                bmk_del_Click(bmk_del, Nothing)
+            End If
+            marcaje.Items.Clear()
+        End If
+        bmk_del.Enabled = False : bmk_clr.Enabled = False : bmk_wr.Enabled = False : bmk_rd.Enabled = False : txt_rd.Enabled = False : txt_wr.Enabled = False
+        text_afisat.Focus()
+    End Sub
+End Class

@@ -1,0 +1,490 @@
+Option Compare Text
+
+Partial Public Class RBForm
+    Inherits System.Windows.Forms.Form
+
+#Region "									Declararile globale"
+    Public BibleFullName As String
+    Public mdbFileName As String
+    Public MaxParam As Integer
+
+    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
+    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+#End Region
+
+#Region "				Generarea continutului ferestrei "
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        InfoLabel.Text = RM.GetString("wait")
+        ' When CheckBox2 is checked, CheckBox1 is forced on and CheckBox4 off, and both are locked
+        ' until CheckBox2 is cleared.
+        If CheckBox2.Checked = False Then
+            CheckBox1.Enabled = True
+            CheckBox4.Enabled = True
+        Else
+            CheckBox1.Checked = True
+            CheckBox4.Checked = False
+            CheckBox1.Enabled = False
+            CheckBox4.Enabled = False
+        End If
+    End Sub
+
+    Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Changing the book resets the verse range: an empty verse becomes the default start, and
+        ' the end verse is cleared.
+        TextBox3.Text = verset.Text
+        If verset.Text = String.Empty Then TextBox3.Text = RM.GetString("defBook")
+        TextBox2.Text = String.Empty
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Carte.SelectedIndex = -1 Then Exit Sub
+        Dim vb() As Byte
+        Dim xxx As Integer
+        xxx = 1
+        ' v is filled from index 1, so v(n) is verse n of the chapter. Indices up to 200 are
+        ' available.
+        Dim v(200) As String
+        Dim DOdata As New System.Windows.Forms.DataObject
+        ' The clipboard is emptied before validation, so any early Exit Sub below leaves it empty.
+        My.Computer.Clipboard.Clear()
+        script = String.Empty
+        Select Case Sections.SelectedIndex
+            Case 0
+                bk = Carte.Text
+                cp = Capitol.Text
+                vs = TextBox3.Text
+                Dim vs2 As String = TextBox2.Text
+                b = CInt(Cartile(Carte.SelectedIndex, 4))
+                ' Val gives 0 for empty or non-numeric text, so a missing chapter or start verse
+                ' is rejected here.
+                If Val(cp) = 0 Or Val(vs) = 0 Then
+                    mgs.Text = RM.GetString("NumeGresit")
+                    Exit Sub
+                End If
+                ' An empty end verse means a single verse.
+                If Val(vs2) = 0 Then vs2 = vs
+                If Val(vs2) < Val(vs) Then
+                    mgs.Text = RM.GetString("vs1mare")
+                    Exit Sub
+                End If
+                ' The table name is the book number from column 4 of Cartile. The chapter is bound
+                ' positionally through the ? placeholder, so the parameter name has no effect.
+                dx = New OleDb.OleDbCommand("select vers from " & Str(b) & " where capitol=? order by id", dw)
+                dx.Parameters.AddWithValue("capitol", cp)
+                dy = dx.ExecuteReader
+                If dy.HasRows Then
+                    Do While dy.Read
+                        v(xxx) = CStr(dy.Item(0).ToString)
+                        xxx = xxx + 1
+                    Loop
+                    dy.Close()
+                Else
+                    mgs.Text = RM.GetString("nuexista")
+                    Exit Sub
+                End If
+                ' After reading, xxx - 1 is the verse count. An end verse past the chapter end is
+                ' cut down to the last verse, e.g. 5-99 in a 31-verse chapter becomes 5-31.
+                If Val(vs2) > (xxx - 1) Then vs2 = Trim(Str(xxx - 1))
+                ' This check runs after clamping, so it rejects a start verse beyond the chapter
+                ' end.
+                If Val(vs2) < Val(vs) Then
+                    mgs.Text = RM.GetString("nuexista")
+                    Exit Sub
+                End If
+                ' When item 8 is checked, the reference uses column 3 of Cartile instead of the
+                ' displayed book name.
+                If Comanda.GetItemChecked(8) = True Then bk = Cartile(Carte.SelectedIndex, 3)
+                ref = bk & RM.GetString("char1") & cp & RM.GetString("char2") & vs
+                If vs <> vs2 Then
+                    ref = ref & RM.GetString("cratax") & vs2
+                End If
+                For xxx = CInt(Val(vs)) To CInt(Val(vs2))
+                    If Comanda.GetItemChecked(2) = True Then
+                        If Comanda.GetItemChecked(1) = True Then
+                            script = script & CStr(xxx) & RM.GetString("char9")
+                        Else
+                            script = script & RM.GetString("char3") & CStr(xxx) & RM.GetString("char4")
+                        End If
+                    End If
+                    script = script & v(xxx)
+                    ' A separator goes only between verses, never after the last one.
+                    If xxx < Val(vs2) Then
+                        If Comanda.GetItemChecked(1) = True Then
+                            script = script & RM.GetString("charP")
+                        Else
+                            script = script & RM.GetString("char1")
+                        End If
+                    End If
+                Next
+                ' The order matters. Existing delimiter5 marks are turned into char1 first, so
+                ' afterwards only the separators written as charP and any delimiter7 become
+                ' delimiter5.
+                script = Replace(script, RM.GetString("delimiter5"), RM.GetString("char1"))
+                script = Replace(script, RM.GetString("delimiter4"), RM.GetString("char1"))
+                script = Replace(script, RM.GetString("delimiter3"), "")
+                script = Replace(script, RM.GetString("delimiter1"), "")
+                script = Replace(script, RM.GetString("charP"), RM.GetString("delimiter5"))
+                script = Replace(script, RM.GetString("char0"), RM.GetString("char1"))
+                script = Replace(script, RM.GetString("delimiter7"), RM.GetString("delimiter5"))
+                script = Replace(script, RM.GetString("delimiter2"), "")
+                script = RM.GetString("render1") & script & RM.GetString("div")
+                ' These two wrapping characters are replaced again further down when item 6 is
+                ' unchecked.
+                If Comanda.GetItemChecked(5) = True Then script = Chr(132) & script & Chr(148)
+                If Comanda.GetItemChecked(1) = True Then
+                    script = script & RM.GetString("delimiter5")
+                Else
+                    script = script & RM.GetString("char1")
+                End If
+                If Comanda.GetItemChecked(3) = True Then
+                    script = script & RM.GetString("strong") & ref
+                    If Comanda.GetItemChecked(4) = True Then
+                        script = script & RM.GetString("char5") & tr
+                    End If
+                    script = script & RM.GetString("ostrong")
+                End If
+
+                If Comanda.GetItemChecked(6) = False Then
+                    script = Replace(script, RM.GetString("delim1"), RM.GetString("rn"))
+                    script = Replace(script, RM.GetString("delim2"), RM.GetString("bu"))
+                    script = Replace(script, RM.GetString("delim3"), RM.GetString("jn"))
+                    script = Replace(script, RM.GetString("delim4"), RM.GetString("ij"))
+                    script = Replace(script, RM.GetString("delim5"), RM.GetString("rn"))
+                    script = Replace(script, RM.GetString("delim6"), RM.GetString("al"))
+                    script = Replace(script, RM.GetString("delim7"), RM.GetString("co"))
+                    script = Replace(script, RM.GetString("delim8"), RM.GetString("jt"))
+                    script = Replace(script, RM.GetString("delim9"), RM.GetString("pe"))
+                    script = Replace(script, RM.GetString("delim10"), RM.GetString("al"))
+                    script = Replace(script, Chr(132), RM.GetString("N"))
+                    script = Replace(script, Chr(148), RM.GetString("N"))
+                    script = Replace(script, RM.GetString("xx"), RM.GetString("cratax"))
+                    script = Replace(script, RM.GetString("zz"), RM.GetString("char10"))
+                End If
+                If Comanda.GetItemChecked(7) = True Then
+                    script = Replace(script, RM.GetString("rn1"), RM.GetString("bu1"))
+                    script = Replace(script, RM.GetString("rn2"), RM.GetString("jn2"))
+                    script = Replace(script, RM.GetString("rn3"), RM.GetString("ij3"))
+                    script = Replace(script, RM.GetString("rn4"), RM.GetString("pe4"))
+                    script = Replace(script, RM.GetString("rn5"), RM.GetString("al5"))
+                    script = Replace(script, RM.GetString("rn6"), RM.GetString("co6"))
+                    script = Replace(script, RM.GetString("rn7"), RM.GetString("jt7"))
+                    script = Replace(script, RM.GetString("rn8"), RM.GetString("al8"))
+                Else
+                    ' delim11 is used as a regular expression pattern, not as literal text.
+                    script = System.Text.RegularExpressions.Regex.Replace(script, RM.GetString("delim11"), String.Empty)
+                    script = Replace(script, RM.GetString("rn8"), String.Empty)
+                End If
+                Dim script1 As String
+                ' script1 is the plain-text form. It is taken after every option-dependent
+                ' replacement, so it carries the same reference and verse numbers as the HTML.
+                script1 = Replace(script, RM.GetString("rtf1"), RM.GetString("char9"))
+                script1 = Replace(script1, RM.GetString("delimiter5"), RM.GetString("char7"))
+                script1 = System.Text.RegularExpressions.Regex.Replace(script1, RM.GetString("rtf3"), String.Empty)
+                If Comanda.GetItemChecked(0) = True Then
+                    ' The UTF-8 bytes are read back in the system default code page, so each
+                    ' non-ASCII character becomes one character per byte. ConsHtml then counts its
+                    ' offsets over these characters.
+                    vb = System.Text.Encoding.UTF8.GetBytes(script)
+                    script = System.Text.Encoding.Default.GetString(vb)
+                    script = RM.GetString("html1") & script & RM.GetString("html2")
+                    script = ConsHtml(script)
+                    ' Both formats sit on one DataObject, so the last SetDataObject publishes the
+                    ' HTML and the plain text together.
+                    DOdata.SetData(DataFormats.Html, script)
+                    Clipboard.SetDataObject(DOdata)
+                    DOdata.SetData(DataFormats.Text, script1)
+                    Clipboard.SetDataObject(DOdata)
+                Else
+                    Clipboard.SetText(script1, TextDataFormat.UnicodeText)
+                End If
+                mgs.Text = RM.GetString("msg9") & ref & RM.GetString("char6")
+            Case 1
+                ' Copies only the current selection in the page, through the browser's own Copy
+                ' command.
+                Dim doc As HtmlDocument
+                doc = ReadPage.Document
+                doc.ExecCommand("Copy", False, Nothing)
+                mgs.Text = RM.GetString("msg10")
+            Case 2
+                vb = System.Text.Encoding.UTF8.GetBytes(ReadPage.DocumentText)
+                txt = System.Text.Encoding.Default.GetString(vb)
+                My.Computer.Clipboard.SetText(ConsHtml(txt), TextDataFormat.Html)
+                mgs.Text = RM.GetString("msg4")
+        End Select
+        ' Assigning the current maximum working set back to itself makes Windows trim the process
+        ' working set. The limit itself is unchanged.
+        System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet
+    End Sub
+
+    Private Function ConsHtml(ByVal strHTML As String) As String
+        ' structura de baza a documentului Clipboard HTML
+        Const stdHead As String = "Version:0.9" & vbCrLf
+        Const stdDoctype As String = "<!DOCTYPE HTML PUBLIC ""-//W3C//DTD HTML 4.0 " & _
+            "Transitional//EN"">" & vbCrLf
+        Const stdBody As String = "<HTML><HEAD></HEAD><BODY><!--StartFragment -->"
+        Const stdFoot As String = "<!--EndFragment --></BODY></HTML>"
+
+        ' se calculeaza offset-urile; fiecare offset ocupa 8 caractere si CRLF
+        Dim iHeader As Integer = stdHead.Length + RM.GetString("StartHTML").Length + RM.GetString("EndHTML").Length + RM.GetString("StartFragment").Length + RM.GetString("EndFragment").Length + 40
+        Dim iStartHTML As Integer = iHeader
+        Dim iStartFragment As Integer = iStartHTML + stdDoctype.Length + stdBody.Length
+        ' The offsets are counted in characters of the strings passed in, so the header length
+        ' must match exactly what is appended below. Changing a constant or a label without
+        ' updating iHeader shifts every offset.
+        Dim iEndFragment As Integer = iStartFragment + strHTML.Length
+        Dim iEndHTML As Integer = iEndFragment + stdFoot.Length
+
+        ' construieste String-ul HTML intr-un StringBuilder
+        Dim sbHTML As New System.Text.StringBuilder(stdHead)
+
+        sbHTML.Append(RM.GetString("StartHTML"))
+        sbHTML.Append(iStartHTML.ToString.PadLeft(8, "0"c))
+        sbHTML.AppendFormat(vbCrLf)
+        sbHTML.Append(RM.GetString("EndHTML"))
+        sbHTML.Append(iEndHTML.ToString.PadLeft(8, "0"c))
+        sbHTML.Append(vbCrLf)
+        sbHTML.Append(RM.GetString("StartFragment"))
+        sbHTML.Append(iStartFragment.ToString.PadLeft(8, "0"c))
+        sbHTML.Append(vbCrLf)
+        sbHTML.Append(RM.GetString("EndFragment"))
+        sbHTML.Append(iEndFragment.ToString.PadLeft(8, "0"c))
+        sbHTML.Append(vbCrLf)
+
+        sbHTML.Append(stdDoctype)
+        sbHTML.Append(stdBody)
+        sbHTML.Append(strHTML)
+        sbHTML.Append(stdFoot)
+
+        ' return the html string
+        Return sbHTML.ToString()
+    End Function
+
+#End Region
+
+#Region "								Controalele ferestrei"
+    Private Sub Cls(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Only section 0 uses the verse options and range boxes.
+        If Sections.SelectedIndex > 0 Then
+            Comanda.Enabled = False
+            TextBox3.Enabled = False
+            TextBox2.Enabled = False
+            Versete.Enabled = False
+        Else
+            Comanda.Enabled = True
+            TextBox3.Enabled = True
+            TextBox2.Enabled = True
+            Versete.Enabled = True
+        End If
+    End Sub
+
+    Private Sub textbox1_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        status = RM.GetString("dstBoxStat")
+        If e.KeyChar = Chr(13) Then
+            ' Marking Enter as handled stops the key from being processed further, and the
+            ' selected history entry is opened instead.
+            e.Handled = True
+            ListBox(TextBox1, Nothing)
+        End If
+    End Sub
+
+    Private Sub textbox1_mouseenter(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        status = RM.GetString("dstBoxStat")
+    End Sub
+
+#End Region
+
+#Region "						Controalele listboxului si subrutina de afisare-executie"
+    Private Sub ListBox(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+
+        poz = TextBox1.SelectedIndex
+        If poz <> -1 Then
+            status = RM.GetString("dstBoxStat")
+            ' Option Compare Text makes these kind checks case-insensitive. The "http" entry
+            ' navigates to UrlStr, which ListBox_miscat sets when the selection changes.
+            If HistTab(poz, 0) = "versete" Then afiseaza_Click(afiseaza, Nothing)
+            If HistTab(poz, 0) = "script" Then Chromium1(InfoLabel, Nothing)
+            If HistTab(poz, 0) = "http" Then ReadPage.Navigate(UrlStr)
+        End If
+    End Sub
+
+    Private Sub ListBox_miscat(ByVal sender As Object, ByVal e As System.EventArgs)
+        poz = TextBox1.SelectedIndex
+        If poz <> -1 Then
+            If HistTab(poz, 0) = "versete" Then
+                Dim hstmf() As String
+                ' The limit of 3 parts means any further char2 stays inside the verse part.
+                hstmf = Split(HistTab(poz, 1), RM.GetString("char2"), 3)
+                tr = HistTab(poz, 2)
+                setTranslation()
+                b = CInt(Val(hstmf(0)))
+                setBook()
+                ' When r is -1, the book, chapter and verse boxes keep their previous values.
+                If r <> -1 Then
+                    Carte.Text = bk
+                    Capitol.Text = hstmf(1)
+                    verset.Text = hstmf(2)
+                End If
+            End If
+            If HistTab(poz, 0) = "script" Then
+                RichTextBox1.Text = HistTab(poz, 1)
+                ' A script entry stores the translation, the mode index and three booleans in that
+                ' order, joined by char2.
+                Dim tmph() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
+                tr = tmph(0)
+                setTranslation()
+                ScriptMode.SelectedIndex = CInt(Val(tmph(1)))
+                Dim chk1 As Boolean
+                Dim chk2 As Boolean
+                Dim chk3 As Boolean
+                chk1 = Convert.ToBoolean(tmph(2))
+                chk2 = Convert.ToBoolean(tmph(3))
+                chk3 = Convert.ToBoolean(tmph(4))
+                ' CBool accepts only "True"/"False" or numeric text. Anything else throws.
+                CheckBox4.Checked = CBool(tmph(2))
+                CheckBox1.Checked = CBool(tmph(3))
+                CheckBox2.Checked = CBool(tmph(4))
+            End If
+            If HistTab(poz, 0) = "http" Then
+                UrlStr = HistTab(poz, 1)
+                txt1.Text = RM.GetString("char1") & UrlStr
+            End If
+            ' The back button is disabled at the first history entry and the forward button at the
+            ' last.
+            If TextBox1.SelectedIndex = 0 Then
+                Me.ToolStripButton12.Enabled = False
+            Else
+                Me.ToolStripButton12.Enabled = True
+            End If
+            If TextBox1.SelectedIndex = TextBox1.Items.Count - 1 Then
+                Me.ToolStripButton11.Enabled = False
+            Else
+                Me.ToolStripButton11.Enabled = True
+            End If
+        End If
+        Me.TextBox1.Focus()
+    End Sub
+
+    Private Sub InCapiLeft(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TextBox1.SelectedIndex > 0 Then
+            status = RM.GetString("dstBoxStat")
+            TextBox1.SelectedIndex = TextBox1.SelectedIndex - 1
+            ListBox(TextBox1, Nothing)
+        End If
+        ReadPage.Focus()
+    End Sub
+
+    Private Sub InCapiRight(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TextBox1.SelectedIndex < TextBox1.Items.Count - 1 Then
+            status = RM.GetString("dstBoxStat")
+            TextBox1.SelectedIndex = TextBox1.SelectedIndex + 1
+            ListBox(TextBox1, Nothing)
+        End If
+        ReadPage.Focus()
+    End Sub
+
+    Private Sub NPText(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim rt, cnt As Integer
+        InfoLabel.Text = RM.GetString("wait")
+        If Carte.SelectedIndex <> -1 Then b = CInt(Cartile(Carte.SelectedIndex, 4))
+        cp = Capitol.Text
+        vs = verset.Text
+        tr = span.Text
+        mgs.Text = String.Empty
+        mdbFileName = BibTab(span.SelectedIndex, 0)
+        ' Each call builds a new connection for the translation selected in span. The database
+        ' file is looked up in the folder held by cale.
+        dw = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
+        Try
+            dw.Open()
+
+        Catch ex As Exception
+            MsgBox(RM.GetString("msg1") & mdbFileName & RM.GetString("msg1a"), MsgBoxStyle.Exclamation, RM.GetString("title"))
+            Exit Sub
+        End Try
+        dx = New OleDb.OleDbCommand("select * from Bible", dw)
+        dy = dx.ExecuteReader
+        If dy.HasRows() Then
+            ' At most 30 metadata rows are kept in InfoTab. MaxParam is the last filled index, or
+            ' -1 when the table is empty.
+            While dy.Read() And cnt < 30
+                InfoTab(cnt, 0) = dy.Item(1).ToString
+                InfoTab(cnt, 1) = dy.Item(2).ToString
+                If dy.Item(1) = "FullName" Then BibleFullName = dy.Item(2).ToString
+                If dy.Item(1) = "NewTest" Then rt = CInt(Val(dy.Item(2)))
+                ' These values are converted implicitly from text to Boolean, so they must read
+                ' True or False.
+                If dy.Item(1) = "BtnLeft" Then CheckBox6.Enabled = dy.Item(2).ToString
+                If dy.Item(1) = "BtnRight" Then CheckBox7.Enabled = dy.Item(2).ToString
+                If dy.Item(1) = "Load" Then CheckBox8.Enabled = dy.Item(2).ToString
+                cnt = cnt + 1
+            End While
+            dy.Close()
+        End If
+        MaxParam = cnt - 1
+        ' Only a database whose NewTest value is 3 gets its books loaded. Any other value clears
+        ' the book list.
+        If rt <> 3 Then
+            Carte.Items.Clear()
+            MsgBox(RM.GetString("msg2") & tr & RM.GetString("msg2b"), MsgBoxStyle.Exclamation)
+        Else
+            Carte.Items.Clear()
+            MaxCarti = -1
+            dx = New OleDb.OleDbCommand("select * from StudyBook", dw)
+            dy = dx.ExecuteReader
+            If dy.HasRows() Then
+                ' Up to 100 books are read, into indices 0 to 99. Column 4 of Cartile receives
+                ' field 3, the table number used in the verse query.
+                While dy.Read() And MaxCarti < 99
+                    Carte.Items.Add(dy.Item(1).ToString)
+                    Cartile(MaxCarti + 1, 0) = dy.Item(1).ToString
+                    Cartile(MaxCarti + 1, 1) = dy.Item(2).ToString
+                    Cartile(MaxCarti + 1, 2) = dy.Item(4).ToString
+                    Cartile(MaxCarti + 1, 3) = dy.Item(5).ToString
+                    Cartile(MaxCarti + 1, 4) = dy.Item(3).ToString
+                    Cartile(MaxCarti + 1, 5) = dy.Item(6).ToString
+                    MaxCarti = MaxCarti + 1
+                End While
+                dy.Close()
+                setBook()
+                If r <> -1 Then
+                    Carte.Text = bk
+                    Capitol.Text = cp
+                    verset.Text = vs
+                    ' status decides what runs after loading: showing the verses, opening the
+                    ' editor, or starting a new translation.
+                    If status = RM.GetString("skript") Then afiseaza_Click(afiseaza, Nothing)
+                Else
+                    If status = RM.GetString("skript") Then
+                        txt1.Text = String.Empty
+                        HtmlDoc = ReadPage.Document.OpenNew(True)
+                        HtmlDoc = ReadPage.Document.OpenNew(True)
+                        HtmlDoc.Write(RM.GetString("htmlDoc"))
+                    End If
+                End If
+                If status = RM.GetString("editW") Then Chromium1(InfoLabel, Nothing)
+                If status = RM.GetString("msg13") Then newtrans(Nothing, Nothing)
+                If mgs.Text = String.Empty Then mgs.Text = BibleFullName
+            Else
+                MsgBox(RM.GetString("msg3"), MsgBoxStyle.Exclamation, RM.GetString("title"))
+            End If
+            ReadPage.Focus()
+
+            System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet
+        End If
+    End Sub
+
+    Public Sub setTranslation()
+        If span.Text <> tr Then
+            span.Text = tr
+        End If
+        ' When tr matches no entry, the selection stays at -1 and the default translation from the
+        ' resources is used instead.
+        If span.SelectedIndex = -1 Then
+            mgs.Text = RM.GetString("msg5") & tr & RM.GetString("msg5a")
+            tr = RM.GetString("traducerea")
+            span.Text = tr
+        End If
+    End Sub
+#End Region
+
+End Class
