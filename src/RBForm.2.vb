@@ -120,7 +120,7 @@ Partial Public Class RBForm
             BibTab(contor, 0) = Path.GetFileName(szItem)
             BibTab(contor, 1) = T1
             contor += 1
-            ComboSelectareCarte.Items.Add(T1)
+            savedL.Items.Add(T1)
             If T1 = "KJV" Then
                 flg = 1
             End If
@@ -164,137 +164,135 @@ Partial Public Class RBForm
         If LaunchSplash = String.Empty Then LaunchSplash = "true"
         If LaunchSearchHelp = String.Empty Then LaunchSearchHelp = "true"
         If LaunchReadingHelp = String.Empty Then LaunchReadingHelp = "true"
-        DivisionDepth.Checked = Not (Val(LaunchSplash) = 0)
-        CheckBoxGoBack.Checked = Not (Val(LaunchSearchHelp) = 0)
-        LayoutView2C.Checked = Not (Val(LaunchReadingHelp) = 0)
-        If (Me.WebBrowser1.Document Is Nothing) Then
-            Me.WebBrowser1.DocumentText = "<html>"
+        CheckBox_opt2.Checked = Not (Val(LaunchSplash) = 0)
+        CheckBox_opt1.Checked = Not (Val(LaunchSearchHelp) = 0)
+        CheckBox_opt6.Checked = Not (Val(LaunchReadingHelp) = 0)
+        If (Me.Browser_New.Document Is Nothing) Then
+            Me.Browser_New.DocumentText = "<html>"
         End If
-        Me.TestamentList.Items.Add("Quick selection")
-        Me.TestamentList.Items.Add("Only Old Test.")
-        Me.TestamentList.Items.Add("Only New Test.")
-        Me.TestamentList.Items.Add("All Bible")
+        Me.classCombo.Items.Add("Quick selection")
+        Me.classCombo.Items.Add("Only Old Test.")
+        Me.classCombo.Items.Add("Only New Test.")
+        Me.classCombo.Items.Add("All Bible")
         ' SelectedIndex = 0 is valid only after the items above are added; on an empty list it
         ' throws.
-        Me.TestamentList.SelectedIndex = 0
-        Me.cursuri.Items.Add("Higher")
-        Me.cursuri.Items.Add("Middle")
-        Me.cursuri.Items.Add("Elementary")
-        Me.cursuri.SelectedIndex = 0
+        Me.classCombo.SelectedIndex = 0
+        Me.Chapter_f.Items.Add("Higher")
+        Me.Chapter_f.Items.Add("Middle")
+        Me.Chapter_f.Items.Add("Elementary")
+        Me.Chapter_f.SelectedIndex = 0
         ' The second argument is the initial checked state of each collection entry.
-        Me.ColList.Items.Add("Dictionary", True)
-        Me.ColList.Items.Add("Commentates BC", False)
-        Me.ColList.Items.Add("Commentates HR", False)
-        Me.ColList.Items.Add("Bible History", True)
-        Me.ColList.Items.Add("Atlas BC", False)
-        Me.ColList.Items.Add("Treasure of wisdom RG", False)
-        Me.ColList.Items.Add("Treasure of wisdom FR", True)
-        Me.ColList.Items.Add("Overview of the Bible RJ", True)
-        Me.ColList.Items.Add("Synopsis 2v", False)
+        Me.Verses_f.Items.Add("Dictionary", True)
+        Me.Verses_f.Items.Add("Commentates BC", False)
+        Me.Verses_f.Items.Add("Commentates HR", False)
+        Me.Verses_f.Items.Add("Bible History", True)
+        Me.Verses_f.Items.Add("Atlas BC", False)
+        Me.Verses_f.Items.Add("Treasure of wisdom RG", False)
+        Me.Verses_f.Items.Add("Treasure of wisdom FR", True)
+        Me.Verses_f.Items.Add("Overview of the Bible RJ", True)
+        Me.Verses_f.Items.Add("Synopsis 2v", False)
 
         ' Handlers called directly here get Nothing for sender and e, so they must not rely on
         ' either.
-        ModulLectura_Click(Nothing, Nothing)
-        Me.TT.SetToolTip(Me.ComboSelectareCarte, "Choose the target translation to read")
-        Me.TT.SetToolTip(Me.DivisionDepth, "Launch RoBible with splash")
-        Me.TT.SetToolTip(Me.CheckBoxGoBack, "Launch RoBible with help page on search")
-        Me.TT.SetToolTip(Me.LayoutView2C, "Launch RoBible with help page on reading")
-        Me.TT.SetToolTip(Me.Print, "Print current page")
-        Me.TT.SetToolTip(Me.Help, "Help on using this appliaction")
-        Me.TT.SetToolTip(Me.Bookslist, "Select a bible book")
-        Me.TT.SetToolTip(Me.ChapterList, "Select a chapter to open")
-        Me.TT.SetToolTip(Me.Verset, "Type the verse to start reading")
-        Me.TT.SetToolTip(Me.Findb, "Start searching text")
-        Me.TT.SetToolTip(Me.SearchB, "Save your favorites bible book to a file")
-        Me.TT.SetToolTip(Me.GoPage, "Goto a certain Page from last search")
-        Me.TT.SetToolTip(Me.TextSearch, "Type the text to search for")
-        Me.TT.SetToolTip(Me.readB, "Start reading")
-        Me.TT.SetToolTip(Me.Bookleft, "Open the next bible book")
-        Me.TT.SetToolTip(Me.TestamentList, "Choose the Bible Test. to search on")
-        Me.TT.SetToolTip(Me.BookFav, "Save your favorites bible book to a file")
-        Me.TT.SetToolTip(Me.Bookright, "Open the previous bible book")
-        Me.TT.SetToolTip(Me.PageLeft, "Go to the previous chapter")
-        Me.TT.SetToolTip(Me.PageRight, "Go to the next chapter")
-        Me.TT.SetToolTip(Me.cursuri, " Choose between SDA teaching levels")
-        Me.TT.SetToolTip(Me.fav, "Active the favorites bible book")
-        Me.TT.SetToolTip(Me.Fav2, "Active the second favorites bible book")
-        Me.TT.SetToolTip(Me.ColList, "Select the Quick find colection")
-        Me.TT.SetToolTip(Me.StudyB, "Download the current Sabbath School Lesson")
-        Me.TT.SetToolTip(Me.PosVersetInLectie, "Type the verse's position in the SDA lesson")
-        Me.TT.SetToolTip(Me.PosLectie, "Shows the current SDA Lesson")
-        Me.TT.SetToolTip(Me.Lectie, "Read availible SDA Lessons")
-        Me.TT.SetToolTip(Me.CountComent, "Jump to a certain comment")
-        Me.TT.SetToolTip(Me.Optiune1, "")
-        Me.TT.SetToolTip(Me.Optiune2, "")
-        Me.TT.SetToolTip(Me.Optiune3, "")
-        Me.TT.SetToolTip(Me.Optiune4, "")
-        Me.TT.SetToolTip(Me.Optiune5, "")
-        Me.TT.SetToolTip(Me.Optiune6, "")
-        Me.TT.SetToolTip(Me.Optiune7, "")
-        Me.TT.SetToolTip(Me.Optiune8, "")
-        Me.TT.SetToolTip(Me.Optiune9, "")
+        Cls(Nothing, Nothing)
+        Me.BkTips_toolTip.SetToolTip(Me.savedL, "Choose the target translation to read")
+        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt2, "Launch RoBible with splash")
+        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt1, "Launch RoBible with help page on search")
+        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt6, "Launch RoBible with help page on reading")
+        Me.BkTips_toolTip.SetToolTip(Me.Button6, "Print current page")
+        Me.BkTips_toolTip.SetToolTip(Me.clr_f, "Help on using this appliaction")
+        Me.BkTips_toolTip.SetToolTip(Me.Version_f, "Select a bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.Book_f, "Select a chapter to open")
+        Me.BkTips_toolTip.SetToolTip(Me.Search_F, "Type the verse to start reading")
+        Me.BkTips_toolTip.SetToolTip(Me.quickGo, "Start searching text")
+        Me.BkTips_toolTip.SetToolTip(Me.Dn_Back, "Save your favorites bible book to a file")
+        Me.BkTips_toolTip.SetToolTip(Me.LoadBox_f, "Goto a certain Page from last search")
+        Me.BkTips_toolTip.SetToolTip(Me.fullSearch, "Type the text to search for")
+        Me.BkTips_toolTip.SetToolTip(Me.Button5, "Start reading")
+        Me.BkTips_toolTip.SetToolTip(Me.Dn_f, "Open the next bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.classCombo, "Choose the Bible Test. to search on")
+        Me.BkTips_toolTip.SetToolTip(Me.Dn_Mods, "Save your favorites bible book to a file")
+        Me.BkTips_toolTip.SetToolTip(Me.Dn_Up_F, "Open the previous bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.Conf_f, "Go to the previous chapter")
+        Me.BkTips_toolTip.SetToolTip(Me.ConfD_f, "Go to the next chapter")
+        Me.BkTips_toolTip.SetToolTip(Me.Chapter_f, " Choose between SDA teaching levels")
+        Me.BkTips_toolTip.SetToolTip(Me.charsCb, "Active the favorites bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.wordsCb, "Active the second favorites bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.Verses_f, "Select the Quick find colection")
+        Me.BkTips_toolTip.SetToolTip(Me.exitBtn, "Download the current Sabbath School Lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.bc_f, "Type the verse's position in the SDA lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.vc_f, "Shows the current SDA Lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.findL, "Read availible SDA Lessons")
+        Me.BkTips_toolTip.SetToolTip(Me.Dn_Boxes, "Jump to a certain comment")
+        Me.BkTips_toolTip.SetToolTip(Me.seedBtn, "")
+        Me.BkTips_toolTip.SetToolTip(Me.nPrev, "")
+        Me.BkTips_toolTip.SetToolTip(Me.nNext, "")
+        Me.BkTips_toolTip.SetToolTip(Me.remove_savedL, "")
+        Me.BkTips_toolTip.SetToolTip(Me.UpdateBtn, "")
+        Me.BkTips_toolTip.SetToolTip(Me.qGoBtn, "")
+        Me.BkTips_toolTip.SetToolTip(Me.pinned, "")
+        Me.BkTips_toolTip.SetToolTip(Me.clr_savedL, "")
+        Me.BkTips_toolTip.SetToolTip(Me.unpin, "")
 
 
         ' A missing LastBookCol reads as 0 through Val, which takes the first-run path.
-        T = Val(ReadIniData(IniFile, "Fonts", "LastBookCol"))
-        If T < 1 Then
+        b = Val(ReadIniData(IniFile, "Fonts", "LastBookCol"))
+        If b < 1 Then
             'No collection exist in the ini file
-            PanelOptiuni_Click(Nothing, Nothing)
+            PictureBox2_Click(Nothing, Nothing)
             setTranslation()
-            Me.Help.Text = "Default"
+            Me.clr_f.Text = "Default"
         Else
             ' When an ASV file is installed, this branch replaces the saved translation with ASV
-            ' and calls CautareCarti_Click instead of showing the passage.
+            ' and calls cari_Click instead of showing the passage.
             If Verificare = 1 Then
                 tr = "ASV"
                 setTranslation()
                 setBook()
                 ' The saved chapter and verse are restored only when R is not -1 after setBook.
                 If R <> -1 Then
-                    Me.Bookslist.Text = col
-                    Me.ChapterList.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
-                    Me.Verset.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                    Me.Version_f.Text = bk
+                    Me.Book_f.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.Search_F.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
                 End If
-                CautareCarti_Click(Nothing, Nothing)
+                cari_Click(Nothing, Nothing)
             Else
                 setTranslation()
                 setBook()
                 If R <> -1 Then
-                    Me.Bookslist.Text = col
-                    Me.ChapterList.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
-                    Me.Verset.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
-                    ' readB is passed as sender, so the handler sees this call as coming from the
+                    Me.Version_f.Text = bk
+                    Me.Book_f.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.Search_F.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                    ' Button5 is passed as sender, so the handler sees this call as coming from the
                     ' read button.
-                    Me.afiseaza_Click(Me.readB, Nothing)
+                    Me.afiseaza_Click(Me.Button5, Nothing)
                 End If
             End If
         End If
-        System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet
-        Me.WebBrowser1.Focus()
+        Me.Browser_New.Focus()
 
     End Sub
     Private Sub RBForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Any exception jumps to the empty Catch, skipping every later write and suma.Close. Keep
+        ' Any exception jumps to the empty Catch, skipping every later write and dw.Close. Keep
         ' the most needed settings first.
         Try
 
             WriteIniData(IniFile, "Fonts", "LastBibleSelected", tr)
+            WriteIniData(IniFile, "Fonts", "LastChapterSaved", Me.Book_f.Text)
+            WriteIniData(IniFile, "Fonts", "LastVerseSaved", Me.Search_F.Text)
+            WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.CheckBox_opt2.Checked))
+            WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.CheckBox_opt1.Checked))
+            WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.CheckBox_opt6.Checked))
+            dw.Close()
             ' SelectedIndex is -1 when no book is selected. In that case the index is outside
-            ' Cartile's range, the line throws, and none of the settings below are saved.
-            WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.Bookslist.SelectedIndex, 4))
-            WriteIniData(IniFile, "Fonts", "LastChapterSaved", Me.ChapterList.Text)
-            WriteIniData(IniFile, "Fonts", "LastVerseSaved", Me.Verset.Text)
-            WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.DivisionDepth.Checked))
-            WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.CheckBoxGoBack.Checked))
-            WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.LayoutView2C.Checked))
-            suma.Close()
+            ' Cartile's range and the line throws, so it comes last, after every other setting.
+            WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.Version_f.SelectedIndex, 4))
 
         Catch ex As Exception
 
         End Try
-        System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess().MaxWorkingSet
     End Sub
-    Sub iesire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Sub iesire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Me.Close()
     End Sub
 End Class

@@ -5,34 +5,26 @@ Partial Public Class RBForm
     Inherits Form
 
     Private dw As OleDbConnection, dx As OleDbCommand, dy As OleDbDataReader
-    Public StilFont As String
-    Public JScontent As String
-    Public status As String
-    Public b As Int32
-    Public c As Int32
-    Public r As Integer
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal App As String, ByVal Key As String, ByVal Def As String, ByVal Ret As String, ByVal Size As Integer, ByVal FileName As String) As Integer
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal App As String, ByVal Key As String, ByVal Val As String, ByVal FileName As String) As Integer
 
-    Public Sub afiseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub afiseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim v As Integer = 1
         ' With no books loaded there is nothing to show. With no selection the first book is used.
-        If ComboBox1.Items.Count = 0 Then Exit Sub
-        If ComboBox1.SelectedIndex = -1 Then ComboBox1.SelectedIndex = 0
+        If Version_f.Items.Count = 0 Then Exit Sub
+        If Version_f.SelectedIndex = -1 Then Version_f.SelectedIndex = 0
         ' Column 4 of Cartile holds the book number used in every query and anchor id. Column 2
         ' holds the chapter count, column 3 the history label and column 5 the page header.
-        b = Cartile(ComboBox1.SelectedIndex, 4)
-        bk = ComboBox1.Text
-        cp = ComboBox2.Text
-        vs = ComboBox3.Text
-        If Val(cp) < 1 Then cp = i18n.ai(2131586844) : ComboBox2.Text = i18n.ai(2131586844)
+        b = Cartile(Version_f.SelectedIndex, 4)
+        bk = Version_f.Text
+        cp = Book_f.Text
+        vs = Search_F.Text
+        If Val(cp) < 1 Then cp = i18n.ai(2131586844) : Book_f.Text = i18n.ai(2131586844)
         ' Non-numeric or zero verse text gives Val 0 and is cleared.
-        If Val(vs) < 1 Then vs = String.Empty : ComboBox3.Text = String.Empty
-        Label1.Text = String.Empty : txt = String.Empty
-        If Val(ComboBox2.Text) < 1 Or Val(ComboBox2.Text) > ComboBox2.Items.Count Then
-            Label1.Text = i18n.ai(2131586820) & cp & i18n.ai(2131586295)
-            HtmlDoc = WebBrowser1.Document.OpenNew(True) : HtmlDoc = WebBrowser1.Document.OpenNew(True)
-            HtmlDoc.Write(i18n.ai(2131586282)) : TextBox1.Text = String.Empty
+        If Val(vs) < 1 Then vs = String.Empty : Search_F.Text = String.Empty
+        Dn_SLabel.Text = String.Empty : txt = String.Empty
+        If Val(Book_f.Text) < 1 Or Val(Book_f.Text) > Book_f.Items.Count Then
+            Dn_SLabel.Text = i18n.ai(2131586820) & cp & i18n.ai(2131586295)
+            HtmlDoc = Browser_New.Document.OpenNew(True) : HtmlDoc = Browser_New.Document.OpenNew(True)
+            HtmlDoc.Write(i18n.ai(2131586282)) : findW.Text = String.Empty
         Else
             ' Keeps only the whole-number part of the chapter text, so "3.7" becomes "3". Only
             ' digits enter the query text.
@@ -48,7 +40,7 @@ Partial Public Class RBForm
                 End While
             End If
             dy.Close()
-            If CheckBox3.Enabled And CheckBox3.Checked Then
+            If CheckBox_opt2.Enabled And CheckBox_opt2.Checked Then
                 txt = Replace(txt, i18n.ai(2131586518), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586498), i18n.ai(2131586429))
             Else
                 txt = Replace(txt, i18n.ai(2131586348), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586321), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586331), String.Empty)
@@ -58,7 +50,7 @@ Partial Public Class RBForm
             ' An empty verse gives Val 0, so no verse number is marked.
             txt = Replace(txt, i18n.ai(2131585713) & Val(vs) & i18n.ai(2131586077), i18n.ai(2131585713) & Val(vs) & i18n.ai(2131585721))
             titlu = String.Empty
-            If CheckBox8.Enabled And CheckBox8.Checked Then
+            If CheckBox_opt1.Enabled And CheckBox_opt1.Checked Then
                 dx = New OleDbCommand(i18n.ai(2131585665) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dw)
                 dy = dx.ExecuteReader()
                 If dy.HasRows Then
@@ -82,8 +74,8 @@ Partial Public Class RBForm
                 Case i18n.ai(2131585837) : bk = i18n.ai(2131585811)
                 Case i18n.ai(2131585240) : bk = i18n.ai(2131585226)
             End Select
-            txt = i18n.ai(2131585173) & Cartile(ComboBox1.SelectedIndex, 5) & i18n.ai(2131585157) & titlu & i18n.ai(2131585161) & cp & i18n.ai(2131585124) & txt
-            If CheckBox6.Enabled And CheckBox6.Checked Then
+            txt = i18n.ai(2131585173) & Cartile(Version_f.SelectedIndex, 5) & i18n.ai(2131585157) & titlu & i18n.ai(2131585161) & cp & i18n.ai(2131585124) & txt
+            If CheckBox_opt6.Enabled And CheckBox_opt6.Checked Then
                 ' Note letters run from 97 to 122 (a to z) and then wrap to 65 (A).
                 Dim litera As Integer = 97
                 dx = New OleDbCommand(i18n.ai(2131585128) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dw)
@@ -93,7 +85,7 @@ Partial Public Class RBForm
                     While dy.Read
                         ' When headings are off, notes on the row that matches the chapter-title
                         ' value are skipped. Their heading was never inserted.
-                        If Not CheckBox8.Checked And dy(3) = i18n.ai(2131585608) Then
+                        If Not CheckBox_opt1.Checked And dy(3) = i18n.ai(2131585608) Then
                         Else
                             ' Count 1 replaces only the first marker left, so markers take letters
                             ' in the order the note rows arrive.
@@ -110,66 +102,66 @@ Partial Public Class RBForm
             Else : txt = Replace(txt, i18n.ai(2131585054), String.Empty)
             End If
             Me.SuspendLayout()
-            HtmlDoc = WebBrowser1.Document.OpenNew(True) : HtmlDoc = WebBrowser1.Document.OpenNew(True)
+            HtmlDoc = Browser_New.Document.OpenNew(True) : HtmlDoc = Browser_New.Document.OpenNew(True)
             HtmlDoc.Write(i18n.ai(2131580642) & cale & i18n.ai(2131580556) & StilFont & i18n.ai(2131580485) & txt & i18n.ai(2131580465))
             Me.ResumeLayout()
             ' A verse past the last row is reported and then cleared. The scroll and the history
             ' entry then use the chapter alone.
-            If Val(vs) > v - 1 Then Label1.Text = i18n.ai(2131580460) & vs & i18n.ai(2131586295) : vs = String.Empty
+            If Val(vs) > v - 1 Then Dn_SLabel.Text = i18n.ai(2131580460) & vs & i18n.ai(2131586295) : vs = String.Empty
             vers = vs : If Val(vs) <> 0 Then vers = i18n.ai(2131586142) & vs
-            TextBox1.Text = i18n.ai(2131586522) & bk & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423)
+            findW.Text = i18n.ai(2131586522) & bk & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423)
             ' HistTab rows are indexed by the history count, so the array needs at least 2000
             ' rows. When status holds the tested value, one display is kept out of history. The
             ' reset below makes this apply only once.
-            If status <> i18n.ai(2131580431) And ComboBox4.Items.Count < 2000 Then
-                HistTab(ComboBox4.Items.Count, 0) = i18n.ai(2131580913)
-                HistTab(ComboBox4.Items.Count, 1) = b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & vs
-                HistTab(ComboBox4.Items.Count, 2) = tr
-                ComboBox4.Items.Add(Cartile(ComboBox1.SelectedIndex, 3) & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423))
-                ComboBox4.SelectedIndex = ComboBox4.Items.Count - 1
+            If status <> i18n.ai(2131580431) And Dn_Boxes.Items.Count < 2000 Then
+                HistTab(Dn_Boxes.Items.Count, 0) = i18n.ai(2131580913)
+                HistTab(Dn_Boxes.Items.Count, 1) = b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & vs
+                HistTab(Dn_Boxes.Items.Count, 2) = tr
+                Dn_Boxes.Items.Add(Cartile(Version_f.SelectedIndex, 3) & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423))
+                Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
             End If
             status = i18n.ai(2131580923)
             Try
                 ' If no element has this id, the error is ignored and the page stays at the top.
-                WebBrowser1.Document.All(b & i18n.ai(2131586142) & cp & vers).ScrollIntoView(True)
+                Browser_New.Document.All(b & i18n.ai(2131586142) & cp & vers).ScrollIntoView(True)
             Catch : End Try
-            WebBrowser1.Focus() : Process.GetCurrentProcess.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+            Browser_New.Focus()
         End If
     End Sub
-    Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = Chr(13) Then e.Handled = True : ComboBox2.Focus()
+    Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Version_f.KeyPress
+        If e.KeyChar = Chr(13) Then e.Handled = True : Book_f.Focus()
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        If ComboBox1.SelectedIndex = -1 Then Exit Sub
-        ComboBox2.Items.Clear()
+    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Version_f.SelectedIndexChanged
+        If Version_f.SelectedIndex = -1 Then Exit Sub
+        Book_f.Items.Clear()
         ' The chapter list holds 1 to the chapter count, so item index = chapter - 1. This loop
         ' reuses the field c.
-        For c = 1 To Cartile(ComboBox1.SelectedIndex, 2)
-            ComboBox2.Items.Add(c)
+        For c = 1 To Cartile(Version_f.SelectedIndex, 2)
+            Book_f.Items.Add(c)
         Next
-        ComboBox2.SelectedIndex = 0 : ComboBox3.Text = String.Empty : TextBox6.Text = ComboBox1.Text & i18n.ai(2131586522) & ComboBox2.Text
+        Book_f.SelectedIndex = 0 : Search_F.Text = String.Empty : Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
     End Sub
-    Private Sub ComboBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(eb(), Nothing)
+    Private Sub ComboBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Search_F.KeyPress
+        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(Button5, Nothing)
     End Sub
-    Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        TextBox6.Text = ComboBox1.Text & i18n.ai(2131586522) & ComboBox2.Text
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(eb(), Nothing)
+    Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Book_f.KeyPress
+        Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
+        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(Button5, Nothing)
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        ComboBox3.Text = String.Empty : RichTextBox1.Text = String.Empty : TextBox6.Text = ComboBox1.Text & i18n.ai(2131586522) & ComboBox2.Text
+    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Book_f.SelectedIndexChanged
+        Search_F.Text = String.Empty : LoadBox_f.Text = String.Empty : Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
     End Sub
-    Private Sub PrevChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PrevChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Conf_f.Click
         ' On the first chapter nothing is loaded. Only the focus moves.
-        c = ComboBox2.SelectedIndex : If c > 0 Then ComboBox2.SelectedIndex = c - 1 : afiseaza_Click(eb(), Nothing)
-        WebBrowser1.Focus()
+        c = Book_f.SelectedIndex : If c > 0 Then Book_f.SelectedIndex = c - 1 : afiseaza_Click(Button5, Nothing)
+        Browser_New.Focus()
     End Sub
-    Private Sub NextChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If ComboBox1.SelectedIndex = -1 Then Exit Sub
-        c = ComboBox2.SelectedIndex
+    Private Sub NextChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfD_f.Click
+        If Version_f.SelectedIndex = -1 Then Exit Sub
+        c = Book_f.SelectedIndex
         ' The last index is the count minus 1, so the last chapter does not move forward.
-        If c < Cartile(ComboBox1.SelectedIndex, 2) - 1 Then ComboBox2.SelectedIndex = c + 1 : afiseaza_Click(eb(), Nothing)
-        WebBrowser1.Focus()
+        If c < Cartile(Version_f.SelectedIndex, 2) - 1 Then Book_f.SelectedIndex = c + 1 : afiseaza_Click(Button5, Nothing)
+        Browser_New.Focus()
     End Sub
 
 End Class

@@ -6,45 +6,28 @@ Partial Public Class RBForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Wide-character INI file calls. GetPrivateProfileString fills lpReturnedString in place, so
-    ''' the caller must pass a string already at least nSize characters long. The return value is
-    ''' the count of characters copied.
-    ''' </summary>
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Int32, ByVal lpFileName As String) As Int32
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Int32
-
-    Public protocol As String
-    ''' <summary>
-    ''' FoundTab and HistTab need at least 2000 rows and BmkTab at least 2001. The callers index
-    ''' them directly by list count without growing them.
-    ''' </summary>
-    Public poz As Integer
-    Public gasite As Integer
-    Public MaxCarti As Integer
-
-    ''' <summary>
     ''' Runs a search over translation tr and renders every hit as one HTML page. It also records
     ''' the search in the history list.
     ''' </summary>
-    Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles quickGo.Click
         Dim k As Integer = 0, i As Integer, j As Integer, h As String, topag As String, tosag As String, keyw As Integer, cheie As String
         Dim gol As Boolean = False
         ' Four typed characters are mapped to bracket, semicolon and apostrophe. The result is
         ' written back so the box shows the text that was searched.
-        cuv = Trim(cuvint.Text)
+        cuv = Trim(fullSearch.Text)
         keyw = 530
         cuv = cuv.Replace(ChrW(keyw + 7), "[")
         cuv = cuv.Replace(ChrW(keyw + 9), "]")
         cuv = cuv.Replace(ChrW(keyw + 6), ";")
         cuv = cuv.Replace(ChrW(keyw + 8), "'")
-        cuvint.Text = cuv
+        fullSearch.Text = cuv
         If cuv = String.Empty Then
         Else
-            text_status.Text = "Cautare " & tr & " : " & cuv & " ..."
+            findW.Text = "Cautare " & tr & " : " & cuv & " ..."
             ' Cache key for the last search, for example "A" & "lumina" & "1" & "False" & "True" &
             ' "False". Under Option Compare Text, a repeat that differs only in letter case also
             ' matches. In that case the query is skipped and the previous SrcTxt is redrawn.
-            cheie = tr & cuv & CStr(cale_vec.SelectedIndex) & CStr(ordine.Checked) & CStr(orig_sens.Checked) & CStr(cuvint_exact.Checked)
+            cheie = tr & cuv & CStr(classCombo.SelectedIndex) & CStr(caseCb.Checked) & CStr(wordsCb.Checked) & CStr(charsCb.Checked)
             If cheie = SrcOld Then
             Else
                 SrcOld = cheie
@@ -60,7 +43,7 @@ Partial Public Class RBForm
                 topag = Replace(topag, ChrW(ascii(6)), ChrW(ascii(7)))
                 topag = Replace(topag, ChrW(ascii(8)), ChrW(ascii(9)))
                 topag = Replace(topag, ChrW(ascii(10)), ChrW(ascii(11)))
-                If cuvint_exact.Checked = True Then
+                If charsCb.Checked = True Then
                     tosag = Replace(tosag, ChrW(ascii(12)), ChrW(ascii(13)))
                     tosag = Replace(tosag, ChrW(ascii(14)), ChrW(ascii(38)))
                     tosag = Replace(tosag, ChrW(ascii(16)), ChrW(ascii(38)))
@@ -87,12 +70,12 @@ Partial Public Class RBForm
                             b = Val(dy.Item(1))
                             ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
                             ' and 3 keeps 67 and above.
-                            If cale_vec.SelectedIndex = 1 And b > 39 Then Continue While
-                            If cale_vec.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
-                            If cale_vec.SelectedIndex = 3 And b < 67 Then Continue While
-                            If cuvint_exact.Checked = False Then
-                                If orig_sens.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
-                                If ordine.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                            If classCombo.SelectedIndex = 1 And b > 39 Then Continue While
+                            If classCombo.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
+                            If classCombo.SelectedIndex = 3 And b < 67 Then Continue While
+                            If charsCb.Checked = False Then
+                                If wordsCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
+                                If caseCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
                             Else
                                 If Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
                             End If
@@ -103,14 +86,14 @@ Partial Public Class RBForm
                 End If
                 gasite = k.ToString
                 dy.Close()
-                Progres.Visible = True
+                Dn_Progress.Visible = True
                 SrcTxt = String.Empty
                 If gasite > 0 Then
                     For i = 0 To gasite - 1
                         ' Percent done, for example row 5 of 20 gives 25.
-                        Progres.Value = i * 100 / gasite
+                        Dn_Progress.Value = i * 100 / gasite
                         script = FoundTab(i, 3)
-                        If orig_sens.Checked = True And cuvint_exact.Checked = False Then
+                        If wordsCb.Checked = True And charsCb.Checked = False Then
                             topag = ChrW(ascii(5)) & topag & ChrW(ascii(5))
                         End If
                         ' Each pass reruns the regex on the already-marked text, so positions
@@ -147,10 +130,10 @@ Partial Public Class RBForm
 
                     ' No history is recorded while status is "first_load". History is capped at
                     ' 2000 entries.
-                    If status <> "first_load" And cautari.Items.Count < 2000 Then
-                        HistTab(cautari.Items.Count, 0) = "s" : HistTab(cautari.Items.Count, 1) = cuv : HistTab(cautari.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(cale_vec.SelectedIndex) & ChrW(ascii(4)) & CStr(orig_sens.Checked) & ChrW(ascii(4)) & CStr(ordine.Checked) & ChrW(ascii(4)) & CStr(cuvint_exact.Checked)
-                        cautari.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
-                        cautari.SelectedIndex = cautari.Items.Count - 1
+                    If status <> "first_load" And Dn_Boxes.Items.Count < 2000 Then
+                        HistTab(Dn_Boxes.Items.Count, 0) = "script" : HistTab(Dn_Boxes.Items.Count, 1) = cuv : HistTab(Dn_Boxes.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(classCombo.SelectedIndex) & ChrW(ascii(4)) & CStr(wordsCb.Checked) & ChrW(ascii(4)) & CStr(caseCb.Checked) & ChrW(ascii(4)) & CStr(charsCb.Checked)
+                        Dn_Boxes.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
+                        Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
                     End If
                     ' Remembers which translation produced the shown results.
                     tr_src = tr
@@ -160,14 +143,14 @@ Partial Public Class RBForm
             End If
             If Not gol Then
                 Me.SuspendLayout()
-                HtmlDoc = text_afisat.Document.OpenNew(True)
-                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc = Browser_New.Document.OpenNew(True)
+                HtmlDoc = Browser_New.Document.OpenNew(True)
                 HtmlDoc.Write("<html dir=ltr><head><meta content=" & ChrW(ascii(29)) & "text/html; charset=utf-16" & ChrW(ascii(29)) & " http-equiv=" & ChrW(ascii(29)) & "Content-Type" & ChrW(ascii(29)) & ">" & cale & "<style>body {font-family: " & StilFont & " }</style></head><body>" & SrcTxt & "</body></html>")
                 Me.ResumeLayout()
                 ' A missing element for the current book, chapter and verse is ignored, leaving
                 ' the page at its top.
                 Try
-                    text_afisat.Document.All.Item(Cartile(cartea.SelectedIndex, 4) & ChrW(ascii(4)) & capitol.Text & ChrW(ascii(4)) & verset.Text).ScrollIntoView(True)
+                    Browser_New.Document.All.Item(Cartile(Version_f.SelectedIndex, 4) & ChrW(ascii(4)) & Book_f.Text & ChrW(ascii(4)) & Search_F.Text).ScrollIntoView(True)
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -178,29 +161,26 @@ Partial Public Class RBForm
                 End Select
                 ' Reaching the 2000-row cap shows the limit message instead of the count.
                 If gasite = 2000 Then
-                    text_search.Text = "Mai mult de 2000 de verset corespund criteriilor impuse !"
+                    Dn_SLabel.Text = "Mai mult de 2000 de verset corespund criteriilor impuse !"
                 Else
-                    text_search.Text = "Cautare completa ! [ " & CStr(gasite) & h
+                    Dn_SLabel.Text = "Cautare completa ! [ " & CStr(gasite) & h
                 End If
-                status = "done" : cauta.Text = "Afiseaza" : close_found.Enabled = True
+                status = "done" : quickGo.Text = "Afiseaza" : exitBtn.Enabled = True
             Else
-                text_search.Text = "Nici un verset corespunde criteriilor impuse !"
-                HtmlDoc = text_afisat.Document.OpenNew(True)
-                HtmlDoc = text_afisat.Document.OpenNew(True)
+                Dn_SLabel.Text = "Nici un verset corespunde criteriilor impuse !"
+                HtmlDoc = Browser_New.Document.OpenNew(True)
+                HtmlDoc = Browser_New.Document.OpenNew(True)
                 HtmlDoc.Write("<html dir=ltr><head><title></title></head><body></body></html>")
             End If
-            Progres.Visible = False
-            text_afisat.Focus()
-            ' Setting the working-set limit, even to its current value, asks Windows to trim the
-            ' process working set.
-            Process.GetCurrentProcess().MaxWorkingSet = Process.GetCurrentProcess().MaxWorkingSet
+            Dn_Progress.Visible = False
+            Browser_New.Focus()
         End If
     End Sub
 
     '---- Browser ----
 
-    Private Sub text_completed(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
-        text_search.Text = ""
+    Private Sub text_completed(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs) Handles Browser_New.Navigated
+        Dn_SLabel.Text = ""
         If status = "load-retry" Then
             ' At most four parts are taken: translation, book, chapter and verse. An empty
             ' translation keeps the current one.
@@ -211,20 +191,19 @@ Partial Public Class RBForm
             b = Val(parti(1)) : setBook()
             ' When r is -1, a blank page is shown instead of the chapter.
             If r <> -1 Then
-                cartea.Text = bk : capitol.Text = parti(2) : verset.Text = parti(3) : afiseaza_Click(afiseaza, Nothing)
+                Version_f.Text = bk : Book_f.Text = parti(2) : Search_F.Text = parti(3) : afiseaza_Click(Button5, Nothing)
             Else
-                HtmlDoc = text_afisat.Document.OpenNew(True)
-                HtmlDoc = text_afisat.Document.OpenNew(True)
+                HtmlDoc = Browser_New.Document.OpenNew(True)
+                HtmlDoc = Browser_New.Document.OpenNew(True)
                 HtmlDoc.Write("<html dir=ltr><head><title></title></head><body></body></html>")
             End If
             ' Pairs with the SuspendLayout done in text_browsing when "load-retry" was set.
             Me.ResumeLayout()
         End If
-        text_afisat.Focus()
-        Process.GetCurrentProcess().MaxWorkingSet = Process.GetCurrentProcess().MaxWorkingSet
+        Browser_New.Focus()
     End Sub
 
-    Private Sub text_browsing(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs)
+    Private Sub text_browsing(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs) Handles Browser_New.Navigating
         ' protocol is the first four characters of the URL. UrlAdr drops the first six.
         UrlStr = e.Url.ToString : protocol = Strings.Left(UrlStr, 4) : UrlAdr = Strings.Right(UrlStr, UrlStr.Length - 6)
         ' An internal "text" link marks the load for text_completed to parse.
@@ -232,23 +211,23 @@ Partial Public Class RBForm
             status = "load-retry" : Me.SuspendLayout()
         End If
         If protocol = "http" Then
-            If status <> "first_load" And cautari.Items.Count < 2000 Then
-                HistTab(cautari.Items.Count, 0) = "w" : HistTab(cautari.Items.Count, 1) = UrlStr : cautari.Items.Add(UrlStr) : cautari.SelectedIndex = cautari.Items.Count - 1
+            If status <> "first_load" And Dn_Boxes.Items.Count < 2000 Then
+                HistTab(Dn_Boxes.Items.Count, 0) = "http" : HistTab(Dn_Boxes.Items.Count, 1) = UrlStr : Dn_Boxes.Items.Add(UrlStr) : Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
             End If
             status = "running"
         End If
     End Sub
 
-    Private Sub cuvint_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub cuvint_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles fullSearch.KeyDown
         Dim key As String = String.Empty, pos As String = String.Empty, lung As String
         ' The button caption is replaced on every key press.
-        cauta.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
+        quickGo.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
         ' Enter starts the search and is not typed into the box.
-        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : cauta_Click(cauta, Nothing)
-        cuv = cuvint.Text : pos = cuvint.SelectionStart : lung = cuvint.SelectionLength
+        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : cauta_Click(quickGo, Nothing)
+        cuv = fullSearch.Text : pos = fullSearch.SelectionStart : lung = fullSearch.SelectionLength
         ' Ctrl with these keys inserts a substitute character, and Shift selects the second one.
         If e.Control = True Then
-            Select Case e.KeyValue
+            Select Case e.KeyCode
                 Case 219
                     If (e.Shift = False) Then key = ChrW(ascii(46))
                     If (e.Shift = True) Then key = ChrW(ascii(30))
@@ -268,70 +247,70 @@ Partial Public Class RBForm
             If key <> String.Empty Then
                 ' Replaces the selection with key and puts the caret after it. For example, "abcd"
                 ' with pos 1, lung 2 and key "x" gives "axd" with the caret at 2.
-                cuvint.Text = Strings.Left(cuv, pos) & key & Strings.Right(cuv, Len(cuv) - pos - lung)
-                cuvint.SelectionStart = pos + 1 : e.SuppressKeyPress = True
+                fullSearch.Text = Strings.Left(cuv, pos) & key & Strings.Right(cuv, Len(cuv) - pos - lung)
+                fullSearch.SelectionStart = pos + 1 : e.SuppressKeyPress = True
             End If
         End If
     End Sub
 
-    Private Sub bmk_add_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If cartea.SelectedIndex = -1 Then Exit Sub
-        Bmks = marcaje.Items.Count
+    Private Sub bmk_add_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles clr_savedL.Click
+        If Version_f.SelectedIndex = -1 Then Exit Sub
+        Bmks = findL.Items.Count
         ' Allows indexes 0 to 2000 in BmkTab.
         If Bmks < 2001 Then
-            cp = capitol.Text : vs = verset.Text : vers = vs
+            cp = Book_f.Text : vs = Search_F.Text : vers = vs
             ' A verse of 0 is left out of the label, so the bookmark names the whole chapter.
             If Val(vs) <> 0 Then vers = ChrW(ascii(4)) & vs
             ' Columns are translation, book number, chapter and verse. Row index equals list
             ' index.
-            BmkTab(Bmks, 0) = tr : BmkTab(Bmks, 1) = Cartile(cartea.SelectedIndex, 4) : BmkTab(Bmks, 2) = cp : BmkTab(Bmks, 3) = vs
-            marcaje.Items.Add(Cartile(cartea.SelectedIndex, 3) & ChrW(ascii(22)) & cp & vers & " ; " & tr & ChrW(ascii(2)))
-            marcaje.SelectedIndex = Bmks
-            bmk_del.Enabled = True : bmk_clr.Enabled = True : bmk_wr.Enabled = True : bmk_rd.Enabled = True
+            BmkTab(Bmks, 0) = tr : BmkTab(Bmks, 1) = Cartile(Version_f.SelectedIndex, 4) : BmkTab(Bmks, 2) = cp : BmkTab(Bmks, 3) = vs
+            findL.Items.Add(Cartile(Version_f.SelectedIndex, 3) & ChrW(ascii(22)) & cp & vers & " ; " & tr & ChrW(ascii(2)))
+            findL.SelectedIndex = Bmks
+            nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True
         End If
     End Sub
 
-    Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs) Handles qGoBtn.Click
         Dim k As Integer, bmk As String
         ' Setting "first_load" stops history entries from being recorded while the selection
         ' moves.
-        status = "first_load" : bmk = marcaje.SelectedIndex
-        If marcaje.Items.Count > 0 And bmk <> -1 Then
-            If bmk < marcaje.Items.Count - 1 Then
+        status = "first_load" : bmk = findL.SelectedIndex
+        If findL.Items.Count > 0 And bmk <> -1 Then
+            If bmk < findL.Items.Count - 1 Then
                 ' Shifts later rows up one place so BmkTab indexes stay aligned with the list
                 ' after RemoveAt.
-                For k = bmk To marcaje.Items.Count - 1
+                For k = bmk To findL.Items.Count - 1
                     BmkTab(k, 0) = BmkTab(k + 1, 0) : BmkTab(k, 1) = BmkTab(k + 1, 1) : BmkTab(k, 2) = BmkTab(k + 1, 2) : BmkTab(k, 3) = BmkTab(k + 1, 3)
                 Next
             End If
-            marcaje.Items.RemoveAt(bmk)
+            findL.Items.RemoveAt(bmk)
             ' Keeps the same position selected, or the new last item if the last one was removed.
-            If bmk < marcaje.Items.Count Then
-                marcaje.SelectedIndex = bmk
+            If bmk < findL.Items.Count Then
+                findL.SelectedIndex = bmk
             Else
-                If marcaje.Items.Count > 0 Then
-                    marcaje.SelectedIndex = bmk - 1
+                If findL.Items.Count > 0 Then
+                    findL.SelectedIndex = bmk - 1
                 End If
             End If
         End If
-        If marcaje.Items.Count = 0 Then
-            bmk_del.Enabled = False : bmk_clr.Enabled = False : bmk_wr.Enabled = False : bmk_rd.Enabled = False
+        If findL.Items.Count = 0 Then
+            nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False
         End If
     End Sub
 
-    Private Sub bmk_clear(ByVal sender As Object, ByVal e As System.EventArgs)
-        If marcaje.Items.Count > 0 Then
+    Private Sub bmk_clear(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateBtn.Click
+        If findL.Items.Count > 0 Then
             r = MsgBox("Stergeti toate `CARTILE DE VEGHERE` ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "RoBible")
             ' Cancel keeps everything. Both Yes and No clear the list, and only Yes runs
-            ' bmk_del_Click first.
+            ' SaveList first.
             If r = vbCancel Then
-                text_afisat.Focus() : Exit Sub
+                Browser_New.Focus() : Exit Sub
             ElseIf r = vbYes Then
-                bmk_del_Click(bmk_del, Nothing)
+                SaveList(nPrev, Nothing)
             End If
-            marcaje.Items.Clear()
+            findL.Items.Clear()
         End If
-        bmk_del.Enabled = False : bmk_clr.Enabled = False : bmk_wr.Enabled = False : bmk_rd.Enabled = False : txt_rd.Enabled = False : txt_wr.Enabled = False
-        text_afisat.Focus()
+        nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False : unpin.Enabled = False : pinned.Enabled = False
+        Browser_New.Focus()
     End Sub
 End Class

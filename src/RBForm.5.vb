@@ -10,15 +10,15 @@ Partial Public Class RBForm
     ''' Replaces the list with the current search hits after offering to save it. Only 1 to 2000
     ''' hits are taken; otherwise the list is left unchanged.
     ''' </summary>
-    Private Sub AddResultsToList(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddResultsToList(ByVal sender As Object, ByVal e As EventArgs) Handles exitBtn.Click
         If gasite > 0 And gasite < 2001 Then
-            If lstBookmarks.Items.Count > 0 Then
+            If findL.Items.Count > 0 Then
                 ' The two button styles add up to 3, the Yes/No/Cancel set, so 2 is Cancel and 6
                 ' is Yes. No clears the list without saving.
                 r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
                 If r = 2 Then GoTo FocusText
-                If r = 6 Then SaveList(btnSaveList, Nothing)
-                lstBookmarks.Items.Clear()
+                If r = 6 Then SaveList(nPrev, Nothing)
+                findL.Items.Clear()
             End If
             ' Row x of BmkTab must describe list item x. ShowList, SaveList and the move handlers
             ' all index both by the same position.
@@ -33,27 +33,24 @@ Partial Public Class RBForm
                         pr = Cartile(y, 3) : Exit For
                     End If
                 Next
-                lstBookmarks.Items.Add(pr + ai(2131586522) + FoundTab(x, 1) + ai(2131586142) + FoundTab(x, 2) + ai(2131580444) + tr + ai(2131580423))
+                findL.Items.Add(pr + ai(2131586522) + FoundTab(x, 1) + ai(2131586142) + FoundTab(x, 2) + ai(2131580444) + tr + ai(2131580423))
             Next
-            btnSaveList.Enabled = True : btnShowList.Enabled = True : btnClearList.Enabled = True : btnDeleteItem.Enabled = True : btnMoveDown.Enabled = True : btnMoveUp.Enabled = True
+            nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True : unpin.Enabled = True : pinned.Enabled = True
         End If
-        ' Reassigning the current limit makes the runtime set the process working-set limits
-        ' again; the value itself does not change.
-        Process.GetCurrentProcess.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
-' Cancel jumps here, leaving the list and BmkTab as they were and skipping the working-set call.
+' Cancel jumps here, leaving the list and BmkTab as they were.
 FocusText:
-        wbText.Focus()
+        Browser_New.Focus()
     End Sub
-    Private Sub ShowList(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowList(ByVal sender As Object, ByVal e As EventArgs) Handles nNext.Click
         txt = String.Empty
         status = ai(2131580431)
-        pbLoading.Visible = True
-        If lstBookmarks.Items.Count > 0 Then
-            For y As Integer = 0 To lstBookmarks.Items.Count - 1
+        Dn_Progress.Visible = True
+        If findL.Items.Count > 0 Then
+            For y As Integer = 0 To findL.Items.Count - 1
                 ' VB's / divides as floating point, and the result is rounded into the progress
                 ' value, so 1 of 3 items gives 33. The last pass shows less than 100, e.g. 75 for
                 ' four items.
-                pbLoading.Value = (y * 100) / lstBookmarks.Items.Count
+                Dn_Progress.Value = (y * 100) / findL.Items.Count
                 ' Each row carries its own translation, so it is applied again for every row.
                 tr = BmkTab(y, 0) : setTranslation()
                 b = BmkTab(y, 1)
@@ -96,25 +93,24 @@ FocusText:
             txt = Replace(txt, ai(2131585763), ai(2131586522))
             txt = Replace(txt, ai(2131579945), ai(2131586348))
             txt = Replace(txt, ai(2131585054), String.Empty)
-            txtInfo.Text = String.Empty
+            findW.Text = String.Empty
             SuspendLayout()
-            HtmlDoc = wbText.Document.OpenNew(True)
-            HtmlDoc = wbText.Document.OpenNew(True)
+            HtmlDoc = Browser_New.Document.OpenNew(True)
+            HtmlDoc = Browser_New.Document.OpenNew(True)
             HtmlDoc.Write(ai(2131580642) + cale + ai(2131580556) + StilFont + _
             ai(2131580377) + txt + ai(2131580336))
             ResumeLayout()
         End If
         ' This runs even for an empty list, so the progress bar never stays visible.
-        pbLoading.Visible = False
-        wbText.Focus()
-        Process.GetCurrentProcess.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+        Dn_Progress.Visible = False
+        Browser_New.Focus()
 
     End Sub
     ''' <summary>
     ''' When the list is empty, no dialog is shown and nothing is written.
     ''' </summary>
-    Private Sub SaveList(ByVal sender As Object, ByVal e As EventArgs)
-        Bmks = lstBookmarks.Items.Count
+    Private Sub SaveList(ByVal sender As Object, ByVal e As EventArgs) Handles nPrev.Click
+        Bmks = findL.Items.Count
         If Bmks > 0 Then
             Dim sfd As New SaveFileDialog()
             Dim vvvx As String
@@ -136,33 +132,32 @@ FocusText:
                 ' One key per row, with the index appended to a fixed prefix. The value joins
                 ' translation, book, chapter and verse with one separator, the layout OpenList
                 ' splits back into four parts.
-                For x As Integer = 0 To lstBookmarks.Items.Count - 1
+                For x As Integer = 0 To findL.Items.Count - 1
                     vvvx = BmkTab(x, 0) : bk = BmkTab(x, 1) : cp = BmkTab(x, 2) : vs = BmkTab(x, 3)
                     WriteIniData(fis, ai(2131579665), ai(2131579117) & x, vvvx + ai(2131586142) + bk + ai(2131586142) + cp + ai(2131586142) + vs)
                 Next
                 ' The combined-format reader stops at the first empty value, so this entry marks
                 ' the end even if higher-numbered keys exist in the file.
-                WriteIniData(fis, ai(2131579665), ai(2131579117) & lstBookmarks.Items.Count, String.Empty)
-                lblListInfo.Text = ai(2131579092) + numefis + ai(2131579081)
+                WriteIniData(fis, ai(2131579665), ai(2131579117) & findL.Items.Count, String.Empty)
+                Dn_SLabel.Text = ai(2131579092) + numefis + ai(2131579081)
             End If
         End If
-        wbText.Focus()
-        Process.GetCurrentProcess.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+        Browser_New.Focus()
     End Sub
-    Private Sub OpenList(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub OpenList(ByVal sender As Object, ByVal e As EventArgs) Handles seedBtn.Click
         Dim open As New OpenFileDialog()
         Dim lin As Integer = 0
         Dim fols As String
         Dim myString() As String
-        If lstBookmarks.Items.Count > 0 Then
+        If findL.Items.Count > 0 Then
             r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
             ' Cancel leaves the list and its buttons as they were. Any other answer clears the
             ' list, even if the file dialog is then cancelled.
             If r = 2 Then Exit Sub
-            If r = 6 Then SaveList(btnSaveList, Nothing)
-            lstBookmarks.Items.Clear()
+            If r = 6 Then SaveList(nPrev, Nothing)
+            findL.Items.Clear()
         End If
-        btnSaveList.Enabled = False : btnShowList.Enabled = False : btnClearList.Enabled = False : btnDeleteItem.Enabled = False : btnMoveDown.Enabled = False : btnMoveUp.Enabled = False
+        nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False : unpin.Enabled = False : pinned.Enabled = False
 
         open.Filter = ai(2131579649)
         open.FilterIndex = 1
@@ -356,28 +351,27 @@ AddEntry:
             ' A verse of zero or empty adds no separator. Chapter "3" with verse "16" shows as 3,
             ' separator, 16.
             If Not Val(vs) = 0 Then vers = ai(2131586142) + vs
-            lstBookmarks.Items.Add(pr + ai(2131586522) + cp + vers + ai(2131580444) + tr + ai(2131580423))
+            findL.Items.Add(pr + ai(2131586522) + cp + vers + ai(2131580444) + tr + ai(2131580423))
             lin += 1
             ' Reads at most indexes 0 to 2000. AddResultsToList likewise accepts at most 2000
             ' results.
             If Not lin = 2001 Then GoTo ReadNext
 ListLoaded:
-            lblListInfo.Text = ai(2131581559)
+            Dn_SLabel.Text = ai(2131581559)
             ' All enabling statements belong to the single-line If. The move buttons stay disabled
             ' here; the selection handler enables them.
-            If lin > 0 Then btnSaveList.Enabled = True : btnShowList.Enabled = True : btnClearList.Enabled = True : btnDeleteItem.Enabled = True
+            If lin > 0 Then nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True
         End If
-        wbText.Focus()
-        Process.GetCurrentProcess.MaxWorkingSet = Process.GetCurrentProcess.MaxWorkingSet
+        Browser_New.Focus()
     End Sub
-    Private Sub BookmarkList_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+    Private Sub BookmarkList_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles findL.KeyPress
         status = ai(2131580431)
         ' Enter is marked handled so the list box does not process it, then it acts like a
         ' double-click.
-        If e.KeyChar = ChrW(13) Then e.Handled = True : BookmarkList_DoubleClick(lstBookmarks, Nothing)
+        If e.KeyChar = ChrW(13) Then e.Handled = True : BookmarkList_DoubleClick(findL, Nothing)
     End Sub
-    Private Sub BookmarkList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
-        poz = lstBookmarks.SelectedIndex
+    Private Sub BookmarkList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles findL.SelectedIndexChanged
+        poz = findL.SelectedIndex
         ' -1 means no item is selected, e.g. after the list is cleared.
         If poz = -1 Then Exit Sub
 
@@ -386,33 +380,33 @@ ListLoaded:
         b = Val(BmkTab(poz, 1)) : setBook()
 
         If Not r = -1 Then
-            cboBook.Text = bk : txtChapter.Text = BmkTab(poz, 2) : txtVerse.Text = BmkTab(poz, 3)
+            Version_f.Text = bk : Book_f.Text = BmkTab(poz, 2) : Search_F.Text = BmkTab(poz, 3)
         End If
         ' With a single item, both move buttons end up disabled.
-        If lstBookmarks.SelectedIndex = 0 Then
-            btnMoveUp.Enabled = False
+        If findL.SelectedIndex = 0 Then
+            pinned.Enabled = False
         Else
-            btnMoveUp.Enabled = True
+            pinned.Enabled = True
         End If
-        If lstBookmarks.SelectedIndex = lstBookmarks.Items.Count - 1 Then
-            btnMoveDown.Enabled = False
+        If findL.SelectedIndex = findL.Items.Count - 1 Then
+            unpin.Enabled = False
         Else
-            btnMoveDown.Enabled = True
+            unpin.Enabled = True
         End If
     End Sub
     Private Sub SetLoadingStatus(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load, Me.FormClosing
         status = ai(2131580431)
     End Sub
-    Private Sub BookmarkList_DoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs)
-        poz = lstBookmarks.SelectedIndex
+    Private Sub BookmarkList_DoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles findL.MouseDoubleClick
+        poz = findL.SelectedIndex
         If poz = -1 Then Exit Sub
         status = ai(2131580923)
-        afiseaza_Click(btnDisplay, Nothing)
+        afiseaza_Click(Button5, Nothing)
     End Sub
-    Private Sub MoveUp(ByVal sender As Object, ByVal e As EventArgs)
-        If lstBookmarks.Items.Count > 1 Then
+    Private Sub MoveUp(ByVal sender As Object, ByVal e As EventArgs) Handles pinned.Click
+        If findL.Items.Count > 1 Then
             Dim pox As Integer
-            pox = lstBookmarks.SelectedIndex
+            pox = findL.SelectedIndex
             status = ai(2131580431)
             ' pox > 0 rules out both no selection (-1) and the top item.
             If pox > 0 Then
@@ -431,20 +425,20 @@ ListLoaded:
 
                 ' The list item moves with its BmkTab row to keep both in the same order, and the
                 ' selection follows the moved item.
-                ref = lstBookmarks.Items(pox)
-                lstBookmarks.Items(pox) = lstBookmarks.Items(pox - 1)
-                lstBookmarks.Items(pox - 1) = ref
-                lstBookmarks.SelectedIndex = pox - 1
+                ref = findL.Items(pox)
+                findL.Items(pox) = findL.Items(pox - 1)
+                findL.Items(pox - 1) = ref
+                findL.SelectedIndex = pox - 1
             End If
         End If
     End Sub
-    Private Sub MoveDown(ByVal sender As Object, ByVal e As EventArgs)
-        If lstBookmarks.Items.Count > 1 Then
+    Private Sub MoveDown(ByVal sender As Object, ByVal e As EventArgs) Handles unpin.Click
+        If findL.Items.Count > 1 Then
             Dim pox As Integer
-            pox = lstBookmarks.SelectedIndex
+            pox = findL.SelectedIndex
             status = ai(2131580431)
             ' This needs a selection that is not the last item; -1 means nothing is selected.
-            If pox >= 0 And pox < lstBookmarks.Items.Count - 1 Then
+            If pox >= 0 And pox < findL.Items.Count - 1 Then
                 tr = BmkTab(pox, 0) : bk = BmkTab(pox, 1) : cp = BmkTab(pox, 2) : vs = BmkTab(pox, 3)
                 BmkTab(pox, 0) = BmkTab(pox + 1, 0)
                 BmkTab(pox, 1) = BmkTab(pox + 1, 1)
@@ -455,10 +449,10 @@ ListLoaded:
                 BmkTab(pox + 1, 2) = cp
                 BmkTab(pox + 1, 3) = vs
 
-                ref = lstBookmarks.Items(pox)
-                lstBookmarks.Items(pox) = lstBookmarks.Items(pox + 1)
-                lstBookmarks.Items(pox + 1) = ref
-                lstBookmarks.SelectedIndex = pox + 1
+                ref = findL.Items(pox)
+                findL.Items(pox) = findL.Items(pox + 1)
+                findL.Items(pox + 1) = ref
+                findL.SelectedIndex = pox + 1
             End If
         End If
     End Sub

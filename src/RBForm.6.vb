@@ -4,40 +4,34 @@ Partial Public Class RBForm
     Inherits System.Windows.Forms.Form
 
 #Region "									Declararile globale"
-    Public BibleFullName As String
-    Public mdbFileName As String
-    Public MaxParam As Integer
-
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
 #End Region
 
 #Region "				Generarea continutului ferestrei "
-    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        InfoLabel.Text = RM.GetString("wait")
-        ' When CheckBox2 is checked, CheckBox1 is forced on and CheckBox4 off, and both are locked
-        ' until CheckBox2 is cleared.
-        If CheckBox2.Checked = False Then
-            CheckBox1.Enabled = True
-            CheckBox4.Enabled = True
+    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles charsCb.CheckedChanged
+        quickGo.Text = RM.GetString("wait")
+        ' When charsCb is checked, caseCb is forced on and wordsCb off, and both are locked
+        ' until charsCb is cleared.
+        If charsCb.Checked = False Then
+            caseCb.Enabled = True
+            wordsCb.Enabled = True
         Else
-            CheckBox1.Checked = True
-            CheckBox4.Checked = False
-            CheckBox1.Enabled = False
-            CheckBox4.Enabled = False
+            caseCb.Checked = True
+            wordsCb.Checked = False
+            caseCb.Enabled = False
+            wordsCb.Enabled = False
         End If
     End Sub
 
-    Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Version_f.TextChanged
         ' Changing the book resets the verse range: an empty verse becomes the default start, and
         ' the end verse is cleared.
-        TextBox3.Text = verset.Text
-        If verset.Text = String.Empty Then TextBox3.Text = RM.GetString("defBook")
-        TextBox2.Text = String.Empty
+        bc_f.Text = Search_F.Text
+        If Search_F.Text = String.Empty Then bc_f.Text = RM.GetString("defBook")
+        vc_f.Text = String.Empty
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        If Carte.SelectedIndex = -1 Then Exit Sub
+    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Click
+        If Version_f.SelectedIndex = -1 Then Exit Sub
         Dim vb() As Byte
         Dim xxx As Integer
         xxx = 1
@@ -48,23 +42,23 @@ Partial Public Class RBForm
         ' The clipboard is emptied before validation, so any early Exit Sub below leaves it empty.
         My.Computer.Clipboard.Clear()
         script = String.Empty
-        Select Case Sections.SelectedIndex
+        Select Case Chapter_f.SelectedIndex
             Case 0
-                bk = Carte.Text
-                cp = Capitol.Text
-                vs = TextBox3.Text
-                Dim vs2 As String = TextBox2.Text
-                b = CInt(Cartile(Carte.SelectedIndex, 4))
+                bk = Version_f.Text
+                cp = Book_f.Text
+                vs = bc_f.Text
+                Dim vs2 As String = vc_f.Text
+                b = CInt(Cartile(Version_f.SelectedIndex, 4))
                 ' Val gives 0 for empty or non-numeric text, so a missing chapter or start verse
                 ' is rejected here.
                 If Val(cp) = 0 Or Val(vs) = 0 Then
-                    mgs.Text = RM.GetString("NumeGresit")
+                    Dn_SLabel.Text = RM.GetString("NumeGresit")
                     Exit Sub
                 End If
                 ' An empty end verse means a single verse.
                 If Val(vs2) = 0 Then vs2 = vs
                 If Val(vs2) < Val(vs) Then
-                    mgs.Text = RM.GetString("vs1mare")
+                    Dn_SLabel.Text = RM.GetString("vs1mare")
                     Exit Sub
                 End If
                 ' The table name is the book number from column 4 of Cartile. The chapter is bound
@@ -79,7 +73,7 @@ Partial Public Class RBForm
                     Loop
                     dy.Close()
                 Else
-                    mgs.Text = RM.GetString("nuexista")
+                    Dn_SLabel.Text = RM.GetString("nuexista")
                     Exit Sub
                 End If
                 ' After reading, xxx - 1 is the verse count. An end verse past the chapter end is
@@ -88,19 +82,19 @@ Partial Public Class RBForm
                 ' This check runs after clamping, so it rejects a start verse beyond the chapter
                 ' end.
                 If Val(vs2) < Val(vs) Then
-                    mgs.Text = RM.GetString("nuexista")
+                    Dn_SLabel.Text = RM.GetString("nuexista")
                     Exit Sub
                 End If
                 ' When item 8 is checked, the reference uses column 3 of Cartile instead of the
                 ' displayed book name.
-                If Comanda.GetItemChecked(8) = True Then bk = Cartile(Carte.SelectedIndex, 3)
+                If Verses_f.GetItemChecked(8) = True Then bk = Cartile(Version_f.SelectedIndex, 3)
                 ref = bk & RM.GetString("char1") & cp & RM.GetString("char2") & vs
                 If vs <> vs2 Then
                     ref = ref & RM.GetString("cratax") & vs2
                 End If
                 For xxx = CInt(Val(vs)) To CInt(Val(vs2))
-                    If Comanda.GetItemChecked(2) = True Then
-                        If Comanda.GetItemChecked(1) = True Then
+                    If Verses_f.GetItemChecked(2) = True Then
+                        If Verses_f.GetItemChecked(1) = True Then
                             script = script & CStr(xxx) & RM.GetString("char9")
                         Else
                             script = script & RM.GetString("char3") & CStr(xxx) & RM.GetString("char4")
@@ -109,7 +103,7 @@ Partial Public Class RBForm
                     script = script & v(xxx)
                     ' A separator goes only between verses, never after the last one.
                     If xxx < Val(vs2) Then
-                        If Comanda.GetItemChecked(1) = True Then
+                        If Verses_f.GetItemChecked(1) = True Then
                             script = script & RM.GetString("charP")
                         Else
                             script = script & RM.GetString("char1")
@@ -130,21 +124,21 @@ Partial Public Class RBForm
                 script = RM.GetString("render1") & script & RM.GetString("div")
                 ' These two wrapping characters are replaced again further down when item 6 is
                 ' unchecked.
-                If Comanda.GetItemChecked(5) = True Then script = Chr(132) & script & Chr(148)
-                If Comanda.GetItemChecked(1) = True Then
+                If Verses_f.GetItemChecked(5) = True Then script = Chr(132) & script & Chr(148)
+                If Verses_f.GetItemChecked(1) = True Then
                     script = script & RM.GetString("delimiter5")
                 Else
                     script = script & RM.GetString("char1")
                 End If
-                If Comanda.GetItemChecked(3) = True Then
+                If Verses_f.GetItemChecked(3) = True Then
                     script = script & RM.GetString("strong") & ref
-                    If Comanda.GetItemChecked(4) = True Then
+                    If Verses_f.GetItemChecked(4) = True Then
                         script = script & RM.GetString("char5") & tr
                     End If
                     script = script & RM.GetString("ostrong")
                 End If
 
-                If Comanda.GetItemChecked(6) = False Then
+                If Verses_f.GetItemChecked(6) = False Then
                     script = Replace(script, RM.GetString("delim1"), RM.GetString("rn"))
                     script = Replace(script, RM.GetString("delim2"), RM.GetString("bu"))
                     script = Replace(script, RM.GetString("delim3"), RM.GetString("jn"))
@@ -160,7 +154,7 @@ Partial Public Class RBForm
                     script = Replace(script, RM.GetString("xx"), RM.GetString("cratax"))
                     script = Replace(script, RM.GetString("zz"), RM.GetString("char10"))
                 End If
-                If Comanda.GetItemChecked(7) = True Then
+                If Verses_f.GetItemChecked(7) = True Then
                     script = Replace(script, RM.GetString("rn1"), RM.GetString("bu1"))
                     script = Replace(script, RM.GetString("rn2"), RM.GetString("jn2"))
                     script = Replace(script, RM.GetString("rn3"), RM.GetString("ij3"))
@@ -180,7 +174,7 @@ Partial Public Class RBForm
                 script1 = Replace(script, RM.GetString("rtf1"), RM.GetString("char9"))
                 script1 = Replace(script1, RM.GetString("delimiter5"), RM.GetString("char7"))
                 script1 = System.Text.RegularExpressions.Regex.Replace(script1, RM.GetString("rtf3"), String.Empty)
-                If Comanda.GetItemChecked(0) = True Then
+                If Verses_f.GetItemChecked(0) = True Then
                     ' The UTF-8 bytes are read back in the system default code page, so each
                     ' non-ASCII character becomes one character per byte. ConsHtml then counts its
                     ' offsets over these characters.
@@ -197,23 +191,20 @@ Partial Public Class RBForm
                 Else
                     Clipboard.SetText(script1, TextDataFormat.UnicodeText)
                 End If
-                mgs.Text = RM.GetString("msg9") & ref & RM.GetString("char6")
+                Dn_SLabel.Text = RM.GetString("msg9") & ref & RM.GetString("char6")
             Case 1
                 ' Copies only the current selection in the page, through the browser's own Copy
                 ' command.
                 Dim doc As HtmlDocument
-                doc = ReadPage.Document
+                doc = Browser_New.Document
                 doc.ExecCommand("Copy", False, Nothing)
-                mgs.Text = RM.GetString("msg10")
+                Dn_SLabel.Text = RM.GetString("msg10")
             Case 2
-                vb = System.Text.Encoding.UTF8.GetBytes(ReadPage.DocumentText)
+                vb = System.Text.Encoding.UTF8.GetBytes(Browser_New.DocumentText)
                 txt = System.Text.Encoding.Default.GetString(vb)
                 My.Computer.Clipboard.SetText(ConsHtml(txt), TextDataFormat.Html)
-                mgs.Text = RM.GetString("msg4")
+                Dn_SLabel.Text = RM.GetString("msg4")
         End Select
-        ' Assigning the current maximum working set back to itself makes Windows trim the process
-        ' working set. The limit itself is unchanged.
-        System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet
     End Sub
 
     Private Function ConsHtml(ByVal strHTML As String) As String
@@ -262,53 +253,53 @@ Partial Public Class RBForm
 #End Region
 
 #Region "								Controalele ferestrei"
-    Private Sub Cls(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cls(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chapter_f.SelectedIndexChanged
         ' Only section 0 uses the verse options and range boxes.
-        If Sections.SelectedIndex > 0 Then
-            Comanda.Enabled = False
-            TextBox3.Enabled = False
-            TextBox2.Enabled = False
-            Versete.Enabled = False
+        If Chapter_f.SelectedIndex > 0 Then
+            Verses_f.Enabled = False
+            bc_f.Enabled = False
+            vc_f.Enabled = False
+            Tools_l.Enabled = False
         Else
-            Comanda.Enabled = True
-            TextBox3.Enabled = True
-            TextBox2.Enabled = True
-            Versete.Enabled = True
+            Verses_f.Enabled = True
+            bc_f.Enabled = True
+            vc_f.Enabled = True
+            Tools_l.Enabled = True
         End If
     End Sub
 
-    Private Sub textbox1_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub textbox1_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dn_Boxes.KeyPress
         status = RM.GetString("dstBoxStat")
         If e.KeyChar = Chr(13) Then
             ' Marking Enter as handled stops the key from being processed further, and the
             ' selected history entry is opened instead.
             e.Handled = True
-            ListBox(TextBox1, Nothing)
+            ListBox(Dn_Boxes, Nothing)
         End If
     End Sub
 
-    Private Sub textbox1_mouseenter(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub textbox1_mouseenter(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dn_Boxes.MouseDown
         status = RM.GetString("dstBoxStat")
     End Sub
 
 #End Region
 
 #Region "						Controalele listboxului si subrutina de afisare-executie"
-    Private Sub ListBox(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ListBox(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dn_Boxes.MouseDoubleClick
 
-        poz = TextBox1.SelectedIndex
+        poz = Dn_Boxes.SelectedIndex
         If poz <> -1 Then
             status = RM.GetString("dstBoxStat")
             ' Option Compare Text makes these kind checks case-insensitive. The "http" entry
             ' navigates to UrlStr, which ListBox_miscat sets when the selection changes.
-            If HistTab(poz, 0) = "versete" Then afiseaza_Click(afiseaza, Nothing)
-            If HistTab(poz, 0) = "script" Then Chromium1(InfoLabel, Nothing)
-            If HistTab(poz, 0) = "http" Then ReadPage.Navigate(UrlStr)
+            If HistTab(poz, 0) = "versete" Then afiseaza_Click(Button5, Nothing)
+            If HistTab(poz, 0) = "script" Then cauta_Click(quickGo, Nothing)
+            If HistTab(poz, 0) = "http" Then Browser_New.Navigate(UrlStr)
         End If
     End Sub
 
-    Private Sub ListBox_miscat(ByVal sender As Object, ByVal e As System.EventArgs)
-        poz = TextBox1.SelectedIndex
+    Private Sub ListBox_miscat(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Boxes.SelectedIndexChanged
+        poz = Dn_Boxes.SelectedIndex
         If poz <> -1 Then
             If HistTab(poz, 0) = "versete" Then
                 Dim hstmf() As String
@@ -320,19 +311,19 @@ Partial Public Class RBForm
                 setBook()
                 ' When r is -1, the book, chapter and verse boxes keep their previous values.
                 If r <> -1 Then
-                    Carte.Text = bk
-                    Capitol.Text = hstmf(1)
-                    verset.Text = hstmf(2)
+                    Version_f.Text = bk
+                    Book_f.Text = hstmf(1)
+                    Search_F.Text = hstmf(2)
                 End If
             End If
             If HistTab(poz, 0) = "script" Then
-                RichTextBox1.Text = HistTab(poz, 1)
+                fullSearch.Text = HistTab(poz, 1)
                 ' A script entry stores the translation, the mode index and three booleans in that
                 ' order, joined by char2.
                 Dim tmph() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
                 tr = tmph(0)
                 setTranslation()
-                ScriptMode.SelectedIndex = CInt(Val(tmph(1)))
+                classCombo.SelectedIndex = CInt(Val(tmph(1)))
                 Dim chk1 As Boolean
                 Dim chk2 As Boolean
                 Dim chk3 As Boolean
@@ -340,58 +331,58 @@ Partial Public Class RBForm
                 chk2 = Convert.ToBoolean(tmph(3))
                 chk3 = Convert.ToBoolean(tmph(4))
                 ' CBool accepts only "True"/"False" or numeric text. Anything else throws.
-                CheckBox4.Checked = CBool(tmph(2))
-                CheckBox1.Checked = CBool(tmph(3))
-                CheckBox2.Checked = CBool(tmph(4))
+                wordsCb.Checked = CBool(tmph(2))
+                caseCb.Checked = CBool(tmph(3))
+                charsCb.Checked = CBool(tmph(4))
             End If
             If HistTab(poz, 0) = "http" Then
                 UrlStr = HistTab(poz, 1)
-                txt1.Text = RM.GetString("char1") & UrlStr
+                UpdateLabel.Text = RM.GetString("char1") & UrlStr
             End If
             ' The back button is disabled at the first history entry and the forward button at the
             ' last.
-            If TextBox1.SelectedIndex = 0 Then
-                Me.ToolStripButton12.Enabled = False
+            If Dn_Boxes.SelectedIndex = 0 Then
+                Me.Dn_Back.Enabled = False
             Else
-                Me.ToolStripButton12.Enabled = True
+                Me.Dn_Back.Enabled = True
             End If
-            If TextBox1.SelectedIndex = TextBox1.Items.Count - 1 Then
-                Me.ToolStripButton11.Enabled = False
+            If Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1 Then
+                Me.Dn_Mods.Enabled = False
             Else
-                Me.ToolStripButton11.Enabled = True
+                Me.Dn_Mods.Enabled = True
             End If
         End If
-        Me.TextBox1.Focus()
+        Me.Dn_Boxes.Focus()
     End Sub
 
-    Private Sub InCapiLeft(ByVal sender As Object, ByVal e As System.EventArgs)
-        If TextBox1.SelectedIndex > 0 Then
+    Private Sub InCapiLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Back.Click
+        If Dn_Boxes.SelectedIndex > 0 Then
             status = RM.GetString("dstBoxStat")
-            TextBox1.SelectedIndex = TextBox1.SelectedIndex - 1
-            ListBox(TextBox1, Nothing)
+            Dn_Boxes.SelectedIndex = Dn_Boxes.SelectedIndex - 1
+            ListBox(Dn_Boxes, Nothing)
         End If
-        ReadPage.Focus()
+        Browser_New.Focus()
     End Sub
 
-    Private Sub InCapiRight(ByVal sender As Object, ByVal e As System.EventArgs)
-        If TextBox1.SelectedIndex < TextBox1.Items.Count - 1 Then
+    Private Sub InCapiRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Mods.Click
+        If Dn_Boxes.SelectedIndex < Dn_Boxes.Items.Count - 1 Then
             status = RM.GetString("dstBoxStat")
-            TextBox1.SelectedIndex = TextBox1.SelectedIndex + 1
-            ListBox(TextBox1, Nothing)
+            Dn_Boxes.SelectedIndex = Dn_Boxes.SelectedIndex + 1
+            ListBox(Dn_Boxes, Nothing)
         End If
-        ReadPage.Focus()
+        Browser_New.Focus()
     End Sub
 
-    Private Sub NPText(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NPText(ByVal sender As Object, ByVal e As System.EventArgs) Handles savedL.SelectedIndexChanged
         Dim rt, cnt As Integer
-        InfoLabel.Text = RM.GetString("wait")
-        If Carte.SelectedIndex <> -1 Then b = CInt(Cartile(Carte.SelectedIndex, 4))
-        cp = Capitol.Text
-        vs = verset.Text
-        tr = span.Text
-        mgs.Text = String.Empty
-        mdbFileName = BibTab(span.SelectedIndex, 0)
-        ' Each call builds a new connection for the translation selected in span. The database
+        quickGo.Text = RM.GetString("wait")
+        If Version_f.SelectedIndex <> -1 Then b = CInt(Cartile(Version_f.SelectedIndex, 4))
+        cp = Book_f.Text
+        vs = Search_F.Text
+        tr = savedL.Text
+        Dn_SLabel.Text = String.Empty
+        mdbFileName = BibTab(savedL.SelectedIndex, 0)
+        ' Each call builds a new connection for the translation selected in savedL. The database
         ' file is looked up in the folder held by cale.
         dw = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
         Try
@@ -413,9 +404,9 @@ Partial Public Class RBForm
                 If dy.Item(1) = "NewTest" Then rt = CInt(Val(dy.Item(2)))
                 ' These values are converted implicitly from text to Boolean, so they must read
                 ' True or False.
-                If dy.Item(1) = "BtnLeft" Then CheckBox6.Enabled = dy.Item(2).ToString
-                If dy.Item(1) = "BtnRight" Then CheckBox7.Enabled = dy.Item(2).ToString
-                If dy.Item(1) = "Load" Then CheckBox8.Enabled = dy.Item(2).ToString
+                If dy.Item(1) = "BtnLeft" Then CheckBox_opt6.Enabled = dy.Item(2).ToString
+                If dy.Item(1) = "BtnRight" Then CheckBox_opt2.Enabled = dy.Item(2).ToString
+                If dy.Item(1) = "Load" Then CheckBox_opt1.Enabled = dy.Item(2).ToString
                 cnt = cnt + 1
             End While
             dy.Close()
@@ -424,10 +415,10 @@ Partial Public Class RBForm
         ' Only a database whose NewTest value is 3 gets its books loaded. Any other value clears
         ' the book list.
         If rt <> 3 Then
-            Carte.Items.Clear()
+            Version_f.Items.Clear()
             MsgBox(RM.GetString("msg2") & tr & RM.GetString("msg2b"), MsgBoxStyle.Exclamation)
         Else
-            Carte.Items.Clear()
+            Version_f.Items.Clear()
             MaxCarti = -1
             dx = New OleDb.OleDbCommand("select * from StudyBook", dw)
             dy = dx.ExecuteReader
@@ -435,7 +426,7 @@ Partial Public Class RBForm
                 ' Up to 100 books are read, into indices 0 to 99. Column 4 of Cartile receives
                 ' field 3, the table number used in the verse query.
                 While dy.Read() And MaxCarti < 99
-                    Carte.Items.Add(dy.Item(1).ToString)
+                    Version_f.Items.Add(dy.Item(1).ToString)
                     Cartile(MaxCarti + 1, 0) = dy.Item(1).ToString
                     Cartile(MaxCarti + 1, 1) = dy.Item(2).ToString
                     Cartile(MaxCarti + 1, 2) = dy.Item(4).ToString
@@ -447,43 +438,53 @@ Partial Public Class RBForm
                 dy.Close()
                 setBook()
                 If r <> -1 Then
-                    Carte.Text = bk
-                    Capitol.Text = cp
-                    verset.Text = vs
+                    Version_f.Text = bk
+                    Book_f.Text = cp
+                    Search_F.Text = vs
                     ' status decides what runs after loading: showing the verses, opening the
                     ' editor, or starting a new translation.
-                    If status = RM.GetString("skript") Then afiseaza_Click(afiseaza, Nothing)
+                    If status = RM.GetString("skript") Then afiseaza_Click(Button5, Nothing)
                 Else
                     If status = RM.GetString("skript") Then
-                        txt1.Text = String.Empty
-                        HtmlDoc = ReadPage.Document.OpenNew(True)
-                        HtmlDoc = ReadPage.Document.OpenNew(True)
+                        UpdateLabel.Text = String.Empty
+                        HtmlDoc = Browser_New.Document.OpenNew(True)
+                        HtmlDoc = Browser_New.Document.OpenNew(True)
                         HtmlDoc.Write(RM.GetString("htmlDoc"))
                     End If
                 End If
-                If status = RM.GetString("editW") Then Chromium1(InfoLabel, Nothing)
-                If status = RM.GetString("msg13") Then newtrans(Nothing, Nothing)
-                If mgs.Text = String.Empty Then mgs.Text = BibleFullName
+                If status = RM.GetString("editW") Then cauta_Click(quickGo, Nothing)
+                If status = RM.GetString("msg13") Then cari_Click(Nothing, Nothing)
+                If Dn_SLabel.Text = String.Empty Then Dn_SLabel.Text = BibleFullName
             Else
                 MsgBox(RM.GetString("msg3"), MsgBoxStyle.Exclamation, RM.GetString("title"))
             End If
-            ReadPage.Focus()
+            Browser_New.Focus()
 
-            System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet = System.Diagnostics.Process.GetCurrentProcess.MaxWorkingSet
         End If
     End Sub
 
     Public Sub setTranslation()
-        If span.Text <> tr Then
-            span.Text = tr
+        If savedL.Text <> tr Then
+            savedL.Text = tr
         End If
         ' When tr matches no entry, the selection stays at -1 and the default translation from the
         ' resources is used instead.
-        If span.SelectedIndex = -1 Then
-            mgs.Text = RM.GetString("msg5") & tr & RM.GetString("msg5a")
+        If savedL.SelectedIndex = -1 Then
+            Dn_SLabel.Text = RM.GetString("msg5") & tr & RM.GetString("msg5a")
             tr = RM.GetString("traducerea")
-            span.Text = tr
+            savedL.Text = tr
         End If
+    End Sub
+
+    Public Sub setBook()
+        ' r is the Cartile row whose column 4 holds book number b, and bk its name; -1 when none.
+        For r = 0 To MaxCarti
+            If Cartile(r, 4) = CStr(b) Then
+                bk = Cartile(r, 0)
+                Exit Sub
+            End If
+        Next
+        r = -1
     End Sub
 #End Region
 

@@ -4,10 +4,10 @@ Partial Public Class RBForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Parses the text in citit into book, chapter and verse parts, fills carti, schiop and
-    ''' vers_custom, and colors citit to report how usable the reference is.
+    ''' Parses the text in LoadBox_f into book, chapter and verse parts, fills Version_f, Book_f and
+    ''' Search_F, and colors LoadBox_f to report how usable the reference is.
     ''' </summary>
-    Private Sub cari_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cari_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadBox_f.TextChanged
 
         Dim carti1 As Integer
         Dim s As String
@@ -17,7 +17,7 @@ Partial Public Class RBForm
 
         ' Faza is the part being read: 1 book, 2 chapter, 3 verse, 4 done.
         Faza = 1
-        s = citit.Text
+        s = LoadBox_f.Text
 
         ' versLim serves here only as the base 530, so the four replaced code points below are 536
         ' to 539.
@@ -33,9 +33,9 @@ Partial Public Class RBForm
         ' Colors: white for empty or valid input, strong red for a lone character or an unknown
         ' book, pale red for a chapter out of range.
         If Len(s) = 0 Then
-            citit.BackColor = Drawing.Color.FromArgb(255, 255, 255)
+            LoadBox_f.BackColor = Drawing.Color.FromArgb(255, 255, 255)
         ElseIf Len(s) = 1 Then
-            citit.BackColor = Drawing.Color.FromArgb(255, 160, 160)
+            LoadBox_f.BackColor = Drawing.Color.FromArgb(255, 160, 160)
         Else
             If Len(s) > 1 Then
                 ' The first character always belongs to the book, even a digit, so "1Co" keeps its
@@ -88,175 +88,175 @@ Partial Public Class RBForm
                     If s2 Like strBookVal & "*" Then chflag += 1 : carti1 = ii
                 Next ii
                 If chflag = 1 Then
-                    carti.Text = Cartile(carti1, 0)
+                    Version_f.Text = Cartile(carti1, 0)
                 Else
                     ' Reached when the prefix matched no book or several; the typed book is then
                     ' looked up among fixed abbreviations, also case-insensitively.
                     Select Case LCase(strBookVal)
                         Case i.ai(2131574860)
-                            carti.Text = i.ai(2131581687)
+                            Version_f.Text = i.ai(2131581687)
                         Case i.ai(2131574838), i.ai(2131574843), i.ai(2131574831), i.ai(2131574801), i.ai(2131574811), i.ai(2131574795), i.ai(2131575266), i.ai(2131575252)
-                            carti.Text = i.ai(2131579336)
-                            carti.Text = i.ai(2131575257)
+                            Version_f.Text = i.ai(2131579336)
+                            Version_f.Text = i.ai(2131575257)
                         Case i.ai(2131575244), i.ai(2131575222)
-                            carti.Text = i.ai(2131582241)
+                            Version_f.Text = i.ai(2131582241)
                         Case i.ai(2131575227)
-                            carti.Text = i.ai(2131582439)
+                            Version_f.Text = i.ai(2131582439)
                         Case i.ai(2131575213)
-                            carti.Text = i.ai(2131582395)
+                            Version_f.Text = i.ai(2131582395)
                         Case i.ai(2131575191)
-                            carti.Text = i.ai(2131581677)
+                            Version_f.Text = i.ai(2131581677)
                         Case i.ai(2131575193), i.ai(2131575170), i.ai(2131575158), i.ai(2131575160), i.ai(2131575138), i.ai(2131575122), i.ai(2131575093), i.ai(2131575103)
-                            carti.Text = i.ai(2131579284)
-                            carti.Text = i.ai(2131575072)
+                            Version_f.Text = i.ai(2131579284)
+                            Version_f.Text = i.ai(2131575072)
                         Case i.ai(2131575063), i.ai(2131575065)
-                            carti.Text = i.ai(2131582238)
+                            Version_f.Text = i.ai(2131582238)
                         Case i.ai(2131575042)
-                            carti.Text = i.ai(2131582405)
+                            Version_f.Text = i.ai(2131582405)
                         Case i.ai(2131578612)
-                            carti.Text = i.ai(2131582354)
+                            Version_f.Text = i.ai(2131582354)
                         Case i.ai(2131578622)
-                            carti.Text = i.ai(2131581659)
+                            Version_f.Text = i.ai(2131581659)
                         Case i.ai(2131578592), i.ai(2131578602), i.ai(2131578586)
-                            carti.Text = i.ai(2131581613)
+                            Version_f.Text = i.ai(2131581613)
                         Case i.ai(2131578557), i.ai(2131578532), i.ai(2131578537), i.ai(2131578514), i.ai(2131578503), i.ai(2131578484), i.ai(2131578459), i.ai(2131578422), i.ai(2131578404), i.ai(2131578410)
-                            carti.Text = i.ai(2131582630)
+                            Version_f.Text = i.ai(2131582630)
                         Case i.ai(2131578380)
-                            carti.Text = i.ai(2131582499)
+                            Version_f.Text = i.ai(2131582499)
                         Case i.ai(2131578871)
-                            carti.Text = i.ai(2131578975)
+                            Version_f.Text = i.ai(2131578975)
                         Case i.ai(2131578878)
-                            carti.Text = i.ai(2131582310)
+                            Version_f.Text = i.ai(2131582310)
                         Case i.ai(2131578848)
-                            carti.Text = i.ai(2131581975)
+                            Version_f.Text = i.ai(2131581975)
                         Case i.ai(2131578858), i.ai(2131578841), i.ai(2131578828), i.ai(2131578807), i.ai(2131578809), i.ai(2131578799), i.ai(2131578774), i.ai(2131578777)
-                            carti.Text = i.ai(2131579054)
-                            carti.Text = i.ai(2131578755)
+                            Version_f.Text = i.ai(2131579054)
+                            Version_f.Text = i.ai(2131578755)
                         Case i.ai(2131578737), i.ai(2131578720)
-                            carti.Text = i.ai(2131582088)
-                            carti.Text = i.ai(2131578706)
+                            Version_f.Text = i.ai(2131582088)
+                            Version_f.Text = i.ai(2131578706)
                         Case i.ai(2131578703), i.ai(2131578686)
-                            carti.Text = i.ai(2131582061)
-                            carti.Text = i.ai(2131578664)
+                            Version_f.Text = i.ai(2131582061)
+                            Version_f.Text = i.ai(2131578664)
                         Case i.ai(2131578629), i.ai(2131578635), i.ai(2131578098), i.ai(2131578081), i.ai(2131578091)
-                            carti.Text = i.ai(2131582863)
-                            carti.Text = i.ai(2131578077)
+                            Version_f.Text = i.ai(2131582863)
+                            Version_f.Text = i.ai(2131578077)
                         Case i.ai(2131578048), i.ai(2131578036), i.ai(2131578047), i.ai(2131578019), i.ai(2131578026)
-                            carti.Text = i.ai(2131582810)
-                            carti.Text = i.ai(2131578012)
+                            Version_f.Text = i.ai(2131582810)
+                            Version_f.Text = i.ai(2131578012)
                         Case i.ai(2131577984), i.ai(2131577995)
-                            carti.Text = i.ai(2131582282)
+                            Version_f.Text = i.ai(2131582282)
                         Case i.ai(2131577983), i.ai(2131577952), i.ai(2131577963)
-                            carti.Text = i.ai(2131582965)
-                            carti.Text = i.ai(2131577948)
+                            Version_f.Text = i.ai(2131582965)
+                            Version_f.Text = i.ai(2131577948)
                         Case i.ai(2131577921)
-                            carti.Text = i.ai(2131581617)
+                            Version_f.Text = i.ai(2131581617)
                         Case i.ai(2131577928), i.ai(2131577906), i.ai(2131577901)
-                            carti.Text = i.ai(2131578924)
+                            Version_f.Text = i.ai(2131578924)
                         Case i.ai(2131577876)
-                            carti.Text = i.ai(2131579016)
+                            Version_f.Text = i.ai(2131579016)
                         Case i.ai(2131577887)
-                            carti.Text = i.ai(2131582185)
+                            Version_f.Text = i.ai(2131582185)
                         Case i.ai(2131577862)
-                            carti.Text = i.ai(2131582766)
+                            Version_f.Text = i.ai(2131582766)
                         Case i.ai(2131577865)
-                            carti.Text = i.ai(2131582194)
+                            Version_f.Text = i.ai(2131582194)
                         Case i.ai(2131578352)
-                            carti.Text = i.ai(2131582727)
+                            Version_f.Text = i.ai(2131582727)
                         Case i.ai(2131578363), i.ai(2131578351), i.ai(2131578323), i.ai(2131578311), i.ai(2131578298), i.ai(2131578265), i.ai(2131578254), i.ai(2131578239), i.ai(2131578220), i.ai(2131578205)
-                            carti.Text = i.ai(2131585577)
+                            Version_f.Text = i.ai(2131585577)
                         Case i.ai(2131578183)
-                            carti.Text = i.ai(2131582098)
+                            Version_f.Text = i.ai(2131582098)
                         Case i.ai(2131578190)
-                            carti.Text = i.ai(2131578889)
+                            Version_f.Text = i.ai(2131578889)
                         Case i.ai(2131578161), i.ai(2131578168)
-                            carti.Text = i.ai(2131582325)
+                            Version_f.Text = i.ai(2131582325)
                         Case i.ai(2131578156), i.ai(2131578139), i.ai(2131578125), i.ai(2131577587), i.ai(2131577569), i.ai(2131577579)
-                            carti.Text = i.ai(2131582820)
-                            carti.Text = i.ai(2131577566)
+                            Version_f.Text = i.ai(2131582820)
+                            Version_f.Text = i.ai(2131577566)
                         Case i.ai(2131577548), i.ai(2131577522)
-                            carti.Text = i.ai(2131582719)
-                            carti.Text = i.ai(2131577504)
+                            Version_f.Text = i.ai(2131582719)
+                            Version_f.Text = i.ai(2131577504)
                         Case i.ai(2131577494), i.ai(2131577477), i.ai(2131577487), i.ai(2131577466), i.ai(2131577448), i.ai(2131577427)
-                            carti.Text = i.ai(2131579037)
-                            carti.Text = i.ai(2131577412)
+                            Version_f.Text = i.ai(2131579037)
+                            Version_f.Text = i.ai(2131577412)
                         Case i.ai(2131577395), i.ai(2131577377), i.ai(2131577366)
-                            carti.Text = i.ai(2131578976)
-                            carti.Text = i.ai(2131577369)
+                            Version_f.Text = i.ai(2131578976)
+                            Version_f.Text = i.ai(2131577369)
                         Case i.ai(2131577359), i.ai(2131577852), i.ai(2131577832), i.ai(2131577821), i.ai(2131577799)
-                            carti.Text = i.ai(2131579248)
-                            carti.Text = i.ai(2131577803)
+                            Version_f.Text = i.ai(2131579248)
+                            Version_f.Text = i.ai(2131577803)
                         Case i.ai(2131577766), i.ai(2131577751), i.ai(2131577731), i.ai(2131577716), i.ai(2131577726)
-                            carti.Text = i.ai(2131579243)
-                            carti.Text = i.ai(2131577698)
+                            Version_f.Text = i.ai(2131579243)
+                            Version_f.Text = i.ai(2131577698)
                         Case i.ai(2131577689), i.ai(2131577666), i.ai(2131577654), i.ai(2131577656), i.ai(2131577647)
-                            carti.Text = i.ai(2131579202)
-                            carti.Text = i.ai(2131577617)
+                            Version_f.Text = i.ai(2131579202)
+                            Version_f.Text = i.ai(2131577617)
                         Case i.ai(2131577607), i.ai(2131577073), i.ai(2131577058), i.ai(2131577044)
-                            carti.Text = i.ai(2131582669)
-                            carti.Text = i.ai(2131577054)
+                            Version_f.Text = i.ai(2131582669)
+                            Version_f.Text = i.ai(2131577054)
                         Case i.ai(2131577035), i.ai(2131577019), i.ai(2131576994), i.ai(2131576979)
-                            carti.Text = i.ai(2131576986)
-                            carti.Text = i.ai(2131582539)
+                            Version_f.Text = i.ai(2131576986)
+                            Version_f.Text = i.ai(2131582539)
                         Case i.ai(2131576970), i.ai(2131576953), i.ai(2131576941), i.ai(2131576916), i.ai(2131576927), i.ai(2131576897)
-                            carti.Text = i.ai(2131582941)
-                            carti.Text = i.ai(2131576885)
+                            Version_f.Text = i.ai(2131582941)
+                            Version_f.Text = i.ai(2131576885)
                         Case i.ai(2131576889), i.ai(2131576877)
-                            carti.Text = i.ai(2131578928)
-                            carti.Text = i.ai(2131576860)
+                            Version_f.Text = i.ai(2131578928)
+                            Version_f.Text = i.ai(2131576860)
                         Case i.ai(2131576847), i.ai(2131577328), i.ai(2131577319), i.ai(2131577321)
-                            carti.Text = i.ai(2131582887)
-                            carti.Text = i.ai(2131577299)
+                            Version_f.Text = i.ai(2131582887)
+                            Version_f.Text = i.ai(2131577299)
                         Case i.ai(2131577286), i.ai(2131577271), i.ai(2131577254), i.ai(2131577258), i.ai(2131577228), i.ai(2131577202), i.ai(2131577189)
-                            carti.Text = i.ai(2131582677)
-                            carti.Text = i.ai(2131577198)
+                            Version_f.Text = i.ai(2131582677)
+                            Version_f.Text = i.ai(2131577198)
                         Case i.ai(2131577152), i.ai(2131577141), i.ai(2131577145), i.ai(2131577123), i.ai(2131577109), i.ai(2131577115)
-                            carti.Text = i.ai(2131579387)
-                            carti.Text = i.ai(2131577101)
+                            Version_f.Text = i.ai(2131579387)
+                            Version_f.Text = i.ai(2131577101)
                         Case i.ai(2131572464), i.ai(2131572453), i.ai(2131572457), i.ai(2131572435), i.ai(2131572421), i.ai(2131572427)
-                            carti.Text = i.ai(2131579344)
-                            carti.Text = i.ai(2131572413)
+                            Version_f.Text = i.ai(2131579344)
+                            Version_f.Text = i.ai(2131572413)
                         Case i.ai(2131572384)
-                            carti.Text = i.ai(2131582571)
+                            Version_f.Text = i.ai(2131582571)
                         Case i.ai(2131572395)
-                            carti.Text = i.ai(2131585976)
+                            Version_f.Text = i.ai(2131585976)
                         Case i.ai(2131572381), i.ai(2131572353)
-                            carti.Text = i.ai(2131572342)
+                            Version_f.Text = i.ai(2131572342)
                         Case i.ai(2131572331), i.ai(2131572317)
-                            carti.Text = i.ai(2131585240)
+                            Version_f.Text = i.ai(2131585240)
                         Case i.ai(2131572294), i.ai(2131572299)
-                            carti.Text = i.ai(2131572284)
+                            Version_f.Text = i.ai(2131572284)
                         Case i.ai(2131572258)
-                            carti.Text = i.ai(2131585837)
+                            Version_f.Text = i.ai(2131585837)
                         Case i.ai(2131572244)
-                            carti.Text = i.ai(2131572254)
+                            Version_f.Text = i.ai(2131572254)
                         Case i.ai(2131572724)
-                            carti.Text = i.ai(2131586023)
+                            Version_f.Text = i.ai(2131586023)
                         Case i.ai(2131572734)
-                            carti.Text = i.ai(2131582149)
+                            Version_f.Text = i.ai(2131582149)
                         ' Unknown book: strong red, and the chapter and verse fields keep their
                         ' previous values.
                         Case Else
-                            citit.BackColor = Drawing.Color.FromArgb(255, 160, 160)
+                            LoadBox_f.BackColor = Drawing.Color.FromArgb(255, 160, 160)
                             Exit Sub
                     End Select
                 End If
 
                 ' Chapter and verse are copied even when out of range; only the color below
                 ' reports the problem.
-                schiop.Text = schData
-                vers_custom.Text = strCustom
+                Book_f.Text = schData
+                Search_F.Text = strCustom
 
-                ' Column 2 of the row at carti.SelectedIndex is read as the highest allowed
+                ' Column 2 of the row at Version_f.SelectedIndex is read as the highest allowed
                 ' chapter.
-                carte = Val(Cartile(carti.SelectedIndex, 2))
+                carte = Val(Cartile(Version_f.SelectedIndex, 2))
 
                 ' Val("") is 0, so a missing chapter is flagged like an out-of-range one; with a
                 ' limit of 50, chapter "51" is flagged too. The verse is not range-checked here.
                 If Val(schData) > carte Or Val(schData) < 1 Then
-                    citit.BackColor = Drawing.Color.FromArgb(255, 224, 224)
+                    LoadBox_f.BackColor = Drawing.Color.FromArgb(255, 224, 224)
                 Else
-                    citit.BackColor = Drawing.Color.FromArgb(255, 255, 255)
+                    LoadBox_f.BackColor = Drawing.Color.FromArgb(255, 255, 255)
                 End If
             End If
 

@@ -5,7 +5,7 @@ Partial Class RBForm
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.FormClosing
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim formResources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RBForm))
         Me.Button1 = New System.Windows.Forms.Button

@@ -30,82 +30,82 @@ Partial Public Class RBForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents inchide As System.Windows.Forms.Button
-    Friend WithEvents afiseaza As System.Windows.Forms.Button
-    Friend WithEvents cap As System.Windows.Forms.ComboBox
-    Friend WithEvents ver1 As System.Windows.Forms.TextBox
-    Friend WithEvents ver2 As System.Windows.Forms.TextBox
-    Friend WithEvents SursaCpy As System.Windows.Forms.ComboBox
-    Friend WithEvents PrevCap As System.Windows.Forms.Button
-    Friend WithEvents NextCap As System.Windows.Forms.Button
-    Friend WithEvents copiaza As System.Windows.Forms.Button
-    Friend WithEvents Referinta As System.Windows.Forms.TextBox
-    Friend WithEvents cautare As System.Windows.Forms.Button
-    Friend WithEvents ajutor As System.Windows.Forms.Button
-    Friend WithEvents BmkList As System.Windows.Forms.ListBox
-    Friend WithEvents incarca As System.Windows.Forms.Button
-    Friend WithEvents extrage As System.Windows.Forms.Button
-    Friend WithEvents addall As System.Windows.Forms.Button
-    Friend WithEvents adauga As System.Windows.Forms.Button
-    Friend WithEvents delall As System.Windows.Forms.Button
-    Friend WithEvents salveaza As System.Windows.Forms.Button
-    Friend WithEvents view As System.Windows.Forms.Button
-    Friend WithEvents MoveUp As System.Windows.Forms.Button
-    Friend WithEvents MoveDn As System.Windows.Forms.Button
-    Friend WithEvents domeniul As System.Windows.Forms.ComboBox
-    Friend WithEvents carte As System.Windows.Forms.ComboBox
-    Friend WithEvents metacar As System.Windows.Forms.CheckBox
-    Friend WithEvents intreg As System.Windows.Forms.CheckBox
-    Friend WithEvents sensibil As System.Windows.Forms.CheckBox
-    Friend WithEvents info As System.Windows.Forms.Button
-    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents mesaje As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents back As System.Windows.Forms.Button
-    Friend WithEvents forward As System.Windows.Forms.Button
-    Friend WithEvents HistList As System.Windows.Forms.ListBox
-    Friend WithEvents RefCopy As System.Windows.Forms.Label
-    Friend WithEvents FormaCpy As System.Windows.Forms.CheckedListBox
-    Friend WithEvents ver As System.Windows.Forms.TextBox
-    Friend WithEvents SearchProgressBar As System.Windows.Forms.ToolStripProgressBar
-    Friend WithEvents RefSrc As System.Windows.Forms.TextBox
-    Friend WithEvents cuvantul As System.Windows.Forms.TextBox
-    Friend WithEvents BrowserContextMenu As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents CopiazăToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents CautăToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents PrevVer As System.Windows.Forms.Button
-    Friend WithEvents NextVer As System.Windows.Forms.Button
-    Friend WithEvents FonturiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents TextBib As System.Windows.Forms.WebBrowser
-    Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents traducere As System.Windows.Forms.ListBox
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Book_f As System.Windows.Forms.ComboBox
+    Friend WithEvents bc_f As System.Windows.Forms.TextBox
+    Friend WithEvents vc_f As System.Windows.Forms.TextBox
+    Friend WithEvents Chapter_f As System.Windows.Forms.ComboBox
+    Friend WithEvents Conf_f As System.Windows.Forms.Button
+    Friend WithEvents ConfD_f As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents LoadBox_f As System.Windows.Forms.TextBox
+    Friend WithEvents quickGo As System.Windows.Forms.Button
+    Friend WithEvents clr_f As System.Windows.Forms.Button
+    Friend WithEvents findL As System.Windows.Forms.ListBox
+    Friend WithEvents seedBtn As System.Windows.Forms.Button
+    Friend WithEvents qGoBtn As System.Windows.Forms.Button
+    Friend WithEvents exitBtn As System.Windows.Forms.Button
+    Friend WithEvents clr_savedL As System.Windows.Forms.Button
+    Friend WithEvents UpdateBtn As System.Windows.Forms.Button
+    Friend WithEvents nPrev As System.Windows.Forms.Button
+    Friend WithEvents nNext As System.Windows.Forms.Button
+    Friend WithEvents pinned As System.Windows.Forms.Button
+    Friend WithEvents unpin As System.Windows.Forms.Button
+    Friend WithEvents classCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Version_f As System.Windows.Forms.ComboBox
+    Friend WithEvents charsCb As System.Windows.Forms.CheckBox
+    Friend WithEvents wordsCb As System.Windows.Forms.CheckBox
+    Friend WithEvents caseCb As System.Windows.Forms.CheckBox
+    Friend WithEvents remove_savedL As System.Windows.Forms.Button
+    Friend WithEvents Dn_Status As System.Windows.Forms.StatusStrip
+    Friend WithEvents Dn_SLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents Dn_Back As System.Windows.Forms.Button
+    Friend WithEvents Dn_Mods As System.Windows.Forms.Button
+    Friend WithEvents Dn_Boxes As System.Windows.Forms.ListBox
+    Friend WithEvents Tools_l As System.Windows.Forms.Label
+    Friend WithEvents Verses_f As System.Windows.Forms.CheckedListBox
+    Friend WithEvents Search_F As System.Windows.Forms.TextBox
+    Friend WithEvents Dn_Progress As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents findW As System.Windows.Forms.TextBox
+    Friend WithEvents fullSearch As System.Windows.Forms.TextBox
+    Friend WithEvents BrowserMenu As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Detach_B As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Copy_B As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Dn_f As System.Windows.Forms.Button
+    Friend WithEvents Dn_Up_F As System.Windows.Forms.Button
+    Friend WithEvents Redock_B As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Browser_New As System.Windows.Forms.WebBrowser
+    Friend WithEvents O_L As System.Windows.Forms.Label
+    Friend WithEvents T_L As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Panel3 As System.Windows.Forms.Panel
-    Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Panel4 As System.Windows.Forms.Panel
-    Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents D_L As System.Windows.Forms.Label
+    Friend WithEvents C_L As System.Windows.Forms.Label
+    Friend WithEvents Goto_l As System.Windows.Forms.Label
+    Friend WithEvents VerseLM_l As System.Windows.Forms.Label
+    Friend WithEvents Parables_l As System.Windows.Forms.Label
+    Friend WithEvents CMVers_l As System.Windows.Forms.Label
+    Friend WithEvents Score_l As System.Windows.Forms.Label
+    Friend WithEvents Search_l As System.Windows.Forms.Label
+    Friend WithEvents savedL As System.Windows.Forms.ListBox
+    Friend WithEvents Dn_Panel_01 As System.Windows.Forms.Panel
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Dn_Panel_02 As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Dn_Edit_Cat As System.Windows.Forms.Panel
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Dn_Edit_Bk As System.Windows.Forms.Panel
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents Dn_Edit_Par As System.Windows.Forms.Panel
     Friend WithEvents Label17 As System.Windows.Forms.Label
-    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Dn_Edit_Chp As System.Windows.Forms.Panel
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents WebAddress As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents paragrafe As System.Windows.Forms.CheckBox
-    Friend WithEvents titluri As System.Windows.Forms.CheckBox
-    Friend WithEvents note As System.Windows.Forms.CheckBox
+    Friend WithEvents UpdateLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents BkTips_toolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents CheckBox_opt2 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_opt1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_opt6 As System.Windows.Forms.CheckBox
 
   ''' <summary>
   ''' One connection, command and reader are shared. Close dbReader before running another command
@@ -139,21 +139,5 @@ Partial Public Class RBForm
   Public DimFont, MaxParam, flg, b, c, v, poz, _
   r, gasite, MaxCarti As Integer
   Public HtmlDoc As HtmlDocument
-
-  ''' <summary>
-  ''' Declare Unicode with the W entry point keeps non-ASCII text in INI keys and values intact. The
-  ''' caller must pass lpReturnedString already at least nSize characters long. The result is the
-  ''' number of characters copied, without the terminating null.
-  ''' </summary>
-  Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, _
-     ByVal nSize As Integer, ByVal lpFilename As String) As Integer
-
-  ''' <summary>
-  ''' Returns zero on failure and nonzero on success. Passing Nothing as lpString deletes the key,
-  ''' and passing Nothing as lpKeyName deletes the whole section.
-  ''' </summary>
-  Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" (ByVal lpApplicationName As String, _
-     ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFilename As String) As Integer
 
 End Class

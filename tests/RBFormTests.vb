@@ -1,0 +1,190 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Reflection
+Imports RoBible
+
+Public Class RBFormTests
+
+    Private Shared ReadOnly Folder As String = Path.Combine(Path.GetDirectoryName(GetType(RBForm).Assembly.Location), "Bible")
+    Private ReadOnly messages As New HashSet(Of Form)
+
+    ' Lays out the program's Bible folder: the translations' files, PopTitle.ini if asked, Configuration.ini.
+    Private Shared Sub Bible(ByVal settings As String, ByVal popTitle As Boolean, ByVal ParamArray translations() As String)
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Directory.CreateDirectory(Path.Combine(Folder, "Bibles"))
+        For Each translation As String In translations
+            File.WriteAllText(Path.Combine(Folder, "Bibles", translation & ".ROB"), "")
+        Next
+        If popTitle Then File.WriteAllText(Path.Combine(Folder, "PopTitle.ini"), "")
+        File.WriteAllText(Path.Combine(Folder, "Configuration.ini"), "[Fonts]" & vbLf & settings)
+    End Sub
+
+    ' Runs the action, closing and counting each message box that it opens.
+    Private Sub CloseMessages(ByVal action As Action)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each box As Form In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot RBForm).ToList()
+                                           If messages.Add(box) Then box.Close()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+    End Sub
+
+    Private Function Start() As RBForm
+        Dim form As New RBForm
+        CloseMessages(AddressOf form.Show)
+        Return form
+    End Function
+
+    ' Raises a control's event as the control itself does, e.g. OnClick.
+    Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
+        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
+    End Sub
+
+    <Fact>
+    Public Sub StartListsTheTranslationsAndChoicesAndReadsTheDisplayOptions()
+        Bible("LaunchSplash=1" & vbLf & "LaunchHelpSearch=0" & vbLf & "HelpReadingLaunch=-1", True, "KJV")
+        Using form As RBForm = Start()
+            Assert.True(form.Visible)
+            Assert.Equal({"KJV"}, form.savedL.Items.Cast(Of String)())
+            Assert.Equal(4, form.classCombo.Items.Count)
+            Assert.Equal(3, form.Chapter_f.Items.Count)
+            Assert.Equal({True, False, False, True, False, False, True, True, False}, Enumerable.Range(0, form.Verses_f.Items.Count).Select(Function(k) form.Verses_f.GetItemChecked(k)))
+            Assert.Equal({True, False, True}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
+            ' KJV.ROB holds no database, so the program says that it can't open it.
+            Assert.Equal(1, messages.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartClosesAfterItsMessageWithoutKjvOrPopTitle()
+        For Each withKjv As Boolean In {False, True}
+            Bible("", Not withKjv, If(withKjv, {"KJV"}, {"ASV"}))
+            messages.Clear()
+            Using form As RBForm = Start()
+                Assert.Equal(1, messages.Count)
+                Assert.False(form.Visible)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub StartWithASavedBookSwitchesToAsvWhenItIsThere()
+        Bible("LastBibleSelected=KJV" & vbLf & "LastBookCol=1", True, "KJV", "ASV")
+        Using form As RBForm = Start()
+            Assert.Equal("ASV", form.savedL.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExitSavesTheTranslationAndDisplayOptionsForTheNextStart()
+        Bible("", True, "KJV", "ASV")
+        Using form As RBForm = Start()
+            CloseMessages(Sub() form.savedL.Text = "ASV")
+            form.CheckBox_opt2.Checked = True
+            form.CheckBox_opt1.Checked = True
+            form.CheckBox_opt6.Checked = False
+            form.Button1.PerformClick()
+            Assert.False(form.Visible)
+        End Using
+        Using form As RBForm = Start()
+            Assert.Equal("ASV", form.savedL.Text)
+            Assert.Equal({True, True, False}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WildcardsCheckAndLockMatchCaseAndClearAndLockWholeWords()
+        Using form As New RBForm
+            form.charsCb.Checked = True
+            Assert.Equal({True, False, False, False}, {form.caseCb.Checked, form.caseCb.Enabled, form.wordsCb.Checked, form.wordsCb.Enabled})
+            form.charsCb.Checked = False
+            Assert.Equal({True, True}, {form.caseCb.Enabled, form.wordsCb.Enabled})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CopySourceOtherThanVersesDisablesTheCopyOptionsAndVerseBoxes()
+        Bible("", True, "KJV")
+        Using form As RBForm = Start()
+            Dim copyControls As Control() = {form.Verses_f, form.bc_f, form.vc_f}
+            form.Chapter_f.SelectedIndex = 1
+            Assert.All(copyControls, Sub(c) Assert.False(c.Enabled))
+            form.Chapter_f.SelectedIndex = 0
+            Assert.All(copyControls, Sub(c) Assert.True(c.Enabled))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CtrlKeysInTheSearchBoxPutBracketsAndPunctuationAtTheCaret()
+        Using form As New RBForm
+            Dim box As TextBox = form.fullSearch
+            For Each press As Tuple(Of Keys, String) In {Tuple.Create(Keys.Oem1, "a[d"), Tuple.Create(Keys.Oem1 Or Keys.Shift, "a;d"),
+                                                        Tuple.Create(Keys.OemQuotes, "a]d"), Tuple.Create(Keys.OemQuotes Or Keys.Shift, "a'd")}
+                box.Text = "abcd"
+                box.Select(1, 2)
+                Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Control Or press.Item1))
+                Assert.Equal(press.Item2, box.Text)
+                Assert.Equal(2, box.SelectionStart)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QuickReferenceBoxColoursEmptyOneCharacterAndUnknownBook()
+        Using form As New RBForm
+            Dim box As TextBox = form.LoadBox_f
+            box.Text = "G"
+            Assert.Equal(Color.FromArgb(255, 160, 160), box.BackColor)
+            box.Text = ""
+            Assert.Equal(Color.FromArgb(255, 255, 255), box.BackColor)
+            box.Text = "Xyz 3:16"
+            Assert.Equal(Color.FromArgb(255, 160, 160), box.BackColor)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VerseListMovesAndDeletesKeepTheRowsInStepAndTheMoveButtonsFollowTheSelection()
+        Bible("", True, "KJV")
+        Using form As RBForm = Start()
+            ' One book, as a translation's StudyBook table gives it.
+            form.Cartile(0, 0) = "Genesis" : form.Cartile(0, 2) = "50" : form.Cartile(0, 3) = "Gen" : form.Cartile(0, 4) = "1"
+            form.MaxCarti = 0
+            form.Version_f.Items.Add("Genesis")
+            form.Version_f.SelectedIndex = 0
+            For Each chapter As String In {"1", "2", "3"}
+                form.Book_f.Text = chapter
+                Raise(form.clr_savedL, "OnClick", EventArgs.Empty)
+            Next
+            Dim rows = Function() Enumerable.Range(0, form.findL.Items.Count).Select(Function(k) form.BmkTab(k, 2)).ToArray()
+            Dim inStep = Sub() Assert.All(Enumerable.Range(0, form.findL.Items.Count), Sub(k) Assert.Contains(ChrW(0) & form.BmkTab(k, 2) & " ; KJV", form.findL.Items(k).ToString()))
+            Assert.Equal({True, False}, {form.pinned.Enabled, form.unpin.Enabled})
+            Raise(form.pinned, "OnClick", EventArgs.Empty)
+            Assert.Equal({"1", "3", "2"}, rows())
+            inStep()
+            Assert.Equal({1, True, True}, {form.findL.SelectedIndex, form.pinned.Enabled, form.unpin.Enabled})
+            form.findL.SelectedIndex = 0
+            Assert.Equal({False, True}, {form.pinned.Enabled, form.unpin.Enabled})
+            Raise(form.unpin, "OnClick", EventArgs.Empty)
+            Assert.Equal({"3", "1", "2"}, rows())
+            inStep()
+            Raise(form.qGoBtn, "OnClick", EventArgs.Empty)
+            Assert.Equal({"3", "2"}, rows())
+            inStep()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IniDataRoundTripsAValueAndAMissingKeyReadsEmpty()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "robible-tests.ini")
+        IO.File.Delete(file)
+        Using form As New RBForm
+            form.WriteIniData(file, "Fonts", "Name", "Arial")
+            Assert.Equal("Arial", form.ReadIniData(file, "Fonts", "Name"))
+            Assert.Equal("", form.ReadIniData(file, "Fonts", "Size"))
+        End Using
+    End Sub
+
+End Class
