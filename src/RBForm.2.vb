@@ -161,9 +161,9 @@ Partial Public Class RBForm
         Dim LaunchSplash As String = ReadIniData(IniFile, "Fonts", "LaunchSplash")
         Dim LaunchSearchHelp As String = ReadIniData(IniFile, "Fonts", "LaunchHelpSearch")
         Dim LaunchReadingHelp As String = ReadIniData(IniFile, "Fonts", "HelpReadingLaunch")
-        If LaunchSplash = String.Empty Then LaunchSplash = "true"
-        If LaunchSearchHelp = String.Empty Then LaunchSearchHelp = "true"
-        If LaunchReadingHelp = String.Empty Then LaunchReadingHelp = "true"
+        If LaunchSplash = String.Empty Then LaunchSplash = "1"
+        If LaunchSearchHelp = String.Empty Then LaunchSearchHelp = "1"
+        If LaunchReadingHelp = String.Empty Then LaunchReadingHelp = "1"
         CheckBox_opt2.Checked = Not (Val(LaunchSplash) = 0)
         CheckBox_opt1.Checked = Not (Val(LaunchSearchHelp) = 0)
         CheckBox_opt6.Checked = Not (Val(LaunchReadingHelp) = 0)

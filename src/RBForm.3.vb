@@ -83,9 +83,9 @@ Partial Public Class RBForm
                 If dy.HasRows Then
                     txt = txt & i18n.ai(2131585084)
                     While dy.Read
-                        ' When headings are off, notes on the row that matches the chapter-title
-                        ' value are skipped. Their heading was never inserted.
-                        If Not CheckBox_opt1.Checked And dy(3) = i18n.ai(2131585608) Then
+                        ' When headings are off or disabled, notes on the row that matches the
+                        ' chapter-title value are skipped. Their heading was never inserted.
+                        If Not (CheckBox_opt1.Enabled And CheckBox_opt1.Checked) And dy(3) = i18n.ai(2131585608) Then
                         Else
                             ' Count 1 replaces only the first marker left, so markers take letters
                             ' in the order the note rows arrive.

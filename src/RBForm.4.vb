@@ -21,7 +21,8 @@ Partial Public Class RBForm
         cuv = cuv.Replace(ChrW(keyw + 6), ";")
         cuv = cuv.Replace(ChrW(keyw + 8), "'")
         fullSearch.Text = cuv
-        If cuv = String.Empty Then
+        ' With no books loaded (the translation could not be opened) nothing is searched.
+        If cuv = String.Empty Or Version_f.Items.Count = 0 Then
         Else
             findW.Text = "Cautare " & tr & " : " & cuv & " ..."
             ' Cache key for the last search, for example "A" & "lumina" & "1" & "False" & "True" &
@@ -62,40 +63,43 @@ Partial Public Class RBForm
                 ' verse text.
                 dx = New OleDb.OleDbCommand("Select * FROM [" & tosag & "]", dw)
                 dy = dx.ExecuteReader
-                If dy.HasRows Then
-                    While dy.Read
-                        ' Only the first 2000 accepted rows are stored. Later rows are still read
-                        ' but dropped.
-                        If k <= 1999 Then
-                            b = Val(dy.Item(1))
-                            ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
-                            ' and 3 keeps 67 and above.
-                            If classCombo.SelectedIndex = 1 And b > 39 Then Continue While
-                            If classCombo.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
-                            If classCombo.SelectedIndex = 3 And b < 67 Then Continue While
-                            If charsCb.Checked = False Then
-                                If wordsCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
-                                If caseCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
-                            Else
-                                If Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                Try
+                    If dy.HasRows Then
+                        While dy.Read
+                            ' Only the first 2000 accepted rows are stored. Later rows are still read
+                            ' but dropped.
+                            If k <= 1999 Then
+                                b = Val(dy.Item(1))
+                                ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
+                                ' and 3 keeps 67 and above.
+                                If classCombo.SelectedIndex = 1 And b > 39 Then Continue While
+                                If classCombo.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
+                                If classCombo.SelectedIndex = 3 And b < 67 Then Continue While
+                                If charsCb.Checked = False Then
+                                    If wordsCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
+                                    If caseCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                Else
+                                    If Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                End If
+                                FoundTab(k, 0) = dy.Item(1).ToString : FoundTab(k, 1) = dy.Item(2).ToString : FoundTab(k, 2) = dy.Item(3).ToString : FoundTab(k, 3) = dy.Item(4).ToString
+                                k += 1
                             End If
-                            FoundTab(k, 0) = dy.Item(1).ToString : FoundTab(k, 1) = dy.Item(2).ToString : FoundTab(k, 2) = dy.Item(3).ToString : FoundTab(k, 3) = dy.Item(4).ToString
-                            k += 1
-                        End If
-                    End While
-                End If
-                gasite = k.ToString
-                dy.Close()
+                        End While
+                    End If
+                    gasite = k.ToString
+                Finally
+                    dy.Close()
+                End Try
                 Dn_Progress.Visible = True
                 SrcTxt = String.Empty
                 If gasite > 0 Then
+                    If wordsCb.Checked = True And charsCb.Checked = False Then
+                        topag = ChrW(ascii(5)) & topag & ChrW(ascii(5))
+                    End If
                     For i = 0 To gasite - 1
                         ' Percent done, for example row 5 of 20 gives 25.
                         Dn_Progress.Value = i * 100 / gasite
                         script = FoundTab(i, 3)
-                        If wordsCb.Checked = True And charsCb.Checked = False Then
-                            topag = ChrW(ascii(5)) & topag & ChrW(ascii(5))
-                        End If
                         ' Each pass reruns the regex on the already-marked text, so positions
                         ' include the markers inserted earlier. Each hit is wrapped as vbLf & hit
                         ' & ChrW(2). For example, "abc xyz" with hit "xyz" at 4 becomes "abc " &
@@ -258,7 +262,7 @@ Partial Public Class RBForm
         Bmks = findL.Items.Count
         ' Allows indexes 0 to 2000 in BmkTab.
         If Bmks < 2001 Then
-            cp = Book_f.Text : vs = Search_F.Text : vers = vs
+            cp = Book_f.Text : vs = Search_F.Text : vers = String.Empty
             ' A verse of 0 is left out of the label, so the bookmark names the whole chapter.
             If Val(vs) <> 0 Then vers = ChrW(ascii(4)) & vs
             ' Columns are translation, book number, chapter and verse. Row index equals list

@@ -347,8 +347,8 @@ AddEntry:
             For x As Integer = 0 To MaxCarti
                 If bk = Cartile(x, 4) Then pr = Cartile(x, 3) : Exit For
             Next
-            vers = vs
-            ' A verse of zero or empty adds no separator. Chapter "3" with verse "16" shows as 3,
+            vers = String.Empty
+            ' A verse of zero or empty adds nothing. Chapter "3" with verse "16" shows as 3,
             ' separator, 16.
             If Not Val(vs) = 0 Then vers = ai(2131586142) + vs
             findL.Items.Add(pr + ai(2131586522) + cp + vers + ai(2131580444) + tr + ai(2131580423))

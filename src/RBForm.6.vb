@@ -73,6 +73,7 @@ Partial Public Class RBForm
                     Loop
                     dy.Close()
                 Else
+                    dy.Close()
                     Dn_SLabel.Text = RM.GetString("nuexista")
                     Exit Sub
                 End If
@@ -383,12 +384,14 @@ Partial Public Class RBForm
         Dn_SLabel.Text = String.Empty
         mdbFileName = BibTab(savedL.SelectedIndex, 0)
         ' Each call builds a new connection for the translation selected in savedL. The database
-        ' file is looked up in the folder held by cale.
+        ' file is looked up in the folder held by cale. The previous connection is closed first.
+        If dw IsNot Nothing Then dw.Close()
         dw = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
         Try
             dw.Open()
 
         Catch ex As Exception
+            Version_f.Items.Clear()
             MsgBox(RM.GetString("msg1") & mdbFileName & RM.GetString("msg1a"), MsgBoxStyle.Exclamation, RM.GetString("title"))
             Exit Sub
         End Try

@@ -82,10 +82,11 @@ Partial Public Class RBForm
                     ' A space in second position is removed from the stored name, so "1 Co..."
                     ' compares as "1Co..."; the typed book never holds a space.
                     If Mid(s2, 2, 1) = " " Then s2 = Microsoft.VisualBasic.Left(s2, 1) + Microsoft.VisualBasic.Right(s2, Len(s2) - 2)
-                    ' Under Option Compare Text this Like is a case-insensitive prefix test.
+                    ' Under Option Compare Text this Like is a case-insensitive prefix test. Typed
+                    ' pattern characters are bracketed, so they match only themselves.
                     ' carti1 keeps the last match, but it is used only when exactly one book
                     ' matched.
-                    If s2 Like strBookVal & "*" Then chflag += 1 : carti1 = ii
+                    If s2 Like System.Text.RegularExpressions.Regex.Replace(strBookVal, "[\[?*#]", "[$0]") & "*" Then chflag += 1 : carti1 = ii
                 Next ii
                 If chflag = 1 Then
                     Version_f.Text = Cartile(carti1, 0)

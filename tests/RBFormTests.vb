@@ -38,6 +38,14 @@ Public Class RBFormTests
         Return form
     End Function
 
+    ' One book, as a translation's StudyBook table gives it, selected in the book list.
+    Private Shared Sub OneBook(ByVal form As RBForm)
+        form.Cartile(0, 0) = "Genesis" : form.Cartile(0, 2) = "50" : form.Cartile(0, 3) = "Gen" : form.Cartile(0, 4) = "1"
+        form.MaxCarti = 0
+        form.Version_f.Items.Add("Genesis")
+        form.Version_f.SelectedIndex = 0
+    End Sub
+
     ' Raises a control's event as the control itself does, e.g. OnClick.
     Private Shared Sub Raise(ByVal control As Control, ByVal method As String, ByVal e As EventArgs)
         control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(control, {e})
@@ -82,6 +90,8 @@ Public Class RBFormTests
     Public Sub ExitSavesTheTranslationAndDisplayOptionsForTheNextStart()
         Bible("", True, "KJV", "ASV")
         Using form As RBForm = Start()
+            ' With no launch keys saved yet, the display options start on.
+            Assert.Equal({True, True, True}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
             CloseMessages(Sub() form.savedL.Text = "ASV")
             form.CheckBox_opt2.Checked = True
             form.CheckBox_opt1.Checked = True
@@ -92,6 +102,24 @@ Public Class RBFormTests
         Using form As RBForm = Start()
             Assert.Equal("ASV", form.savedL.Text)
             Assert.Equal({True, True, False}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ATranslationThatCannotBeOpenedLeavesNoBooksToCopyOrSearch()
+        Bible("", True, "KJV", "ASV")
+        Using form As RBForm = Start()
+            OneBook(form)
+            ' ASV.ROB holds no database: its book list is emptied, so copying and searching do nothing.
+            messages.Clear()
+            CloseMessages(Sub() form.savedL.Text = "ASV")
+            Assert.Equal(1, messages.Count)
+            Assert.Empty(form.Version_f.Items)
+            form.bc_f.Text = "1"
+            Raise(form.Button6, "OnClick", EventArgs.Empty)
+            form.fullSearch.Text = "lumina"
+            Raise(form.quickGo, "OnClick", EventArgs.Empty)
+            Assert.Equal("", form.findW.Text)
         End Using
     End Sub
 
@@ -149,13 +177,10 @@ Public Class RBFormTests
     Public Sub VerseListMovesAndDeletesKeepTheRowsInStepAndTheMoveButtonsFollowTheSelection()
         Bible("", True, "KJV")
         Using form As RBForm = Start()
-            ' One book, as a translation's StudyBook table gives it.
-            form.Cartile(0, 0) = "Genesis" : form.Cartile(0, 2) = "50" : form.Cartile(0, 3) = "Gen" : form.Cartile(0, 4) = "1"
-            form.MaxCarti = 0
-            form.Version_f.Items.Add("Genesis")
-            form.Version_f.SelectedIndex = 0
+            OneBook(form)
             For Each chapter As String In {"1", "2", "3"}
-                form.Book_f.Text = chapter
+                ' Verse 0 is the whole chapter: the label names the chapter alone.
+                form.Book_f.Text = chapter : form.Search_F.Text = "0"
                 Raise(form.clr_savedL, "OnClick", EventArgs.Empty)
             Next
             Dim rows = Function() Enumerable.Range(0, form.findL.Items.Count).Select(Function(k) form.BmkTab(k, 2)).ToArray()
