@@ -63,17 +63,17 @@ Partial Public Class RBForm
                 End If
                 ' The table name is the book number from column 4 of Cartile. The chapter is bound
                 ' positionally through the ? placeholder, so the parameter name has no effect.
-                dx = New OleDb.OleDbCommand("select vers from " & Str(b) & " where capitol=? order by id", dw)
-                dx.Parameters.AddWithValue("capitol", cp)
-                dy = dx.ExecuteReader
-                If dy.HasRows Then
-                    Do While dy.Read
-                        v(xxx) = CStr(dy.Item(0).ToString)
+                dbCommand = New OleDb.OleDbCommand("select vers from " & Str(b) & " where capitol=? order by id", dbConnection)
+                dbCommand.Parameters.AddWithValue("capitol", cp)
+                dbReader = dbCommand.ExecuteReader
+                If dbReader.HasRows Then
+                    Do While dbReader.Read
+                        v(xxx) = CStr(dbReader.Item(0).ToString)
                         xxx = xxx + 1
                     Loop
-                    dy.Close()
+                    dbReader.Close()
                 Else
-                    dy.Close()
+                    dbReader.Close()
                     Dn_SLabel.Text = RM.GetString("nuexista")
                     Exit Sub
                 End If
@@ -385,34 +385,34 @@ Partial Public Class RBForm
         mdbFileName = BibTab(savedL.SelectedIndex, 0)
         ' Each call builds a new connection for the translation selected in savedL. The database
         ' file is looked up in the folder held by cale. The previous connection is closed first.
-        If dw IsNot Nothing Then dw.Close()
-        dw = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
+        If dbConnection IsNot Nothing Then dbConnection.Close()
+        dbConnection = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
         Try
-            dw.Open()
+            dbConnection.Open()
 
         Catch ex As Exception
             Version_f.Items.Clear()
             MsgBox(RM.GetString("msg1") & mdbFileName & RM.GetString("msg1a"), MsgBoxStyle.Exclamation, RM.GetString("title"))
             Exit Sub
         End Try
-        dx = New OleDb.OleDbCommand("select * from Bible", dw)
-        dy = dx.ExecuteReader
-        If dy.HasRows() Then
+        dbCommand = New OleDb.OleDbCommand("select * from Bible", dbConnection)
+        dbReader = dbCommand.ExecuteReader
+        If dbReader.HasRows() Then
             ' At most 30 metadata rows are kept in InfoTab. MaxParam is the last filled index, or
             ' -1 when the table is empty.
-            While dy.Read() And cnt < 30
-                InfoTab(cnt, 0) = dy.Item(1).ToString
-                InfoTab(cnt, 1) = dy.Item(2).ToString
-                If dy.Item(1) = "FullName" Then BibleFullName = dy.Item(2).ToString
-                If dy.Item(1) = "NewTest" Then rt = CInt(Val(dy.Item(2)))
+            While dbReader.Read() And cnt < 30
+                InfoTab(cnt, 0) = dbReader.Item(1).ToString
+                InfoTab(cnt, 1) = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "FullName" Then BibleFullName = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "NewTest" Then rt = CInt(Val(dbReader.Item(2)))
                 ' These values are converted implicitly from text to Boolean, so they must read
                 ' True or False.
-                If dy.Item(1) = "BtnLeft" Then CheckBox_opt6.Enabled = dy.Item(2).ToString
-                If dy.Item(1) = "BtnRight" Then CheckBox_opt2.Enabled = dy.Item(2).ToString
-                If dy.Item(1) = "Load" Then CheckBox_opt1.Enabled = dy.Item(2).ToString
+                If dbReader.Item(1) = "BtnLeft" Then CheckBox_opt6.Enabled = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "BtnRight" Then CheckBox_opt2.Enabled = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "Load" Then CheckBox_opt1.Enabled = dbReader.Item(2).ToString
                 cnt = cnt + 1
             End While
-            dy.Close()
+            dbReader.Close()
         End If
         MaxParam = cnt - 1
         ' Only a database whose NewTest value is 3 gets its books loaded. Any other value clears
@@ -423,22 +423,22 @@ Partial Public Class RBForm
         Else
             Version_f.Items.Clear()
             MaxCarti = -1
-            dx = New OleDb.OleDbCommand("select * from StudyBook", dw)
-            dy = dx.ExecuteReader
-            If dy.HasRows() Then
+            dbCommand = New OleDb.OleDbCommand("select * from StudyBook", dbConnection)
+            dbReader = dbCommand.ExecuteReader
+            If dbReader.HasRows() Then
                 ' Up to 100 books are read, into indices 0 to 99. Column 4 of Cartile receives
                 ' field 3, the table number used in the verse query.
-                While dy.Read() And MaxCarti < 99
-                    Version_f.Items.Add(dy.Item(1).ToString)
-                    Cartile(MaxCarti + 1, 0) = dy.Item(1).ToString
-                    Cartile(MaxCarti + 1, 1) = dy.Item(2).ToString
-                    Cartile(MaxCarti + 1, 2) = dy.Item(4).ToString
-                    Cartile(MaxCarti + 1, 3) = dy.Item(5).ToString
-                    Cartile(MaxCarti + 1, 4) = dy.Item(3).ToString
-                    Cartile(MaxCarti + 1, 5) = dy.Item(6).ToString
+                While dbReader.Read() And MaxCarti < 99
+                    Version_f.Items.Add(dbReader.Item(1).ToString)
+                    Cartile(MaxCarti + 1, 0) = dbReader.Item(1).ToString
+                    Cartile(MaxCarti + 1, 1) = dbReader.Item(2).ToString
+                    Cartile(MaxCarti + 1, 2) = dbReader.Item(4).ToString
+                    Cartile(MaxCarti + 1, 3) = dbReader.Item(5).ToString
+                    Cartile(MaxCarti + 1, 4) = dbReader.Item(3).ToString
+                    Cartile(MaxCarti + 1, 5) = dbReader.Item(6).ToString
                     MaxCarti = MaxCarti + 1
                 End While
-                dy.Close()
+                dbReader.Close()
                 setBook()
                 If r <> -1 Then
                     Version_f.Text = bk

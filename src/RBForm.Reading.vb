@@ -4,8 +4,6 @@ Imports System.Data.OleDb
 Partial Public Class RBForm
     Inherits Form
 
-    Private dw As OleDbConnection, dx As OleDbCommand, dy As OleDbDataReader
-
     Public Sub afiseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim v As Integer = 1
         ' With no books loaded there is nothing to show. With no selection the first book is used.
@@ -29,17 +27,17 @@ Partial Public Class RBForm
             ' Keeps only the whole-number part of the chapter text, so "3.7" becomes "3". Only
             ' digits enter the query text.
             Dim capNr As String = CStr(CInt(Int(Val(cp))))
-            dx = New OleDbCommand(i18n.ai(2131586229) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dw)
-            dy = dx.ExecuteReader
-            If dy.HasRows Then
+            dbCommand = New OleDbCommand(i18n.ai(2131586229) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dbConnection)
+            dbReader = dbCommand.ExecuteReader
+            If dbReader.HasRows Then
                 ' Verse numbers come from row order, starting at 1, and not from the data. After
                 ' the loop, v - 1 is the verse count that is checked further down.
-                While dy.Read
-                    txt = txt & i18n.ai(2131586152) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & v & i18n.ai(2131586118) & tr & i18n.ai(2131586142) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & v & i18n.ai(2131586110) & v & i18n.ai(2131586077) & dy(0).ToString & i18n.ai(2131586533)
+                While dbReader.Read
+                    txt = txt & i18n.ai(2131586152) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & v & i18n.ai(2131586118) & tr & i18n.ai(2131586142) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & v & i18n.ai(2131586110) & v & i18n.ai(2131586077) & dbReader(0).ToString & i18n.ai(2131586533)
                     v = v + 1
                 End While
             End If
-            dy.Close()
+            dbReader.Close()
             If CheckBox_opt2.Enabled And CheckBox_opt2.Checked Then
                 txt = Replace(txt, i18n.ai(2131586518), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586498), i18n.ai(2131586429))
             Else
@@ -51,19 +49,19 @@ Partial Public Class RBForm
             txt = Replace(txt, i18n.ai(2131585713) & Val(vs) & i18n.ai(2131586077), i18n.ai(2131585713) & Val(vs) & i18n.ai(2131585721))
             titlu = String.Empty
             If CheckBox_opt1.Enabled And CheckBox_opt1.Checked Then
-                dx = New OleDbCommand(i18n.ai(2131585665) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dw)
-                dy = dx.ExecuteReader()
-                If dy.HasRows Then
+                dbCommand = New OleDbCommand(i18n.ai(2131585665) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dbConnection)
+                dbReader = dbCommand.ExecuteReader()
+                If dbReader.HasRows Then
                     Dim a As String
-                    While dy.Read
-                        a = i18n.ai(2131586152) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & dy(3).ToString & i18n.ai(2131585640)
+                    While dbReader.Read
+                        a = i18n.ai(2131586152) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & dbReader(3).ToString & i18n.ai(2131585640)
                         ' Each heading row is placed in front of the verse anchor named by its
                         ' column 3. Column 4 holds the heading text.
-                        txt = Replace(txt, a, i18n.ai(2131585619) & dy(4).ToString & i18n.ai(2131585604) & a)
-                        If dy(3) = i18n.ai(2131585608) Then titlu = i18n.ai(2131585584) & dy(4).ToString & i18n.ai(2131585573)
+                        txt = Replace(txt, a, i18n.ai(2131585619) & dbReader(4).ToString & i18n.ai(2131585604) & a)
+                        If dbReader(3) = i18n.ai(2131585608) Then titlu = i18n.ai(2131585584) & dbReader(4).ToString & i18n.ai(2131585573)
                     End While
                 End If
-                dy.Close()
+                dbReader.Close()
             End If
             Select Case bk
                 Case i18n.ai(2131585577) : bk = i18n.ai(2131585536)
@@ -78,27 +76,27 @@ Partial Public Class RBForm
             If CheckBox_opt6.Enabled And CheckBox_opt6.Checked Then
                 ' Note letters run from 97 to 122 (a to z) and then wrap to 65 (A).
                 Dim litera As Integer = 97
-                dx = New OleDbCommand(i18n.ai(2131585128) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dw)
-                dy = dx.ExecuteReader()
-                If dy.HasRows Then
+                dbCommand = New OleDbCommand(i18n.ai(2131585128) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dbConnection)
+                dbReader = dbCommand.ExecuteReader()
+                If dbReader.HasRows Then
                     txt = txt & i18n.ai(2131585084)
-                    While dy.Read
+                    While dbReader.Read
                         ' When headings are off or disabled, notes on the row that matches the
                         ' chapter-title value are skipped. Their heading was never inserted.
-                        If Not (CheckBox_opt1.Enabled And CheckBox_opt1.Checked) And dy(3) = i18n.ai(2131585608) Then
+                        If Not (CheckBox_opt1.Enabled And CheckBox_opt1.Checked) And dbReader(3) = i18n.ai(2131585608) Then
                         Else
                             ' Count 1 replaces only the first marker left, so markers take letters
                             ' in the order the note rows arrive.
                             txt = Replace(txt, i18n.ai(2131585054), i18n.ai(2131585030) & litera & i18n.ai(2131585501) & Chr(litera) & i18n.ai(2131585469), 1, 1)
-                            txt = txt & i18n.ai(2131585455) & Chr(litera) & i18n.ai(2131585408) & tr & i18n.ai(2131586142) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & dy(3).ToString & i18n.ai(2131585382) & dy(3).ToString & i18n.ai(2131585387) &
-                                     litera & i18n.ai(2131585640) & dy(4).ToString & i18n.ai(2131585735) : litera = litera + 1 : If litera > 122 Then litera = 65
+                            txt = txt & i18n.ai(2131585455) & Chr(litera) & i18n.ai(2131585408) & tr & i18n.ai(2131586142) & b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & dbReader(3).ToString & i18n.ai(2131585382) & dbReader(3).ToString & i18n.ai(2131585387) &
+                                     litera & i18n.ai(2131585640) & dbReader(4).ToString & i18n.ai(2131585735) : litera = litera + 1 : If litera > 122 Then litera = 65
                         End If
                     End While
                     txt = Replace(txt, i18n.ai(2131585345), i18n.ai(2131585333))
                     ' The script block is added only when the chapter has notes.
                     txt = i18n.ai(2131585339) & JScontent & i18n.ai(2131585281) & txt & i18n.ai(2131580657)
                 End If
-                dy.Close()
+                dbReader.Close()
             Else : txt = Replace(txt, i18n.ai(2131585054), String.Empty)
             End If
             Me.SuspendLayout()

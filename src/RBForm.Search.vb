@@ -61,34 +61,34 @@ Partial Public Class RBForm
                 End If
                 ' Row columns used: 1 is the book number, 2 the chapter, 3 the verse and 4 the
                 ' verse text.
-                dx = New OleDb.OleDbCommand("Select * FROM [" & tosag & "]", dw)
-                dy = dx.ExecuteReader
+                dbCommand = New OleDb.OleDbCommand("Select * FROM [" & tosag & "]", dbConnection)
+                dbReader = dbCommand.ExecuteReader
                 Try
-                    If dy.HasRows Then
-                        While dy.Read
+                    If dbReader.HasRows Then
+                        While dbReader.Read
                             ' Only the first 2000 accepted rows are stored. Later rows are still read
                             ' but dropped.
                             If k <= 1999 Then
-                                b = Val(dy.Item(1))
+                                b = Val(dbReader.Item(1))
                                 ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
                                 ' and 3 keeps 67 and above.
                                 If classCombo.SelectedIndex = 1 And b > 39 Then Continue While
                                 If classCombo.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
                                 If classCombo.SelectedIndex = 3 And b < 67 Then Continue While
                                 If charsCb.Checked = False Then
-                                    If wordsCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
-                                    If caseCb.Checked = True And Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                    If wordsCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
+                                    If caseCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), topag).Count = 0 Then Continue While
                                 Else
-                                    If Regex.Matches(dy.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                    If Regex.Matches(dbReader.Item(4).ToString(), topag).Count = 0 Then Continue While
                                 End If
-                                FoundTab(k, 0) = dy.Item(1).ToString : FoundTab(k, 1) = dy.Item(2).ToString : FoundTab(k, 2) = dy.Item(3).ToString : FoundTab(k, 3) = dy.Item(4).ToString
+                                FoundTab(k, 0) = dbReader.Item(1).ToString : FoundTab(k, 1) = dbReader.Item(2).ToString : FoundTab(k, 2) = dbReader.Item(3).ToString : FoundTab(k, 3) = dbReader.Item(4).ToString
                                 k += 1
                             End If
                         End While
                     End If
                     gasite = k.ToString
                 Finally
-                    dy.Close()
+                    dbReader.Close()
                 End Try
                 Dn_Progress.Visible = True
                 SrcTxt = String.Empty

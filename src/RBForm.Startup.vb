@@ -3,26 +3,6 @@ Imports System.IO
 Partial Public Class RBForm
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ComboSelectareCarte As System.Windows.Forms.ListBox
-    Friend WithEvents PanelSelectareCarte As System.Windows.Forms.Panel
-    Friend WithEvents LabelSelectareCarte As System.Windows.Forms.Label
-    Friend WithEvents PanelCautare As System.Windows.Forms.Panel
-    Friend WithEvents LabelCautare As System.Windows.Forms.Label
-    Friend WithEvents PanelAfisare As System.Windows.Forms.Panel
-    Friend WithEvents LabelAfisare As System.Windows.Forms.Label
-    Friend WithEvents PanelOptiuni As System.Windows.Forms.Panel
-    Friend WithEvents LabelOptiuni As System.Windows.Forms.Label
-    Friend WithEvents PanelModulLectura As System.Windows.Forms.Panel
-    Friend WithEvents LabelModulLectura As System.Windows.Forms.Label
-    Friend WithEvents PanelSectiune As System.Windows.Forms.Panel
-    Friend WithEvents LabelSectiune As System.Windows.Forms.Label
-    Friend WithEvents StatusStripLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents TT As System.Windows.Forms.ToolTip
-    Friend WithEvents PanelCapitole As System.Windows.Forms.Panel
-    Friend WithEvents DivisionDepth As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBoxGoBack As System.Windows.Forms.CheckBox
-    Friend WithEvents LayoutView2C As System.Windows.Forms.CheckBox
-
     ' The following function is used to retrieve the value of the specified key under the specified section
     ' of the windows ini file
     Public Function ReadIniData(ByVal FileName As String, ByVal Section As String, ByVal Key As String) As String
@@ -273,7 +253,7 @@ Partial Public Class RBForm
 
     End Sub
     Private Sub RBForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Any exception jumps to the empty Catch, skipping every later write and dw.Close. Keep
+        ' Any exception jumps to the empty Catch, skipping every later write and dbConnection.Close. Keep
         ' the most needed settings first.
         Try
 
@@ -283,7 +263,7 @@ Partial Public Class RBForm
             WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.CheckBox_opt2.Checked))
             WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.CheckBox_opt1.Checked))
             WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.CheckBox_opt6.Checked))
-            dw.Close()
+            dbConnection.Close()
             ' SelectedIndex is -1 when no book is selected. In that case the index is outside
             ' Cartile's range and the line throws, so it comes last, after every other setting.
             WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.Version_f.SelectedIndex, 4))

@@ -68,19 +68,19 @@ FocusText:
 
                 ' Val turns each field into a number; text that does not start with digits becomes
                 ' 0.
-                dx = New OleDbCommand(ai(2131586229) & Val(b) & ai(2131586181) & Val(cp) & ai(2131579744) & Val(vs) & ai(2131586163), dw)
-                dy = dx.ExecuteReader()
+                dbCommand = New OleDbCommand(ai(2131586229) & Val(b) & ai(2131586181) & Val(cp) & ai(2131579744) & Val(vs) & ai(2131586163), dbConnection)
+                dbReader = dbCommand.ExecuteReader()
 
-                If dy.HasRows = True Then
-                    Do While dy.Read()
+                If dbReader.HasRows = True Then
+                    Do While dbReader.Read()
                         txt &= ai(2131579995) & tr & ai(2131586142) & b & ai(2131586142) & cp & ai(2131586142) & vs & _
                         ai(2131579953) & b & ai(2131586142) & cp & ai(2131586142) & vs & ai(2131585640) & _
-                        bk & ai(2131586522) & cp & ai(2131586142) & vs & ai(2131579740) & dy(0).ToString & ai(2131579724)
+                        bk & ai(2131586522) & cp & ai(2131586142) & vs & ai(2131579740) & dbReader(0).ToString & ai(2131579724)
                     Loop
                 End If
                 ' An ADO.NET connection serves one open data reader at a time, so the reader is
                 ' closed before the next row's command runs.
-                dy.Close()
+                dbReader.Close()
             Next
             ' Each replacement works on the previous one's result. Two later steps produce the
             ' same text that this first step rewrites, so they must stay after it, or their output
