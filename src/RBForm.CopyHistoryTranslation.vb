@@ -7,8 +7,8 @@ Partial Public Class RBForm
 #End Region
 
 #Region "				Generarea continutului ferestrei "
-    Private Sub PictureBox2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles charsCb.CheckedChanged
-        quickGo.Text = RM.GetString("wait")
+    Private Sub charsCb_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles charsCb.CheckedChanged
+        cautare.Text = RM.GetString("wait")
         ' When charsCb is checked, caseCb is forced on and wordsCb off, and both are locked
         ' until charsCb is cleared.
         If charsCb.Checked = False Then
@@ -22,16 +22,16 @@ Partial Public Class RBForm
         End If
     End Sub
 
-    Private Sub ComboBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Version_f.TextChanged
+    Private Sub carte_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles carte.TextChanged
         ' Changing the book resets the verse range: an empty verse becomes the default start, and
         ' the end verse is cleared.
-        bc_f.Text = Search_F.Text
-        If Search_F.Text = String.Empty Then bc_f.Text = RM.GetString("defBook")
-        vc_f.Text = String.Empty
+        ver1.Text = ver.Text
+        If ver.Text = String.Empty Then ver1.Text = RM.GetString("defBook")
+        ver2.Text = String.Empty
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Click
-        If Version_f.SelectedIndex = -1 Then Exit Sub
+    Private Sub copiaza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles copiaza.Click
+        If carte.SelectedIndex = -1 Then Exit Sub
         Dim vb() As Byte
         Dim xxx As Integer
         xxx = 1
@@ -42,13 +42,13 @@ Partial Public Class RBForm
         ' The clipboard is emptied before validation, so any early Exit Sub below leaves it empty.
         My.Computer.Clipboard.Clear()
         script = String.Empty
-        Select Case Chapter_f.SelectedIndex
+        Select Case SursaCpy.SelectedIndex
             Case 0
-                bk = Version_f.Text
-                cp = Book_f.Text
-                vs = bc_f.Text
-                Dim vs2 As String = vc_f.Text
-                b = CInt(Cartile(Version_f.SelectedIndex, 4))
+                bk = carte.Text
+                cp = cap.Text
+                vs = ver1.Text
+                Dim vs2 As String = ver2.Text
+                b = CInt(Cartile(carte.SelectedIndex, 4))
                 ' Val gives 0 for empty or non-numeric text, so a missing chapter or start verse
                 ' is rejected here.
                 If Val(cp) = 0 Or Val(vs) = 0 Then
@@ -88,14 +88,14 @@ Partial Public Class RBForm
                 End If
                 ' When item 8 is checked, the reference uses column 3 of Cartile instead of the
                 ' displayed book name.
-                If Verses_f.GetItemChecked(8) = True Then bk = Cartile(Version_f.SelectedIndex, 3)
+                If FormaCpy.GetItemChecked(8) = True Then bk = Cartile(carte.SelectedIndex, 3)
                 ref = bk & RM.GetString("char1") & cp & RM.GetString("char2") & vs
                 If vs <> vs2 Then
                     ref = ref & RM.GetString("cratax") & vs2
                 End If
                 For xxx = CInt(Val(vs)) To CInt(Val(vs2))
-                    If Verses_f.GetItemChecked(2) = True Then
-                        If Verses_f.GetItemChecked(1) = True Then
+                    If FormaCpy.GetItemChecked(2) = True Then
+                        If FormaCpy.GetItemChecked(1) = True Then
                             script = script & CStr(xxx) & RM.GetString("char9")
                         Else
                             script = script & RM.GetString("char3") & CStr(xxx) & RM.GetString("char4")
@@ -104,7 +104,7 @@ Partial Public Class RBForm
                     script = script & v(xxx)
                     ' A separator goes only between verses, never after the last one.
                     If xxx < Val(vs2) Then
-                        If Verses_f.GetItemChecked(1) = True Then
+                        If FormaCpy.GetItemChecked(1) = True Then
                             script = script & RM.GetString("charP")
                         Else
                             script = script & RM.GetString("char1")
@@ -125,21 +125,21 @@ Partial Public Class RBForm
                 script = RM.GetString("render1") & script & RM.GetString("div")
                 ' These two wrapping characters are replaced again further down when item 6 is
                 ' unchecked.
-                If Verses_f.GetItemChecked(5) = True Then script = Chr(132) & script & Chr(148)
-                If Verses_f.GetItemChecked(1) = True Then
+                If FormaCpy.GetItemChecked(5) = True Then script = Chr(132) & script & Chr(148)
+                If FormaCpy.GetItemChecked(1) = True Then
                     script = script & RM.GetString("delimiter5")
                 Else
                     script = script & RM.GetString("char1")
                 End If
-                If Verses_f.GetItemChecked(3) = True Then
+                If FormaCpy.GetItemChecked(3) = True Then
                     script = script & RM.GetString("strong") & ref
-                    If Verses_f.GetItemChecked(4) = True Then
+                    If FormaCpy.GetItemChecked(4) = True Then
                         script = script & RM.GetString("char5") & tr
                     End If
                     script = script & RM.GetString("ostrong")
                 End If
 
-                If Verses_f.GetItemChecked(6) = False Then
+                If FormaCpy.GetItemChecked(6) = False Then
                     script = Replace(script, RM.GetString("delim1"), RM.GetString("rn"))
                     script = Replace(script, RM.GetString("delim2"), RM.GetString("bu"))
                     script = Replace(script, RM.GetString("delim3"), RM.GetString("jn"))
@@ -155,7 +155,7 @@ Partial Public Class RBForm
                     script = Replace(script, RM.GetString("xx"), RM.GetString("cratax"))
                     script = Replace(script, RM.GetString("zz"), RM.GetString("char10"))
                 End If
-                If Verses_f.GetItemChecked(7) = True Then
+                If FormaCpy.GetItemChecked(7) = True Then
                     script = Replace(script, RM.GetString("rn1"), RM.GetString("bu1"))
                     script = Replace(script, RM.GetString("rn2"), RM.GetString("jn2"))
                     script = Replace(script, RM.GetString("rn3"), RM.GetString("ij3"))
@@ -175,7 +175,7 @@ Partial Public Class RBForm
                 script1 = Replace(script, RM.GetString("rtf1"), RM.GetString("char9"))
                 script1 = Replace(script1, RM.GetString("delimiter5"), RM.GetString("char7"))
                 script1 = System.Text.RegularExpressions.Regex.Replace(script1, RM.GetString("rtf3"), String.Empty)
-                If Verses_f.GetItemChecked(0) = True Then
+                If FormaCpy.GetItemChecked(0) = True Then
                     ' The UTF-8 bytes are read back in the system default code page, so each
                     ' non-ASCII character becomes one character per byte. ConsHtml then counts its
                     ' offsets over these characters.
@@ -254,53 +254,53 @@ Partial Public Class RBForm
 #End Region
 
 #Region "								Controalele ferestrei"
-    Private Sub Cls(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chapter_f.SelectedIndexChanged
+    Private Sub SursaCpy_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SursaCpy.SelectedIndexChanged
         ' Only section 0 uses the verse options and range boxes.
-        If Chapter_f.SelectedIndex > 0 Then
-            Verses_f.Enabled = False
-            bc_f.Enabled = False
-            vc_f.Enabled = False
-            Tools_l.Enabled = False
+        If SursaCpy.SelectedIndex > 0 Then
+            FormaCpy.Enabled = False
+            ver1.Enabled = False
+            ver2.Enabled = False
+            RefCopy.Enabled = False
         Else
-            Verses_f.Enabled = True
-            bc_f.Enabled = True
-            vc_f.Enabled = True
-            Tools_l.Enabled = True
+            FormaCpy.Enabled = True
+            ver1.Enabled = True
+            ver2.Enabled = True
+            RefCopy.Enabled = True
         End If
     End Sub
 
-    Private Sub textbox1_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Dn_Boxes.KeyPress
+    Private Sub HistList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HistList.KeyPress
         status = RM.GetString("dstBoxStat")
         If e.KeyChar = Chr(13) Then
             ' Marking Enter as handled stops the key from being processed further, and the
             ' selected history entry is opened instead.
             e.Handled = True
-            ListBox(Dn_Boxes, Nothing)
+            HistList_MouseDoubleClick(HistList, Nothing)
         End If
     End Sub
 
-    Private Sub textbox1_mouseenter(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dn_Boxes.MouseDown
+    Private Sub HistList_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HistList.MouseDown
         status = RM.GetString("dstBoxStat")
     End Sub
 
 #End Region
 
 #Region "						Controalele listboxului si subrutina de afisare-executie"
-    Private Sub ListBox(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Dn_Boxes.MouseDoubleClick
+    Private Sub HistList_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles HistList.MouseDoubleClick
 
-        poz = Dn_Boxes.SelectedIndex
+        poz = HistList.SelectedIndex
         If poz <> -1 Then
             status = RM.GetString("dstBoxStat")
             ' Option Compare Text makes these kind checks case-insensitive. The "http" entry
-            ' navigates to UrlStr, which ListBox_miscat sets when the selection changes.
-            If HistTab(poz, 0) = "versete" Then afiseaza_Click(Button5, Nothing)
-            If HistTab(poz, 0) = "script" Then cauta_Click(quickGo, Nothing)
+            ' navigates to UrlStr, which HistList_SelectedIndexChanged sets when the selection changes.
+            If HistTab(poz, 0) = "versete" Then afiseaza_Click(afiseaza, Nothing)
+            If HistTab(poz, 0) = "script" Then cauta_Click(cautare, Nothing)
             If HistTab(poz, 0) = "http" Then Browser_New.Navigate(UrlStr)
         End If
     End Sub
 
-    Private Sub ListBox_miscat(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Boxes.SelectedIndexChanged
-        poz = Dn_Boxes.SelectedIndex
+    Private Sub HistList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles HistList.SelectedIndexChanged
+        poz = HistList.SelectedIndex
         If poz <> -1 Then
             If HistTab(poz, 0) = "versete" Then
                 Dim hstmf() As String
@@ -312,9 +312,9 @@ Partial Public Class RBForm
                 setBook()
                 ' When r is -1, the book, chapter and verse boxes keep their previous values.
                 If r <> -1 Then
-                    Version_f.Text = bk
-                    Book_f.Text = hstmf(1)
-                    Search_F.Text = hstmf(2)
+                    carte.Text = bk
+                    cap.Text = hstmf(1)
+                    ver.Text = hstmf(2)
                 End If
             End If
             If HistTab(poz, 0) = "script" Then
@@ -324,7 +324,7 @@ Partial Public Class RBForm
                 Dim tmph() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
                 tr = tmph(0)
                 setTranslation()
-                classCombo.SelectedIndex = CInt(Val(tmph(1)))
+                domeniul.SelectedIndex = CInt(Val(tmph(1)))
                 Dim chk1 As Boolean
                 Dim chk2 As Boolean
                 Dim chk3 As Boolean
@@ -338,52 +338,52 @@ Partial Public Class RBForm
             End If
             If HistTab(poz, 0) = "http" Then
                 UrlStr = HistTab(poz, 1)
-                UpdateLabel.Text = RM.GetString("char1") & UrlStr
+                WebAddress.Text = RM.GetString("char1") & UrlStr
             End If
             ' The back button is disabled at the first history entry and the forward button at the
             ' last.
-            If Dn_Boxes.SelectedIndex = 0 Then
-                Me.Dn_Back.Enabled = False
+            If HistList.SelectedIndex = 0 Then
+                Me.back.Enabled = False
             Else
-                Me.Dn_Back.Enabled = True
+                Me.back.Enabled = True
             End If
-            If Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1 Then
-                Me.Dn_Mods.Enabled = False
+            If HistList.SelectedIndex = HistList.Items.Count - 1 Then
+                Me.forward.Enabled = False
             Else
-                Me.Dn_Mods.Enabled = True
+                Me.forward.Enabled = True
             End If
         End If
-        Me.Dn_Boxes.Focus()
+        Me.HistList.Focus()
     End Sub
 
-    Private Sub InCapiLeft(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Back.Click
-        If Dn_Boxes.SelectedIndex > 0 Then
+    Private Sub back_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles back.Click
+        If HistList.SelectedIndex > 0 Then
             status = RM.GetString("dstBoxStat")
-            Dn_Boxes.SelectedIndex = Dn_Boxes.SelectedIndex - 1
-            ListBox(Dn_Boxes, Nothing)
+            HistList.SelectedIndex = HistList.SelectedIndex - 1
+            HistList_MouseDoubleClick(HistList, Nothing)
         End If
         Browser_New.Focus()
     End Sub
 
-    Private Sub InCapiRight(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dn_Mods.Click
-        If Dn_Boxes.SelectedIndex < Dn_Boxes.Items.Count - 1 Then
+    Private Sub forward_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles forward.Click
+        If HistList.SelectedIndex < HistList.Items.Count - 1 Then
             status = RM.GetString("dstBoxStat")
-            Dn_Boxes.SelectedIndex = Dn_Boxes.SelectedIndex + 1
-            ListBox(Dn_Boxes, Nothing)
+            HistList.SelectedIndex = HistList.SelectedIndex + 1
+            HistList_MouseDoubleClick(HistList, Nothing)
         End If
         Browser_New.Focus()
     End Sub
 
-    Private Sub NPText(ByVal sender As Object, ByVal e As System.EventArgs) Handles savedL.SelectedIndexChanged
+    Private Sub traducere_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles traducere.SelectedIndexChanged
         Dim rt, cnt As Integer
-        quickGo.Text = RM.GetString("wait")
-        If Version_f.SelectedIndex <> -1 Then b = CInt(Cartile(Version_f.SelectedIndex, 4))
-        cp = Book_f.Text
-        vs = Search_F.Text
-        tr = savedL.Text
+        cautare.Text = RM.GetString("wait")
+        If carte.SelectedIndex <> -1 Then b = CInt(Cartile(carte.SelectedIndex, 4))
+        cp = cap.Text
+        vs = ver.Text
+        tr = traducere.Text
         Dn_SLabel.Text = String.Empty
-        mdbFileName = BibTab(savedL.SelectedIndex, 0)
-        ' Each call builds a new connection for the translation selected in savedL. The database
+        mdbFileName = BibTab(traducere.SelectedIndex, 0)
+        ' Each call builds a new connection for the translation selected in traducere. The database
         ' file is looked up in the folder held by cale. The previous connection is closed first.
         If dbConnection IsNot Nothing Then dbConnection.Close()
         dbConnection = New OleDb.OleDbConnection(RM.GetString("op") & cale & RM.GetString("pp") & mdbFileName & RM.GetString("pp1") & cale & RM.GetString("ej"))
@@ -391,7 +391,7 @@ Partial Public Class RBForm
             dbConnection.Open()
 
         Catch ex As Exception
-            Version_f.Items.Clear()
+            carte.Items.Clear()
             MsgBox(RM.GetString("msg1") & mdbFileName & RM.GetString("msg1a"), MsgBoxStyle.Exclamation, RM.GetString("title"))
             Exit Sub
         End Try
@@ -407,9 +407,9 @@ Partial Public Class RBForm
                 If dbReader.Item(1) = "NewTest" Then rt = CInt(Val(dbReader.Item(2)))
                 ' These values are converted implicitly from text to Boolean, so they must read
                 ' True or False.
-                If dbReader.Item(1) = "BtnLeft" Then CheckBox_opt6.Enabled = dbReader.Item(2).ToString
-                If dbReader.Item(1) = "BtnRight" Then CheckBox_opt2.Enabled = dbReader.Item(2).ToString
-                If dbReader.Item(1) = "Load" Then CheckBox_opt1.Enabled = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "BtnLeft" Then note.Enabled = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "BtnRight" Then paragrafe.Enabled = dbReader.Item(2).ToString
+                If dbReader.Item(1) = "Load" Then titluri.Enabled = dbReader.Item(2).ToString
                 cnt = cnt + 1
             End While
             dbReader.Close()
@@ -418,10 +418,10 @@ Partial Public Class RBForm
         ' Only a database whose NewTest value is 3 gets its books loaded. Any other value clears
         ' the book list.
         If rt <> 3 Then
-            Version_f.Items.Clear()
+            carte.Items.Clear()
             MsgBox(RM.GetString("msg2") & tr & RM.GetString("msg2b"), MsgBoxStyle.Exclamation)
         Else
-            Version_f.Items.Clear()
+            carte.Items.Clear()
             MaxCarti = -1
             dbCommand = New OleDb.OleDbCommand("select * from StudyBook", dbConnection)
             dbReader = dbCommand.ExecuteReader
@@ -429,7 +429,7 @@ Partial Public Class RBForm
                 ' Up to 100 books are read, into indices 0 to 99. Column 4 of Cartile receives
                 ' field 3, the table number used in the verse query.
                 While dbReader.Read() And MaxCarti < 99
-                    Version_f.Items.Add(dbReader.Item(1).ToString)
+                    carte.Items.Add(dbReader.Item(1).ToString)
                     Cartile(MaxCarti + 1, 0) = dbReader.Item(1).ToString
                     Cartile(MaxCarti + 1, 1) = dbReader.Item(2).ToString
                     Cartile(MaxCarti + 1, 2) = dbReader.Item(4).ToString
@@ -441,22 +441,22 @@ Partial Public Class RBForm
                 dbReader.Close()
                 setBook()
                 If r <> -1 Then
-                    Version_f.Text = bk
-                    Book_f.Text = cp
-                    Search_F.Text = vs
+                    carte.Text = bk
+                    cap.Text = cp
+                    ver.Text = vs
                     ' status decides what runs after loading: showing the verses, opening the
                     ' editor, or starting a new translation.
-                    If status = RM.GetString("skript") Then afiseaza_Click(Button5, Nothing)
+                    If status = RM.GetString("skript") Then afiseaza_Click(afiseaza, Nothing)
                 Else
                     If status = RM.GetString("skript") Then
-                        UpdateLabel.Text = String.Empty
+                        WebAddress.Text = String.Empty
                         HtmlDoc = Browser_New.Document.OpenNew(True)
                         HtmlDoc = Browser_New.Document.OpenNew(True)
                         HtmlDoc.Write(RM.GetString("htmlDoc"))
                     End If
                 End If
-                If status = RM.GetString("editW") Then cauta_Click(quickGo, Nothing)
-                If status = RM.GetString("msg13") Then cari_Click(Nothing, Nothing)
+                If status = RM.GetString("editW") Then cauta_Click(cautare, Nothing)
+                If status = RM.GetString("msg13") Then Referinta_TextChanged(Nothing, Nothing)
                 If Dn_SLabel.Text = String.Empty Then Dn_SLabel.Text = BibleFullName
             Else
                 MsgBox(RM.GetString("msg3"), MsgBoxStyle.Exclamation, RM.GetString("title"))
@@ -467,15 +467,15 @@ Partial Public Class RBForm
     End Sub
 
     Public Sub setTranslation()
-        If savedL.Text <> tr Then
-            savedL.Text = tr
+        If traducere.Text <> tr Then
+            traducere.Text = tr
         End If
         ' When tr matches no entry, the selection stays at -1 and the default translation from the
         ' resources is used instead.
-        If savedL.SelectedIndex = -1 Then
+        If traducere.SelectedIndex = -1 Then
             Dn_SLabel.Text = RM.GetString("msg5") & tr & RM.GetString("msg5a")
             tr = RM.GetString("traducerea")
-            savedL.Text = tr
+            traducere.Text = tr
         End If
     End Sub
 

@@ -4,25 +4,25 @@ Imports System.Data.OleDb
 Partial Public Class RBForm
     Inherits Form
 
-    Public Sub afiseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+    Public Sub afiseaza_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles afiseaza.Click
         Dim v As Integer = 1
         ' With no books loaded there is nothing to show. With no selection the first book is used.
-        If Version_f.Items.Count = 0 Then Exit Sub
-        If Version_f.SelectedIndex = -1 Then Version_f.SelectedIndex = 0
+        If carte.Items.Count = 0 Then Exit Sub
+        If carte.SelectedIndex = -1 Then carte.SelectedIndex = 0
         ' Column 4 of Cartile holds the book number used in every query and anchor id. Column 2
         ' holds the chapter count, column 3 the history label and column 5 the page header.
-        b = Cartile(Version_f.SelectedIndex, 4)
-        bk = Version_f.Text
-        cp = Book_f.Text
-        vs = Search_F.Text
-        If Val(cp) < 1 Then cp = i18n.ai(2131586844) : Book_f.Text = i18n.ai(2131586844)
+        b = Cartile(carte.SelectedIndex, 4)
+        bk = carte.Text
+        cp = cap.Text
+        vs = ver.Text
+        If Val(cp) < 1 Then cp = i18n.ai(2131586844) : cap.Text = i18n.ai(2131586844)
         ' Non-numeric or zero verse text gives Val 0 and is cleared.
-        If Val(vs) < 1 Then vs = String.Empty : Search_F.Text = String.Empty
+        If Val(vs) < 1 Then vs = String.Empty : ver.Text = String.Empty
         Dn_SLabel.Text = String.Empty : txt = String.Empty
-        If Val(Book_f.Text) < 1 Or Val(Book_f.Text) > Book_f.Items.Count Then
+        If Val(cap.Text) < 1 Or Val(cap.Text) > cap.Items.Count Then
             Dn_SLabel.Text = i18n.ai(2131586820) & cp & i18n.ai(2131586295)
             HtmlDoc = Browser_New.Document.OpenNew(True) : HtmlDoc = Browser_New.Document.OpenNew(True)
-            HtmlDoc.Write(i18n.ai(2131586282)) : findW.Text = String.Empty
+            HtmlDoc.Write(i18n.ai(2131586282)) : RefSrc.Text = String.Empty
         Else
             ' Keeps only the whole-number part of the chapter text, so "3.7" becomes "3". Only
             ' digits enter the query text.
@@ -38,7 +38,7 @@ Partial Public Class RBForm
                 End While
             End If
             dbReader.Close()
-            If CheckBox_opt2.Enabled And CheckBox_opt2.Checked Then
+            If paragrafe.Enabled And paragrafe.Checked Then
                 txt = Replace(txt, i18n.ai(2131586518), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586498), i18n.ai(2131586429))
             Else
                 txt = Replace(txt, i18n.ai(2131586348), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586321), i18n.ai(2131586522)) : txt = Replace(txt, i18n.ai(2131586331), String.Empty)
@@ -48,7 +48,7 @@ Partial Public Class RBForm
             ' An empty verse gives Val 0, so no verse number is marked.
             txt = Replace(txt, i18n.ai(2131585713) & Val(vs) & i18n.ai(2131586077), i18n.ai(2131585713) & Val(vs) & i18n.ai(2131585721))
             titlu = String.Empty
-            If CheckBox_opt1.Enabled And CheckBox_opt1.Checked Then
+            If titluri.Enabled And titluri.Checked Then
                 dbCommand = New OleDbCommand(i18n.ai(2131585665) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dbConnection)
                 dbReader = dbCommand.ExecuteReader()
                 If dbReader.HasRows Then
@@ -72,8 +72,8 @@ Partial Public Class RBForm
                 Case i18n.ai(2131585837) : bk = i18n.ai(2131585811)
                 Case i18n.ai(2131585240) : bk = i18n.ai(2131585226)
             End Select
-            txt = i18n.ai(2131585173) & Cartile(Version_f.SelectedIndex, 5) & i18n.ai(2131585157) & titlu & i18n.ai(2131585161) & cp & i18n.ai(2131585124) & txt
-            If CheckBox_opt6.Enabled And CheckBox_opt6.Checked Then
+            txt = i18n.ai(2131585173) & Cartile(carte.SelectedIndex, 5) & i18n.ai(2131585157) & titlu & i18n.ai(2131585161) & cp & i18n.ai(2131585124) & txt
+            If note.Enabled And note.Checked Then
                 ' Note letters run from 97 to 122 (a to z) and then wrap to 65 (A).
                 Dim litera As Integer = 97
                 dbCommand = New OleDbCommand(i18n.ai(2131585128) & Str(b) & i18n.ai(2131586181) & capNr & i18n.ai(2131586163), dbConnection)
@@ -83,7 +83,7 @@ Partial Public Class RBForm
                     While dbReader.Read
                         ' When headings are off or disabled, notes on the row that matches the
                         ' chapter-title value are skipped. Their heading was never inserted.
-                        If Not (CheckBox_opt1.Enabled And CheckBox_opt1.Checked) And dbReader(3) = i18n.ai(2131585608) Then
+                        If Not (titluri.Enabled And titluri.Checked) And dbReader(3) = i18n.ai(2131585608) Then
                         Else
                             ' Count 1 replaces only the first marker left, so markers take letters
                             ' in the order the note rows arrive.
@@ -107,16 +107,16 @@ Partial Public Class RBForm
             ' entry then use the chapter alone.
             If Val(vs) > v - 1 Then Dn_SLabel.Text = i18n.ai(2131580460) & vs & i18n.ai(2131586295) : vs = String.Empty
             vers = vs : If Val(vs) <> 0 Then vers = i18n.ai(2131586142) & vs
-            findW.Text = i18n.ai(2131586522) & bk & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423)
+            RefSrc.Text = i18n.ai(2131586522) & bk & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423)
             ' HistTab rows are indexed by the history count, so the array needs at least 2000
             ' rows. When status holds the tested value, one display is kept out of history. The
             ' reset below makes this apply only once.
-            If status <> i18n.ai(2131580431) And Dn_Boxes.Items.Count < 2000 Then
-                HistTab(Dn_Boxes.Items.Count, 0) = i18n.ai(2131580913)
-                HistTab(Dn_Boxes.Items.Count, 1) = b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & vs
-                HistTab(Dn_Boxes.Items.Count, 2) = tr
-                Dn_Boxes.Items.Add(Cartile(Version_f.SelectedIndex, 3) & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423))
-                Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
+            If status <> i18n.ai(2131580431) And HistList.Items.Count < 2000 Then
+                HistTab(HistList.Items.Count, 0) = i18n.ai(2131580913)
+                HistTab(HistList.Items.Count, 1) = b & i18n.ai(2131586142) & cp & i18n.ai(2131586142) & vs
+                HistTab(HistList.Items.Count, 2) = tr
+                HistList.Items.Add(Cartile(carte.SelectedIndex, 3) & i18n.ai(2131586522) & cp & vers & i18n.ai(2131580444) & tr & i18n.ai(2131580423))
+                HistList.SelectedIndex = HistList.Items.Count - 1
             End If
             status = i18n.ai(2131580923)
             Try
@@ -126,39 +126,39 @@ Partial Public Class RBForm
             Browser_New.Focus()
         End If
     End Sub
-    Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Version_f.KeyPress
-        If e.KeyChar = Chr(13) Then e.Handled = True : Book_f.Focus()
+    Private Sub carte_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles carte.KeyPress
+        If e.KeyChar = Chr(13) Then e.Handled = True : cap.Focus()
     End Sub
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Version_f.SelectedIndexChanged
-        If Version_f.SelectedIndex = -1 Then Exit Sub
-        Book_f.Items.Clear()
+    Private Sub carte_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles carte.SelectedIndexChanged
+        If carte.SelectedIndex = -1 Then Exit Sub
+        cap.Items.Clear()
         ' The chapter list holds 1 to the chapter count, so item index = chapter - 1. This loop
         ' reuses the field c.
-        For c = 1 To Cartile(Version_f.SelectedIndex, 2)
-            Book_f.Items.Add(c)
+        For c = 1 To Cartile(carte.SelectedIndex, 2)
+            cap.Items.Add(c)
         Next
-        Book_f.SelectedIndex = 0 : Search_F.Text = String.Empty : Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
+        cap.SelectedIndex = 0 : ver.Text = String.Empty : RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text
     End Sub
-    Private Sub ComboBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Search_F.KeyPress
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(Button5, Nothing)
+    Private Sub ver_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ver.KeyPress
+        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
     End Sub
-    Private Sub ComboBox2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Book_f.KeyPress
-        Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(Button5, Nothing)
+    Private Sub cap_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cap.KeyPress
+        RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text
+        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
     End Sub
-    Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Book_f.SelectedIndexChanged
-        Search_F.Text = String.Empty : LoadBox_f.Text = String.Empty : Tools_l.Text = Version_f.Text & i18n.ai(2131586522) & Book_f.Text
+    Private Sub cap_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cap.SelectedIndexChanged
+        ver.Text = String.Empty : Referinta.Text = String.Empty : RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text
     End Sub
-    Private Sub PrevChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Conf_f.Click
+    Private Sub PrevChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrevCap.Click
         ' On the first chapter nothing is loaded. Only the focus moves.
-        c = Book_f.SelectedIndex : If c > 0 Then Book_f.SelectedIndex = c - 1 : afiseaza_Click(Button5, Nothing)
+        c = cap.SelectedIndex : If c > 0 Then cap.SelectedIndex = c - 1 : afiseaza_Click(afiseaza, Nothing)
         Browser_New.Focus()
     End Sub
-    Private Sub NextChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfD_f.Click
-        If Version_f.SelectedIndex = -1 Then Exit Sub
-        c = Book_f.SelectedIndex
+    Private Sub NextChapter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextCap.Click
+        If carte.SelectedIndex = -1 Then Exit Sub
+        c = cap.SelectedIndex
         ' The last index is the count minus 1, so the last chapter does not move forward.
-        If c < Cartile(Version_f.SelectedIndex, 2) - 1 Then Book_f.SelectedIndex = c + 1 : afiseaza_Click(Button5, Nothing)
+        If c < Cartile(carte.SelectedIndex, 2) - 1 Then cap.SelectedIndex = c + 1 : afiseaza_Click(afiseaza, Nothing)
         Browser_New.Focus()
     End Sub
 

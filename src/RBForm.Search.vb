@@ -9,7 +9,7 @@ Partial Public Class RBForm
     ''' Runs a search over translation tr and renders every hit as one HTML page. It also records
     ''' the search in the history list.
     ''' </summary>
-    Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles quickGo.Click
+    Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cautare.Click
         Dim k As Integer = 0, i As Integer, j As Integer, h As String, topag As String, tosag As String, keyw As Integer, cheie As String
         Dim gol As Boolean = False
         ' Four typed characters are mapped to bracket, semicolon and apostrophe. The result is
@@ -22,13 +22,13 @@ Partial Public Class RBForm
         cuv = cuv.Replace(ChrW(keyw + 8), "'")
         fullSearch.Text = cuv
         ' With no books loaded (the translation could not be opened) nothing is searched.
-        If cuv = String.Empty Or Version_f.Items.Count = 0 Then
+        If cuv = String.Empty Or carte.Items.Count = 0 Then
         Else
-            findW.Text = "Cautare " & tr & " : " & cuv & " ..."
+            RefSrc.Text = "Cautare " & tr & " : " & cuv & " ..."
             ' Cache key for the last search, for example "A" & "lumina" & "1" & "False" & "True" &
             ' "False". Under Option Compare Text, a repeat that differs only in letter case also
             ' matches. In that case the query is skipped and the previous SrcTxt is redrawn.
-            cheie = tr & cuv & CStr(classCombo.SelectedIndex) & CStr(caseCb.Checked) & CStr(wordsCb.Checked) & CStr(charsCb.Checked)
+            cheie = tr & cuv & CStr(domeniul.SelectedIndex) & CStr(caseCb.Checked) & CStr(wordsCb.Checked) & CStr(charsCb.Checked)
             If cheie = SrcOld Then
             Else
                 SrcOld = cheie
@@ -72,9 +72,9 @@ Partial Public Class RBForm
                                 b = Val(dbReader.Item(1))
                                 ' Book filter by list index: 1 keeps books up to 39, 2 keeps 40 to 66,
                                 ' and 3 keeps 67 and above.
-                                If classCombo.SelectedIndex = 1 And b > 39 Then Continue While
-                                If classCombo.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
-                                If classCombo.SelectedIndex = 3 And b < 67 Then Continue While
+                                If domeniul.SelectedIndex = 1 And b > 39 Then Continue While
+                                If domeniul.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
+                                If domeniul.SelectedIndex = 3 And b < 67 Then Continue While
                                 If charsCb.Checked = False Then
                                     If wordsCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
                                     If caseCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), topag).Count = 0 Then Continue While
@@ -134,10 +134,10 @@ Partial Public Class RBForm
 
                     ' No history is recorded while status is "first_load". History is capped at
                     ' 2000 entries.
-                    If status <> "first_load" And Dn_Boxes.Items.Count < 2000 Then
-                        HistTab(Dn_Boxes.Items.Count, 0) = "script" : HistTab(Dn_Boxes.Items.Count, 1) = cuv : HistTab(Dn_Boxes.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(classCombo.SelectedIndex) & ChrW(ascii(4)) & CStr(wordsCb.Checked) & ChrW(ascii(4)) & CStr(caseCb.Checked) & ChrW(ascii(4)) & CStr(charsCb.Checked)
-                        Dn_Boxes.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
-                        Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
+                    If status <> "first_load" And HistList.Items.Count < 2000 Then
+                        HistTab(HistList.Items.Count, 0) = "script" : HistTab(HistList.Items.Count, 1) = cuv : HistTab(HistList.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(domeniul.SelectedIndex) & ChrW(ascii(4)) & CStr(wordsCb.Checked) & ChrW(ascii(4)) & CStr(caseCb.Checked) & ChrW(ascii(4)) & CStr(charsCb.Checked)
+                        HistList.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
+                        HistList.SelectedIndex = HistList.Items.Count - 1
                     End If
                     ' Remembers which translation produced the shown results.
                     tr_src = tr
@@ -154,7 +154,7 @@ Partial Public Class RBForm
                 ' A missing element for the current book, chapter and verse is ignored, leaving
                 ' the page at its top.
                 Try
-                    Browser_New.Document.All.Item(Cartile(Version_f.SelectedIndex, 4) & ChrW(ascii(4)) & Book_f.Text & ChrW(ascii(4)) & Search_F.Text).ScrollIntoView(True)
+                    Browser_New.Document.All.Item(Cartile(carte.SelectedIndex, 4) & ChrW(ascii(4)) & cap.Text & ChrW(ascii(4)) & ver.Text).ScrollIntoView(True)
                 Catch ex As Exception
                     Exit Try
                 End Try
@@ -169,7 +169,7 @@ Partial Public Class RBForm
                 Else
                     Dn_SLabel.Text = "Cautare completa ! [ " & CStr(gasite) & h
                 End If
-                status = "done" : quickGo.Text = "Afiseaza" : exitBtn.Enabled = True
+                status = "done" : cautare.Text = "Afiseaza" : addall.Enabled = True
             Else
                 Dn_SLabel.Text = "Nici un verset corespunde criteriilor impuse !"
                 HtmlDoc = Browser_New.Document.OpenNew(True)
@@ -195,7 +195,7 @@ Partial Public Class RBForm
             b = Val(parti(1)) : setBook()
             ' When r is -1, a blank page is shown instead of the chapter.
             If r <> -1 Then
-                Version_f.Text = bk : Book_f.Text = parti(2) : Search_F.Text = parti(3) : afiseaza_Click(Button5, Nothing)
+                carte.Text = bk : cap.Text = parti(2) : ver.Text = parti(3) : afiseaza_Click(afiseaza, Nothing)
             Else
                 HtmlDoc = Browser_New.Document.OpenNew(True)
                 HtmlDoc = Browser_New.Document.OpenNew(True)
@@ -215,8 +215,8 @@ Partial Public Class RBForm
             status = "load-retry" : Me.SuspendLayout()
         End If
         If protocol = "http" Then
-            If status <> "first_load" And Dn_Boxes.Items.Count < 2000 Then
-                HistTab(Dn_Boxes.Items.Count, 0) = "http" : HistTab(Dn_Boxes.Items.Count, 1) = UrlStr : Dn_Boxes.Items.Add(UrlStr) : Dn_Boxes.SelectedIndex = Dn_Boxes.Items.Count - 1
+            If status <> "first_load" And HistList.Items.Count < 2000 Then
+                HistTab(HistList.Items.Count, 0) = "http" : HistTab(HistList.Items.Count, 1) = UrlStr : HistList.Items.Add(UrlStr) : HistList.SelectedIndex = HistList.Items.Count - 1
             End If
             status = "running"
         End If
@@ -225,9 +225,9 @@ Partial Public Class RBForm
     Private Sub cuvint_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles fullSearch.KeyDown
         Dim key As String = String.Empty, pos As String = String.Empty, lung As String
         ' The button caption is replaced on every key press.
-        quickGo.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
+        cautare.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
         ' Enter starts the search and is not typed into the box.
-        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : cauta_Click(quickGo, Nothing)
+        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : cauta_Click(cautare, Nothing)
         cuv = fullSearch.Text : pos = fullSearch.SelectionStart : lung = fullSearch.SelectionLength
         ' Ctrl with these keys inserts a substitute character, and Shift selects the second one.
         If e.Control = True Then
@@ -257,64 +257,64 @@ Partial Public Class RBForm
         End If
     End Sub
 
-    Private Sub bmk_add_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles clr_savedL.Click
-        If Version_f.SelectedIndex = -1 Then Exit Sub
-        Bmks = findL.Items.Count
+    Private Sub bmk_add_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles adauga.Click
+        If carte.SelectedIndex = -1 Then Exit Sub
+        Bmks = BmkList.Items.Count
         ' Allows indexes 0 to 2000 in BmkTab.
         If Bmks < 2001 Then
-            cp = Book_f.Text : vs = Search_F.Text : vers = String.Empty
+            cp = cap.Text : vs = ver.Text : vers = String.Empty
             ' A verse of 0 is left out of the label, so the bookmark names the whole chapter.
             If Val(vs) <> 0 Then vers = ChrW(ascii(4)) & vs
             ' Columns are translation, book number, chapter and verse. Row index equals list
             ' index.
-            BmkTab(Bmks, 0) = tr : BmkTab(Bmks, 1) = Cartile(Version_f.SelectedIndex, 4) : BmkTab(Bmks, 2) = cp : BmkTab(Bmks, 3) = vs
-            findL.Items.Add(Cartile(Version_f.SelectedIndex, 3) & ChrW(ascii(22)) & cp & vers & " ; " & tr & ChrW(ascii(2)))
-            findL.SelectedIndex = Bmks
-            nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True
+            BmkTab(Bmks, 0) = tr : BmkTab(Bmks, 1) = Cartile(carte.SelectedIndex, 4) : BmkTab(Bmks, 2) = cp : BmkTab(Bmks, 3) = vs
+            BmkList.Items.Add(Cartile(carte.SelectedIndex, 3) & ChrW(ascii(22)) & cp & vers & " ; " & tr & ChrW(ascii(2)))
+            BmkList.SelectedIndex = Bmks
+            salveaza.Enabled = True : view.Enabled = True : delall.Enabled = True : extrage.Enabled = True
         End If
     End Sub
 
-    Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs) Handles qGoBtn.Click
+    Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs) Handles extrage.Click
         Dim k As Integer, bmk As String
         ' Setting "first_load" stops history entries from being recorded while the selection
         ' moves.
-        status = "first_load" : bmk = findL.SelectedIndex
-        If findL.Items.Count > 0 And bmk <> -1 Then
-            If bmk < findL.Items.Count - 1 Then
+        status = "first_load" : bmk = BmkList.SelectedIndex
+        If BmkList.Items.Count > 0 And bmk <> -1 Then
+            If bmk < BmkList.Items.Count - 1 Then
                 ' Shifts later rows up one place so BmkTab indexes stay aligned with the list
                 ' after RemoveAt.
-                For k = bmk To findL.Items.Count - 1
+                For k = bmk To BmkList.Items.Count - 1
                     BmkTab(k, 0) = BmkTab(k + 1, 0) : BmkTab(k, 1) = BmkTab(k + 1, 1) : BmkTab(k, 2) = BmkTab(k + 1, 2) : BmkTab(k, 3) = BmkTab(k + 1, 3)
                 Next
             End If
-            findL.Items.RemoveAt(bmk)
+            BmkList.Items.RemoveAt(bmk)
             ' Keeps the same position selected, or the new last item if the last one was removed.
-            If bmk < findL.Items.Count Then
-                findL.SelectedIndex = bmk
+            If bmk < BmkList.Items.Count Then
+                BmkList.SelectedIndex = bmk
             Else
-                If findL.Items.Count > 0 Then
-                    findL.SelectedIndex = bmk - 1
+                If BmkList.Items.Count > 0 Then
+                    BmkList.SelectedIndex = bmk - 1
                 End If
             End If
         End If
-        If findL.Items.Count = 0 Then
-            nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False
+        If BmkList.Items.Count = 0 Then
+            salveaza.Enabled = False : view.Enabled = False : delall.Enabled = False : extrage.Enabled = False
         End If
     End Sub
 
-    Private Sub bmk_clear(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateBtn.Click
-        If findL.Items.Count > 0 Then
+    Private Sub bmk_clear(ByVal sender As Object, ByVal e As System.EventArgs) Handles delall.Click
+        If BmkList.Items.Count > 0 Then
             r = MsgBox("Stergeti toate `CARTILE DE VEGHERE` ?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "RoBible")
             ' Cancel keeps everything. Both Yes and No clear the list, and only Yes runs
             ' SaveList first.
             If r = vbCancel Then
                 Browser_New.Focus() : Exit Sub
             ElseIf r = vbYes Then
-                SaveList(nPrev, Nothing)
+                SaveList(salveaza, Nothing)
             End If
-            findL.Items.Clear()
+            BmkList.Items.Clear()
         End If
-        nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False : unpin.Enabled = False : pinned.Enabled = False
+        salveaza.Enabled = False : view.Enabled = False : delall.Enabled = False : extrage.Enabled = False : MoveDn.Enabled = False : MoveUp.Enabled = False
         Browser_New.Focus()
     End Sub
 End Class

@@ -100,7 +100,7 @@ Partial Public Class RBForm
             BibTab(contor, 0) = Path.GetFileName(szItem)
             BibTab(contor, 1) = T1
             contor += 1
-            savedL.Items.Add(T1)
+            traducere.Items.Add(T1)
             If T1 = "KJV" Then
                 flg = 1
             End If
@@ -144,108 +144,108 @@ Partial Public Class RBForm
         If LaunchSplash = String.Empty Then LaunchSplash = "1"
         If LaunchSearchHelp = String.Empty Then LaunchSearchHelp = "1"
         If LaunchReadingHelp = String.Empty Then LaunchReadingHelp = "1"
-        CheckBox_opt2.Checked = Not (Val(LaunchSplash) = 0)
-        CheckBox_opt1.Checked = Not (Val(LaunchSearchHelp) = 0)
-        CheckBox_opt6.Checked = Not (Val(LaunchReadingHelp) = 0)
+        paragrafe.Checked = Not (Val(LaunchSplash) = 0)
+        titluri.Checked = Not (Val(LaunchSearchHelp) = 0)
+        note.Checked = Not (Val(LaunchReadingHelp) = 0)
         If (Me.Browser_New.Document Is Nothing) Then
             Me.Browser_New.DocumentText = "<html>"
         End If
-        Me.classCombo.Items.Add("Quick selection")
-        Me.classCombo.Items.Add("Only Old Test.")
-        Me.classCombo.Items.Add("Only New Test.")
-        Me.classCombo.Items.Add("All Bible")
+        Me.domeniul.Items.Add("Quick selection")
+        Me.domeniul.Items.Add("Only Old Test.")
+        Me.domeniul.Items.Add("Only New Test.")
+        Me.domeniul.Items.Add("All Bible")
         ' SelectedIndex = 0 is valid only after the items above are added; on an empty list it
         ' throws.
-        Me.classCombo.SelectedIndex = 0
-        Me.Chapter_f.Items.Add("Higher")
-        Me.Chapter_f.Items.Add("Middle")
-        Me.Chapter_f.Items.Add("Elementary")
-        Me.Chapter_f.SelectedIndex = 0
+        Me.domeniul.SelectedIndex = 0
+        Me.SursaCpy.Items.Add("Higher")
+        Me.SursaCpy.Items.Add("Middle")
+        Me.SursaCpy.Items.Add("Elementary")
+        Me.SursaCpy.SelectedIndex = 0
         ' The second argument is the initial checked state of each collection entry.
-        Me.Verses_f.Items.Add("Dictionary", True)
-        Me.Verses_f.Items.Add("Commentates BC", False)
-        Me.Verses_f.Items.Add("Commentates HR", False)
-        Me.Verses_f.Items.Add("Bible History", True)
-        Me.Verses_f.Items.Add("Atlas BC", False)
-        Me.Verses_f.Items.Add("Treasure of wisdom RG", False)
-        Me.Verses_f.Items.Add("Treasure of wisdom FR", True)
-        Me.Verses_f.Items.Add("Overview of the Bible RJ", True)
-        Me.Verses_f.Items.Add("Synopsis 2v", False)
+        Me.FormaCpy.Items.Add("Dictionary", True)
+        Me.FormaCpy.Items.Add("Commentates BC", False)
+        Me.FormaCpy.Items.Add("Commentates HR", False)
+        Me.FormaCpy.Items.Add("Bible History", True)
+        Me.FormaCpy.Items.Add("Atlas BC", False)
+        Me.FormaCpy.Items.Add("Treasure of wisdom RG", False)
+        Me.FormaCpy.Items.Add("Treasure of wisdom FR", True)
+        Me.FormaCpy.Items.Add("Overview of the Bible RJ", True)
+        Me.FormaCpy.Items.Add("Synopsis 2v", False)
 
         ' Handlers called directly here get Nothing for sender and e, so they must not rely on
         ' either.
-        Cls(Nothing, Nothing)
-        Me.BkTips_toolTip.SetToolTip(Me.savedL, "Choose the target translation to read")
-        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt2, "Launch RoBible with splash")
-        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt1, "Launch RoBible with help page on search")
-        Me.BkTips_toolTip.SetToolTip(Me.CheckBox_opt6, "Launch RoBible with help page on reading")
-        Me.BkTips_toolTip.SetToolTip(Me.Button6, "Print current page")
-        Me.BkTips_toolTip.SetToolTip(Me.clr_f, "Help on using this appliaction")
-        Me.BkTips_toolTip.SetToolTip(Me.Version_f, "Select a bible book")
-        Me.BkTips_toolTip.SetToolTip(Me.Book_f, "Select a chapter to open")
-        Me.BkTips_toolTip.SetToolTip(Me.Search_F, "Type the verse to start reading")
-        Me.BkTips_toolTip.SetToolTip(Me.quickGo, "Start searching text")
-        Me.BkTips_toolTip.SetToolTip(Me.Dn_Back, "Save your favorites bible book to a file")
-        Me.BkTips_toolTip.SetToolTip(Me.LoadBox_f, "Goto a certain Page from last search")
+        SursaCpy_SelectedIndexChanged(Nothing, Nothing)
+        Me.BkTips_toolTip.SetToolTip(Me.traducere, "Choose the target translation to read")
+        Me.BkTips_toolTip.SetToolTip(Me.paragrafe, "Launch RoBible with splash")
+        Me.BkTips_toolTip.SetToolTip(Me.titluri, "Launch RoBible with help page on search")
+        Me.BkTips_toolTip.SetToolTip(Me.note, "Launch RoBible with help page on reading")
+        Me.BkTips_toolTip.SetToolTip(Me.copiaza, "Print current page")
+        Me.BkTips_toolTip.SetToolTip(Me.ajutor, "Help on using this appliaction")
+        Me.BkTips_toolTip.SetToolTip(Me.carte, "Select a bible book")
+        Me.BkTips_toolTip.SetToolTip(Me.cap, "Select a chapter to open")
+        Me.BkTips_toolTip.SetToolTip(Me.ver, "Type the verse to start reading")
+        Me.BkTips_toolTip.SetToolTip(Me.cautare, "Start searching text")
+        Me.BkTips_toolTip.SetToolTip(Me.back, "Save your favorites bible book to a file")
+        Me.BkTips_toolTip.SetToolTip(Me.Referinta, "Goto a certain Page from last search")
         Me.BkTips_toolTip.SetToolTip(Me.fullSearch, "Type the text to search for")
-        Me.BkTips_toolTip.SetToolTip(Me.Button5, "Start reading")
+        Me.BkTips_toolTip.SetToolTip(Me.afiseaza, "Start reading")
         Me.BkTips_toolTip.SetToolTip(Me.Dn_f, "Open the next bible book")
-        Me.BkTips_toolTip.SetToolTip(Me.classCombo, "Choose the Bible Test. to search on")
-        Me.BkTips_toolTip.SetToolTip(Me.Dn_Mods, "Save your favorites bible book to a file")
+        Me.BkTips_toolTip.SetToolTip(Me.domeniul, "Choose the Bible Test. to search on")
+        Me.BkTips_toolTip.SetToolTip(Me.forward, "Save your favorites bible book to a file")
         Me.BkTips_toolTip.SetToolTip(Me.Dn_Up_F, "Open the previous bible book")
-        Me.BkTips_toolTip.SetToolTip(Me.Conf_f, "Go to the previous chapter")
-        Me.BkTips_toolTip.SetToolTip(Me.ConfD_f, "Go to the next chapter")
-        Me.BkTips_toolTip.SetToolTip(Me.Chapter_f, " Choose between SDA teaching levels")
+        Me.BkTips_toolTip.SetToolTip(Me.PrevCap, "Go to the previous chapter")
+        Me.BkTips_toolTip.SetToolTip(Me.NextCap, "Go to the next chapter")
+        Me.BkTips_toolTip.SetToolTip(Me.SursaCpy, " Choose between SDA teaching levels")
         Me.BkTips_toolTip.SetToolTip(Me.charsCb, "Active the favorites bible book")
         Me.BkTips_toolTip.SetToolTip(Me.wordsCb, "Active the second favorites bible book")
-        Me.BkTips_toolTip.SetToolTip(Me.Verses_f, "Select the Quick find colection")
-        Me.BkTips_toolTip.SetToolTip(Me.exitBtn, "Download the current Sabbath School Lesson")
-        Me.BkTips_toolTip.SetToolTip(Me.bc_f, "Type the verse's position in the SDA lesson")
-        Me.BkTips_toolTip.SetToolTip(Me.vc_f, "Shows the current SDA Lesson")
-        Me.BkTips_toolTip.SetToolTip(Me.findL, "Read availible SDA Lessons")
-        Me.BkTips_toolTip.SetToolTip(Me.Dn_Boxes, "Jump to a certain comment")
-        Me.BkTips_toolTip.SetToolTip(Me.seedBtn, "")
-        Me.BkTips_toolTip.SetToolTip(Me.nPrev, "")
-        Me.BkTips_toolTip.SetToolTip(Me.nNext, "")
+        Me.BkTips_toolTip.SetToolTip(Me.FormaCpy, "Select the Quick find colection")
+        Me.BkTips_toolTip.SetToolTip(Me.addall, "Download the current Sabbath School Lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.ver1, "Type the verse's position in the SDA lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.ver2, "Shows the current SDA Lesson")
+        Me.BkTips_toolTip.SetToolTip(Me.BmkList, "Read availible SDA Lessons")
+        Me.BkTips_toolTip.SetToolTip(Me.HistList, "Jump to a certain comment")
+        Me.BkTips_toolTip.SetToolTip(Me.incarca, "")
+        Me.BkTips_toolTip.SetToolTip(Me.salveaza, "")
+        Me.BkTips_toolTip.SetToolTip(Me.view, "")
         Me.BkTips_toolTip.SetToolTip(Me.remove_savedL, "")
-        Me.BkTips_toolTip.SetToolTip(Me.UpdateBtn, "")
-        Me.BkTips_toolTip.SetToolTip(Me.qGoBtn, "")
-        Me.BkTips_toolTip.SetToolTip(Me.pinned, "")
-        Me.BkTips_toolTip.SetToolTip(Me.clr_savedL, "")
-        Me.BkTips_toolTip.SetToolTip(Me.unpin, "")
+        Me.BkTips_toolTip.SetToolTip(Me.delall, "")
+        Me.BkTips_toolTip.SetToolTip(Me.extrage, "")
+        Me.BkTips_toolTip.SetToolTip(Me.MoveUp, "")
+        Me.BkTips_toolTip.SetToolTip(Me.adauga, "")
+        Me.BkTips_toolTip.SetToolTip(Me.MoveDn, "")
 
 
         ' A missing LastBookCol reads as 0 through Val, which takes the first-run path.
         b = Val(ReadIniData(IniFile, "Fonts", "LastBookCol"))
         If b < 1 Then
             'No collection exist in the ini file
-            PictureBox2_Click(Nothing, Nothing)
+            charsCb_CheckedChanged(Nothing, Nothing)
             setTranslation()
-            Me.clr_f.Text = "Default"
+            Me.ajutor.Text = "Default"
         Else
             ' When an ASV file is installed, this branch replaces the saved translation with ASV
-            ' and calls cari_Click instead of showing the passage.
+            ' and calls Referinta_TextChanged instead of showing the passage.
             If Verificare = 1 Then
                 tr = "ASV"
                 setTranslation()
                 setBook()
                 ' The saved chapter and verse are restored only when R is not -1 after setBook.
                 If R <> -1 Then
-                    Me.Version_f.Text = bk
-                    Me.Book_f.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
-                    Me.Search_F.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                    Me.carte.Text = bk
+                    Me.cap.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.ver.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
                 End If
-                cari_Click(Nothing, Nothing)
+                Referinta_TextChanged(Nothing, Nothing)
             Else
                 setTranslation()
                 setBook()
                 If R <> -1 Then
-                    Me.Version_f.Text = bk
-                    Me.Book_f.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
-                    Me.Search_F.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
-                    ' Button5 is passed as sender, so the handler sees this call as coming from the
+                    Me.carte.Text = bk
+                    Me.cap.Text = ReadIniData(IniFile, "Fonts", "LastChapterSaved")
+                    Me.ver.Text = ReadIniData(IniFile, "Fonts", "LastVerseSaved")
+                    ' afiseaza is passed as sender, so the handler sees this call as coming from the
                     ' read button.
-                    Me.afiseaza_Click(Me.Button5, Nothing)
+                    Me.afiseaza_Click(Me.afiseaza, Nothing)
                 End If
             End If
         End If
@@ -258,21 +258,21 @@ Partial Public Class RBForm
         Try
 
             WriteIniData(IniFile, "Fonts", "LastBibleSelected", tr)
-            WriteIniData(IniFile, "Fonts", "LastChapterSaved", Me.Book_f.Text)
-            WriteIniData(IniFile, "Fonts", "LastVerseSaved", Me.Search_F.Text)
-            WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.CheckBox_opt2.Checked))
-            WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.CheckBox_opt1.Checked))
-            WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.CheckBox_opt6.Checked))
+            WriteIniData(IniFile, "Fonts", "LastChapterSaved", Me.cap.Text)
+            WriteIniData(IniFile, "Fonts", "LastVerseSaved", Me.ver.Text)
+            WriteIniData(IniFile, "Fonts", "LaunchSplash", Val(Me.paragrafe.Checked))
+            WriteIniData(IniFile, "Fonts", "LaunchHelpSearch", Val(Me.titluri.Checked))
+            WriteIniData(IniFile, "Fonts", "HelpReadingLaunch", Val(Me.note.Checked))
             dbConnection.Close()
             ' SelectedIndex is -1 when no book is selected. In that case the index is outside
             ' Cartile's range and the line throws, so it comes last, after every other setting.
-            WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.Version_f.SelectedIndex, 4))
+            WriteIniData(IniFile, "Fonts", "LastBookCol", Cartile(Me.carte.SelectedIndex, 4))
 
         Catch ex As Exception
 
         End Try
     End Sub
-    Sub iesire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Sub iesire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles inchide.Click
         Me.Close()
     End Sub
 End Class

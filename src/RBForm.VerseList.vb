@@ -10,15 +10,15 @@ Partial Public Class RBForm
     ''' Replaces the list with the current search hits after offering to save it. Only 1 to 2000
     ''' hits are taken; otherwise the list is left unchanged.
     ''' </summary>
-    Private Sub AddResultsToList(ByVal sender As Object, ByVal e As EventArgs) Handles exitBtn.Click
+    Private Sub AddResultsToList(ByVal sender As Object, ByVal e As EventArgs) Handles addall.Click
         If gasite > 0 And gasite < 2001 Then
-            If findL.Items.Count > 0 Then
+            If BmkList.Items.Count > 0 Then
                 ' The two button styles add up to 3, the Yes/No/Cancel set, so 2 is Cancel and 6
                 ' is Yes. No clears the list without saving.
                 r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
                 If r = 2 Then GoTo FocusText
-                If r = 6 Then SaveList(nPrev, Nothing)
-                findL.Items.Clear()
+                If r = 6 Then SaveList(salveaza, Nothing)
+                BmkList.Items.Clear()
             End If
             ' Row x of BmkTab must describe list item x. ShowList, SaveList and the move handlers
             ' all index both by the same position.
@@ -33,24 +33,24 @@ Partial Public Class RBForm
                         pr = Cartile(y, 3) : Exit For
                     End If
                 Next
-                findL.Items.Add(pr + ai(2131586522) + FoundTab(x, 1) + ai(2131586142) + FoundTab(x, 2) + ai(2131580444) + tr + ai(2131580423))
+                BmkList.Items.Add(pr + ai(2131586522) + FoundTab(x, 1) + ai(2131586142) + FoundTab(x, 2) + ai(2131580444) + tr + ai(2131580423))
             Next
-            nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True : unpin.Enabled = True : pinned.Enabled = True
+            salveaza.Enabled = True : view.Enabled = True : delall.Enabled = True : extrage.Enabled = True : MoveDn.Enabled = True : MoveUp.Enabled = True
         End If
 ' Cancel jumps here, leaving the list and BmkTab as they were.
 FocusText:
         Browser_New.Focus()
     End Sub
-    Private Sub ShowList(ByVal sender As Object, ByVal e As EventArgs) Handles nNext.Click
+    Private Sub ShowList(ByVal sender As Object, ByVal e As EventArgs) Handles view.Click
         txt = String.Empty
         status = ai(2131580431)
         Dn_Progress.Visible = True
-        If findL.Items.Count > 0 Then
-            For y As Integer = 0 To findL.Items.Count - 1
+        If BmkList.Items.Count > 0 Then
+            For y As Integer = 0 To BmkList.Items.Count - 1
                 ' VB's / divides as floating point, and the result is rounded into the progress
                 ' value, so 1 of 3 items gives 33. The last pass shows less than 100, e.g. 75 for
                 ' four items.
-                Dn_Progress.Value = (y * 100) / findL.Items.Count
+                Dn_Progress.Value = (y * 100) / BmkList.Items.Count
                 ' Each row carries its own translation, so it is applied again for every row.
                 tr = BmkTab(y, 0) : setTranslation()
                 b = BmkTab(y, 1)
@@ -93,7 +93,7 @@ FocusText:
             txt = Replace(txt, ai(2131585763), ai(2131586522))
             txt = Replace(txt, ai(2131579945), ai(2131586348))
             txt = Replace(txt, ai(2131585054), String.Empty)
-            findW.Text = String.Empty
+            RefSrc.Text = String.Empty
             SuspendLayout()
             HtmlDoc = Browser_New.Document.OpenNew(True)
             HtmlDoc = Browser_New.Document.OpenNew(True)
@@ -109,8 +109,8 @@ FocusText:
     ''' <summary>
     ''' When the list is empty, no dialog is shown and nothing is written.
     ''' </summary>
-    Private Sub SaveList(ByVal sender As Object, ByVal e As EventArgs) Handles nPrev.Click
-        Bmks = findL.Items.Count
+    Private Sub SaveList(ByVal sender As Object, ByVal e As EventArgs) Handles salveaza.Click
+        Bmks = BmkList.Items.Count
         If Bmks > 0 Then
             Dim sfd As New SaveFileDialog()
             Dim vvvx As String
@@ -132,32 +132,32 @@ FocusText:
                 ' One key per row, with the index appended to a fixed prefix. The value joins
                 ' translation, book, chapter and verse with one separator, the layout OpenList
                 ' splits back into four parts.
-                For x As Integer = 0 To findL.Items.Count - 1
+                For x As Integer = 0 To BmkList.Items.Count - 1
                     vvvx = BmkTab(x, 0) : bk = BmkTab(x, 1) : cp = BmkTab(x, 2) : vs = BmkTab(x, 3)
                     WriteIniData(fis, ai(2131579665), ai(2131579117) & x, vvvx + ai(2131586142) + bk + ai(2131586142) + cp + ai(2131586142) + vs)
                 Next
                 ' The combined-format reader stops at the first empty value, so this entry marks
                 ' the end even if higher-numbered keys exist in the file.
-                WriteIniData(fis, ai(2131579665), ai(2131579117) & findL.Items.Count, String.Empty)
+                WriteIniData(fis, ai(2131579665), ai(2131579117) & BmkList.Items.Count, String.Empty)
                 Dn_SLabel.Text = ai(2131579092) + numefis + ai(2131579081)
             End If
         End If
         Browser_New.Focus()
     End Sub
-    Private Sub OpenList(ByVal sender As Object, ByVal e As EventArgs) Handles seedBtn.Click
+    Private Sub OpenList(ByVal sender As Object, ByVal e As EventArgs) Handles incarca.Click
         Dim open As New OpenFileDialog()
         Dim lin As Integer = 0
         Dim fols As String
         Dim myString() As String
-        If findL.Items.Count > 0 Then
+        If BmkList.Items.Count > 0 Then
             r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
             ' Cancel leaves the list and its buttons as they were. Any other answer clears the
             ' list, even if the file dialog is then cancelled.
             If r = 2 Then Exit Sub
-            If r = 6 Then SaveList(nPrev, Nothing)
-            findL.Items.Clear()
+            If r = 6 Then SaveList(salveaza, Nothing)
+            BmkList.Items.Clear()
         End If
-        nPrev.Enabled = False : nNext.Enabled = False : UpdateBtn.Enabled = False : qGoBtn.Enabled = False : unpin.Enabled = False : pinned.Enabled = False
+        salveaza.Enabled = False : view.Enabled = False : delall.Enabled = False : extrage.Enabled = False : MoveDn.Enabled = False : MoveUp.Enabled = False
 
         open.Filter = ai(2131579649)
         open.FilterIndex = 1
@@ -351,7 +351,7 @@ AddEntry:
             ' A verse of zero or empty adds nothing. Chapter "3" with verse "16" shows as 3,
             ' separator, 16.
             If Not Val(vs) = 0 Then vers = ai(2131586142) + vs
-            findL.Items.Add(pr + ai(2131586522) + cp + vers + ai(2131580444) + tr + ai(2131580423))
+            BmkList.Items.Add(pr + ai(2131586522) + cp + vers + ai(2131580444) + tr + ai(2131580423))
             lin += 1
             ' Reads at most indexes 0 to 2000. AddResultsToList likewise accepts at most 2000
             ' results.
@@ -360,18 +360,18 @@ ListLoaded:
             Dn_SLabel.Text = ai(2131581559)
             ' All enabling statements belong to the single-line If. The move buttons stay disabled
             ' here; the selection handler enables them.
-            If lin > 0 Then nPrev.Enabled = True : nNext.Enabled = True : UpdateBtn.Enabled = True : qGoBtn.Enabled = True
+            If lin > 0 Then salveaza.Enabled = True : view.Enabled = True : delall.Enabled = True : extrage.Enabled = True
         End If
         Browser_New.Focus()
     End Sub
-    Private Sub BookmarkList_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles findL.KeyPress
+    Private Sub BookmarkList_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles BmkList.KeyPress
         status = ai(2131580431)
         ' Enter is marked handled so the list box does not process it, then it acts like a
         ' double-click.
-        If e.KeyChar = ChrW(13) Then e.Handled = True : BookmarkList_DoubleClick(findL, Nothing)
+        If e.KeyChar = ChrW(13) Then e.Handled = True : BookmarkList_DoubleClick(BmkList, Nothing)
     End Sub
-    Private Sub BookmarkList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles findL.SelectedIndexChanged
-        poz = findL.SelectedIndex
+    Private Sub BookmarkList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BmkList.SelectedIndexChanged
+        poz = BmkList.SelectedIndex
         ' -1 means no item is selected, e.g. after the list is cleared.
         If poz = -1 Then Exit Sub
 
@@ -380,33 +380,33 @@ ListLoaded:
         b = Val(BmkTab(poz, 1)) : setBook()
 
         If Not r = -1 Then
-            Version_f.Text = bk : Book_f.Text = BmkTab(poz, 2) : Search_F.Text = BmkTab(poz, 3)
+            carte.Text = bk : cap.Text = BmkTab(poz, 2) : ver.Text = BmkTab(poz, 3)
         End If
         ' With a single item, both move buttons end up disabled.
-        If findL.SelectedIndex = 0 Then
-            pinned.Enabled = False
+        If BmkList.SelectedIndex = 0 Then
+            MoveUp.Enabled = False
         Else
-            pinned.Enabled = True
+            MoveUp.Enabled = True
         End If
-        If findL.SelectedIndex = findL.Items.Count - 1 Then
-            unpin.Enabled = False
+        If BmkList.SelectedIndex = BmkList.Items.Count - 1 Then
+            MoveDn.Enabled = False
         Else
-            unpin.Enabled = True
+            MoveDn.Enabled = True
         End If
     End Sub
     Private Sub SetLoadingStatus(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load, Me.FormClosing
         status = ai(2131580431)
     End Sub
-    Private Sub BookmarkList_DoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles findL.MouseDoubleClick
-        poz = findL.SelectedIndex
+    Private Sub BookmarkList_DoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles BmkList.MouseDoubleClick
+        poz = BmkList.SelectedIndex
         If poz = -1 Then Exit Sub
         status = ai(2131580923)
-        afiseaza_Click(Button5, Nothing)
+        afiseaza_Click(afiseaza, Nothing)
     End Sub
-    Private Sub MoveUp(ByVal sender As Object, ByVal e As EventArgs) Handles pinned.Click
-        If findL.Items.Count > 1 Then
+    Private Sub MoveUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MoveUp.Click
+        If BmkList.Items.Count > 1 Then
             Dim pox As Integer
-            pox = findL.SelectedIndex
+            pox = BmkList.SelectedIndex
             status = ai(2131580431)
             ' pox > 0 rules out both no selection (-1) and the top item.
             If pox > 0 Then
@@ -425,20 +425,20 @@ ListLoaded:
 
                 ' The list item moves with its BmkTab row to keep both in the same order, and the
                 ' selection follows the moved item.
-                ref = findL.Items(pox)
-                findL.Items(pox) = findL.Items(pox - 1)
-                findL.Items(pox - 1) = ref
-                findL.SelectedIndex = pox - 1
+                ref = BmkList.Items(pox)
+                BmkList.Items(pox) = BmkList.Items(pox - 1)
+                BmkList.Items(pox - 1) = ref
+                BmkList.SelectedIndex = pox - 1
             End If
         End If
     End Sub
-    Private Sub MoveDown(ByVal sender As Object, ByVal e As EventArgs) Handles unpin.Click
-        If findL.Items.Count > 1 Then
+    Private Sub MoveDn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MoveDn.Click
+        If BmkList.Items.Count > 1 Then
             Dim pox As Integer
-            pox = findL.SelectedIndex
+            pox = BmkList.SelectedIndex
             status = ai(2131580431)
             ' This needs a selection that is not the last item; -1 means nothing is selected.
-            If pox >= 0 And pox < findL.Items.Count - 1 Then
+            If pox >= 0 And pox < BmkList.Items.Count - 1 Then
                 tr = BmkTab(pox, 0) : bk = BmkTab(pox, 1) : cp = BmkTab(pox, 2) : vs = BmkTab(pox, 3)
                 BmkTab(pox, 0) = BmkTab(pox + 1, 0)
                 BmkTab(pox, 1) = BmkTab(pox + 1, 1)
@@ -449,10 +449,10 @@ ListLoaded:
                 BmkTab(pox + 1, 2) = cp
                 BmkTab(pox + 1, 3) = vs
 
-                ref = findL.Items(pox)
-                findL.Items(pox) = findL.Items(pox + 1)
-                findL.Items(pox + 1) = ref
-                findL.SelectedIndex = pox + 1
+                ref = BmkList.Items(pox)
+                BmkList.Items(pox) = BmkList.Items(pox + 1)
+                BmkList.Items(pox + 1) = ref
+                BmkList.SelectedIndex = pox + 1
             End If
         End If
     End Sub

@@ -8,53 +8,53 @@ Partial Class RBForm
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim formResources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(RBForm))
-        Me.Button1 = New System.Windows.Forms.Button
-        Me.Button5 = New System.Windows.Forms.Button
-        Me.Book_f = New System.Windows.Forms.ComboBox
-        Me.bc_f = New System.Windows.Forms.TextBox
-        Me.vc_f = New System.Windows.Forms.TextBox
-        Me.Chapter_f = New System.Windows.Forms.ComboBox
-        Me.Conf_f = New System.Windows.Forms.Button
-        Me.ConfD_f = New System.Windows.Forms.Button
-        Me.Button6 = New System.Windows.Forms.Button
+        Me.inchide = New System.Windows.Forms.Button
+        Me.afiseaza = New System.Windows.Forms.Button
+        Me.cap = New System.Windows.Forms.ComboBox
+        Me.ver1 = New System.Windows.Forms.TextBox
+        Me.ver2 = New System.Windows.Forms.TextBox
+        Me.SursaCpy = New System.Windows.Forms.ComboBox
+        Me.PrevCap = New System.Windows.Forms.Button
+        Me.NextCap = New System.Windows.Forms.Button
+        Me.copiaza = New System.Windows.Forms.Button
         Me.D_L = New System.Windows.Forms.Label
         Me.C_L = New System.Windows.Forms.Label
         Me.O_L = New System.Windows.Forms.Label
         Me.T_L = New System.Windows.Forms.Label
         Me.Dn_Up_F = New System.Windows.Forms.Button
         Me.Dn_f = New System.Windows.Forms.Button
-        Me.LoadBox_f = New System.Windows.Forms.TextBox
-        Me.Search_F = New System.Windows.Forms.TextBox
-        Me.Version_f = New System.Windows.Forms.ComboBox
+        Me.Referinta = New System.Windows.Forms.TextBox
+        Me.ver = New System.Windows.Forms.TextBox
+        Me.carte = New System.Windows.Forms.ComboBox
         Me.CMVers_l = New System.Windows.Forms.Label
         Me.Score_l = New System.Windows.Forms.Label
         Me.Search_l = New System.Windows.Forms.Label
         Me.Goto_l = New System.Windows.Forms.Label
-        Me.Verses_f = New System.Windows.Forms.CheckedListBox
-        Me.Tools_l = New System.Windows.Forms.Label
+        Me.FormaCpy = New System.Windows.Forms.CheckedListBox
+        Me.RefCopy = New System.Windows.Forms.Label
         Me.VerseLM_l = New System.Windows.Forms.Label
         Me.Parables_l = New System.Windows.Forms.Label
         Me.fullSearch = New System.Windows.Forms.TextBox
         Me.caseCb = New System.Windows.Forms.CheckBox
         Me.wordsCb = New System.Windows.Forms.CheckBox
         Me.charsCb = New System.Windows.Forms.CheckBox
-        Me.classCombo = New System.Windows.Forms.ComboBox
-        Me.exitBtn = New System.Windows.Forms.Button
-        Me.qGoBtn = New System.Windows.Forms.Button
-        Me.nNext = New System.Windows.Forms.Button
-        Me.nPrev = New System.Windows.Forms.Button
-        Me.UpdateBtn = New System.Windows.Forms.Button
-        Me.findL = New System.Windows.Forms.ListBox
-        Me.seedBtn = New System.Windows.Forms.Button
-        Me.pinned = New System.Windows.Forms.Button
-        Me.unpin = New System.Windows.Forms.Button
-        Me.clr_savedL = New System.Windows.Forms.Button
+        Me.domeniul = New System.Windows.Forms.ComboBox
+        Me.addall = New System.Windows.Forms.Button
+        Me.extrage = New System.Windows.Forms.Button
+        Me.view = New System.Windows.Forms.Button
+        Me.salveaza = New System.Windows.Forms.Button
+        Me.delall = New System.Windows.Forms.Button
+        Me.BmkList = New System.Windows.Forms.ListBox
+        Me.incarca = New System.Windows.Forms.Button
+        Me.MoveUp = New System.Windows.Forms.Button
+        Me.MoveDn = New System.Windows.Forms.Button
+        Me.adauga = New System.Windows.Forms.Button
         Me.remove_savedL = New System.Windows.Forms.Button
-        Me.savedL = New System.Windows.Forms.ListBox
+        Me.traducere = New System.Windows.Forms.ListBox
         Me.Label1 = New System.Windows.Forms.Label
-        Me.clr_f = New System.Windows.Forms.Button
-        Me.findW = New System.Windows.Forms.TextBox
-        Me.quickGo = New System.Windows.Forms.Button
+        Me.ajutor = New System.Windows.Forms.Button
+        Me.RefSrc = New System.Windows.Forms.TextBox
+        Me.cautare = New System.Windows.Forms.Button
         Me.Browser_New = New System.Windows.Forms.WebBrowser
         Me.BrowserMenu = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.Copy_B = New System.Windows.Forms.ToolStripMenuItem
@@ -63,15 +63,15 @@ Partial Class RBForm
         Me.Dn_Status = New System.Windows.Forms.StatusStrip
         Me.Dn_SLabel = New System.Windows.Forms.ToolStripStatusLabel
         Me.Dn_Progress = New System.Windows.Forms.ToolStripProgressBar
-        Me.UpdateLabel = New System.Windows.Forms.ToolStripStatusLabel
-        Me.Dn_Mods = New System.Windows.Forms.Button
-        Me.Dn_Back = New System.Windows.Forms.Button
-        Me.Dn_Boxes = New System.Windows.Forms.ListBox
+        Me.WebAddress = New System.Windows.Forms.ToolStripStatusLabel
+        Me.forward = New System.Windows.Forms.Button
+        Me.back = New System.Windows.Forms.Button
+        Me.HistList = New System.Windows.Forms.ListBox
         Me.Dn_Panel_01 = New System.Windows.Forms.Panel
         Me.Label19 = New System.Windows.Forms.Label
-        Me.CheckBox_opt6 = New System.Windows.Forms.CheckBox
-        Me.CheckBox_opt1 = New System.Windows.Forms.CheckBox
-        Me.CheckBox_opt2 = New System.Windows.Forms.CheckBox
+        Me.note = New System.Windows.Forms.CheckBox
+        Me.titluri = New System.Windows.Forms.CheckBox
+        Me.paragrafe = New System.Windows.Forms.CheckBox
         Me.Dn_Panel_02 = New System.Windows.Forms.Panel
         Me.Label9 = New System.Windows.Forms.Label
         Me.Dn_Edit_Cat = New System.Windows.Forms.Panel
@@ -95,99 +95,99 @@ Partial Class RBForm
         Me.Panel18.SuspendLayout()
         Me.SuspendLayout()
         '
-        'Button1
+        'inchide
         '
-        Me.Button1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.Button1.BackColor = System.Drawing.SystemColors.Control
-        Me.Button1.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Button1.Location = New System.Drawing.Point(946, 228)
-        Me.Button1.Name = Resources.GetText(2131588686)
-        Me.Button1.Size = New System.Drawing.Size(65, 29)
-        Me.Button1.TabIndex = 8
-        Me.Button1.Text = Resources.GetText(2131588668)
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.inchide.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.inchide.BackColor = System.Drawing.SystemColors.Control
+        Me.inchide.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.inchide.Location = New System.Drawing.Point(946, 228)
+        Me.inchide.Name = Resources.GetText(2131588686)
+        Me.inchide.Size = New System.Drawing.Size(65, 29)
+        Me.inchide.TabIndex = 8
+        Me.inchide.Text = Resources.GetText(2131588668)
+        Me.inchide.UseVisualStyleBackColor = True
         '
-        'Button5
+        'afiseaza
         '
-        Me.Button5.BackColor = System.Drawing.SystemColors.Control
-        Me.Button5.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Button5.Location = New System.Drawing.Point(31, 177)
-        Me.Button5.Name = Resources.GetText(2131588649)
-        Me.Button5.Size = New System.Drawing.Size(85, 29)
-        Me.Button5.TabIndex = 8
-        Me.Button5.Text = Resources.GetText(2131588638)
-        Me.Button5.UseVisualStyleBackColor = True
+        Me.afiseaza.BackColor = System.Drawing.SystemColors.Control
+        Me.afiseaza.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.afiseaza.Location = New System.Drawing.Point(31, 177)
+        Me.afiseaza.Name = Resources.GetText(2131588649)
+        Me.afiseaza.Size = New System.Drawing.Size(85, 29)
+        Me.afiseaza.TabIndex = 8
+        Me.afiseaza.Text = Resources.GetText(2131588638)
+        Me.afiseaza.UseVisualStyleBackColor = True
         '
-        'Book_f
+        'cap
         '
-        Me.Book_f.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
-        Me.Book_f.FormattingEnabled = True
-        Me.Book_f.Location = New System.Drawing.Point(7, 117)
-        Me.Book_f.MaxDropDownItems = 15
-        Me.Book_f.MaxLength = 3
-        Me.Book_f.Name = Resources.GetText(2131589096)
-        Me.Book_f.Size = New System.Drawing.Size(60, 21)
-        Me.Book_f.TabIndex = 2
+        Me.cap.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
+        Me.cap.FormattingEnabled = True
+        Me.cap.Location = New System.Drawing.Point(7, 117)
+        Me.cap.MaxDropDownItems = 15
+        Me.cap.MaxLength = 3
+        Me.cap.Name = Resources.GetText(2131589096)
+        Me.cap.Size = New System.Drawing.Size(60, 21)
+        Me.cap.TabIndex = 2
         '
-        'bc_f
+        'ver1
         '
-        Me.bc_f.Location = New System.Drawing.Point(42, 76)
-        Me.bc_f.MaxLength = 3
-        Me.bc_f.Name = Resources.GetText(2131589074)
-        Me.bc_f.Size = New System.Drawing.Size(40, 20)
-        Me.bc_f.TabIndex = 1
-        Me.bc_f.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ver1.Location = New System.Drawing.Point(42, 76)
+        Me.ver1.MaxLength = 3
+        Me.ver1.Name = Resources.GetText(2131589074)
+        Me.ver1.Size = New System.Drawing.Size(40, 20)
+        Me.ver1.TabIndex = 1
+        Me.ver1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'vc_f
+        'ver2
         '
-        Me.vc_f.Location = New System.Drawing.Point(110, 76)
-        Me.vc_f.MaxLength = 3
-        Me.vc_f.Name = Resources.GetText(2131589063)
-        Me.vc_f.Size = New System.Drawing.Size(40, 20)
-        Me.vc_f.TabIndex = 2
-        Me.vc_f.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ver2.Location = New System.Drawing.Point(110, 76)
+        Me.ver2.MaxLength = 3
+        Me.ver2.Name = Resources.GetText(2131589063)
+        Me.ver2.Size = New System.Drawing.Size(40, 20)
+        Me.ver2.TabIndex = 2
+        Me.ver2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Chapter_f
+        'SursaCpy
         '
-        Me.Chapter_f.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Chapter_f.FormattingEnabled = True
-        Me.Chapter_f.Location = New System.Drawing.Point(5, 34)
-        Me.Chapter_f.Name = Resources.GetText(2131589064)
-        Me.Chapter_f.Size = New System.Drawing.Size(145, 21)
-        Me.Chapter_f.TabIndex = 0
+        Me.SursaCpy.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.SursaCpy.FormattingEnabled = True
+        Me.SursaCpy.Location = New System.Drawing.Point(5, 34)
+        Me.SursaCpy.Name = Resources.GetText(2131589064)
+        Me.SursaCpy.Size = New System.Drawing.Size(145, 21)
+        Me.SursaCpy.TabIndex = 0
         '
-        'Conf_f
+        'PrevCap
         '
-        Me.Conf_f.BackColor = System.Drawing.SystemColors.Control
-        Me.Conf_f.Font = New System.Drawing.Font(Resources.GetText(2131589049), 12.0!)
-        Me.Conf_f.Location = New System.Drawing.Point(6, 143)
-        Me.Conf_f.Name = Resources.GetText(2131589015)
-        Me.Conf_f.Size = New System.Drawing.Size(28, 28)
-        Me.Conf_f.TabIndex = 4
-        Me.Conf_f.Text = Resources.GetText(2131588997)
-        Me.Conf_f.UseVisualStyleBackColor = True
+        Me.PrevCap.BackColor = System.Drawing.SystemColors.Control
+        Me.PrevCap.Font = New System.Drawing.Font(Resources.GetText(2131589049), 12.0!)
+        Me.PrevCap.Location = New System.Drawing.Point(6, 143)
+        Me.PrevCap.Name = Resources.GetText(2131589015)
+        Me.PrevCap.Size = New System.Drawing.Size(28, 28)
+        Me.PrevCap.TabIndex = 4
+        Me.PrevCap.Text = Resources.GetText(2131588997)
+        Me.PrevCap.UseVisualStyleBackColor = True
         '
-        'ConfD_f
+        'NextCap
         '
-        Me.ConfD_f.BackColor = System.Drawing.SystemColors.Control
-        Me.ConfD_f.Font = New System.Drawing.Font(Resources.GetText(2131589049), 12.0!)
-        Me.ConfD_f.Location = New System.Drawing.Point(39, 143)
-        Me.ConfD_f.Name = Resources.GetText(2131589004)
-        Me.ConfD_f.Size = New System.Drawing.Size(28, 28)
-        Me.ConfD_f.TabIndex = 5
-        Me.ConfD_f.Text = Resources.GetText(2131588978)
-        Me.ConfD_f.UseVisualStyleBackColor = True
+        Me.NextCap.BackColor = System.Drawing.SystemColors.Control
+        Me.NextCap.Font = New System.Drawing.Font(Resources.GetText(2131589049), 12.0!)
+        Me.NextCap.Location = New System.Drawing.Point(39, 143)
+        Me.NextCap.Name = Resources.GetText(2131589004)
+        Me.NextCap.Size = New System.Drawing.Size(28, 28)
+        Me.NextCap.TabIndex = 5
+        Me.NextCap.Text = Resources.GetText(2131588978)
+        Me.NextCap.UseVisualStyleBackColor = True
         '
-        'Button6
+        'copiaza
         '
-        Me.Button6.BackColor = System.Drawing.SystemColors.Control
-        Me.Button6.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Button6.Location = New System.Drawing.Point(36, 176)
-        Me.Button6.Name = Resources.GetText(2131588965)
-        Me.Button6.Size = New System.Drawing.Size(85, 29)
-        Me.Button6.TabIndex = 4
-        Me.Button6.Text = Resources.GetText(2131588971)
-        Me.Button6.UseVisualStyleBackColor = True
+        Me.copiaza.BackColor = System.Drawing.SystemColors.Control
+        Me.copiaza.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.copiaza.Location = New System.Drawing.Point(36, 176)
+        Me.copiaza.Name = Resources.GetText(2131588965)
+        Me.copiaza.Size = New System.Drawing.Size(85, 29)
+        Me.copiaza.TabIndex = 4
+        Me.copiaza.Text = Resources.GetText(2131588971)
+        Me.copiaza.UseVisualStyleBackColor = True
         '
         'D_L
         '
@@ -255,34 +255,34 @@ Partial Class RBForm
         Me.Dn_f.Text = Resources.GetText(2131588260)
         Me.Dn_f.UseVisualStyleBackColor = True
         '
-        'LoadBox_f
+        'Referinta
         '
-        Me.LoadBox_f.Location = New System.Drawing.Point(6, 36)
-        Me.LoadBox_f.MaxLength = 50
-        Me.LoadBox_f.Name = Resources.GetText(2131588271)
-        Me.LoadBox_f.Size = New System.Drawing.Size(132, 20)
-        Me.LoadBox_f.TabIndex = 0
+        Me.Referinta.Location = New System.Drawing.Point(6, 36)
+        Me.Referinta.MaxLength = 50
+        Me.Referinta.Name = Resources.GetText(2131588271)
+        Me.Referinta.Size = New System.Drawing.Size(132, 20)
+        Me.Referinta.TabIndex = 0
         '
-        'Search_F
+        'ver
         '
-        Me.Search_F.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
-        Me.Search_F.Location = New System.Drawing.Point(80, 117)
-        Me.Search_F.MaxLength = 3
-        Me.Search_F.Name = Resources.GetText(2131588242)
-        Me.Search_F.Size = New System.Drawing.Size(59, 20)
-        Me.Search_F.TabIndex = 3
-        Me.Search_F.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ver.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
+        Me.ver.Location = New System.Drawing.Point(80, 117)
+        Me.ver.MaxLength = 3
+        Me.ver.Name = Resources.GetText(2131588242)
+        Me.ver.Size = New System.Drawing.Size(59, 20)
+        Me.ver.TabIndex = 3
+        Me.ver.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'Version_f
+        'carte
         '
-        Me.Version_f.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.Version_f.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
-        Me.Version_f.FormattingEnabled = True
-        Me.Version_f.Location = New System.Drawing.Point(6, 77)
-        Me.Version_f.MaxDropDownItems = 34
-        Me.Version_f.Name = Resources.GetText(2131588228)
-        Me.Version_f.Size = New System.Drawing.Size(132, 21)
-        Me.Version_f.TabIndex = 1
+        Me.carte.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.carte.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
+        Me.carte.FormattingEnabled = True
+        Me.carte.Location = New System.Drawing.Point(6, 77)
+        Me.carte.MaxDropDownItems = 34
+        Me.carte.Name = Resources.GetText(2131588228)
+        Me.carte.Size = New System.Drawing.Size(132, 21)
+        Me.carte.TabIndex = 1
         '
         'CMVers_l
         '
@@ -328,25 +328,25 @@ Partial Class RBForm
         Me.Goto_l.TabIndex = 6
         Me.Goto_l.Text = Resources.GetText(2131588117)
         '
-        'Verses_f
+        'FormaCpy
         '
-        Me.Verses_f.CheckOnClick = True
-        Me.Verses_f.FormattingEnabled = True
-        Me.Verses_f.Location = New System.Drawing.Point(5, 119)
-        Me.Verses_f.Name = Resources.GetText(2131588121)
-        Me.Verses_f.Size = New System.Drawing.Size(145, 49)
-        Me.Verses_f.TabIndex = 3
+        Me.FormaCpy.CheckOnClick = True
+        Me.FormaCpy.FormattingEnabled = True
+        Me.FormaCpy.Location = New System.Drawing.Point(5, 119)
+        Me.FormaCpy.Name = Resources.GetText(2131588121)
+        Me.FormaCpy.Size = New System.Drawing.Size(145, 49)
+        Me.FormaCpy.TabIndex = 3
         '
-        'Tools_l
+        'RefCopy
         '
-        Me.Tools_l.AutoSize = True
-        Me.Tools_l.BackColor = System.Drawing.Color.Transparent
-        Me.Tools_l.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
-        Me.Tools_l.Location = New System.Drawing.Point(5, 60)
-        Me.Tools_l.Name = Resources.GetText(2131588110)
-        Me.Tools_l.Size = New System.Drawing.Size(59, 13)
-        Me.Tools_l.TabIndex = 7
-        Me.Tools_l.Text = Resources.GetText(2131588326)
+        Me.RefCopy.AutoSize = True
+        Me.RefCopy.BackColor = System.Drawing.Color.Transparent
+        Me.RefCopy.Font = New System.Drawing.Font(Resources.GetText(2131589111), 8.25!, System.Drawing.FontStyle.Bold)
+        Me.RefCopy.Location = New System.Drawing.Point(5, 60)
+        Me.RefCopy.Name = Resources.GetText(2131588110)
+        Me.RefCopy.Size = New System.Drawing.Size(59, 13)
+        Me.RefCopy.TabIndex = 7
+        Me.RefCopy.Text = Resources.GetText(2131588326)
         '
         'VerseLM_l
         '
@@ -412,136 +412,136 @@ Partial Class RBForm
         Me.charsCb.Text = Resources.GetText(2131588413)
         Me.charsCb.UseVisualStyleBackColor = False
         '
-        'classCombo
+        'domeniul
         '
-        Me.classCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.classCombo.FormattingEnabled = True
-        Me.classCombo.Location = New System.Drawing.Point(6, 76)
-        Me.classCombo.Name = Resources.GetText(2131588369)
-        Me.classCombo.Size = New System.Drawing.Size(137, 21)
-        Me.classCombo.TabIndex = 1
+        Me.domeniul.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.domeniul.FormattingEnabled = True
+        Me.domeniul.Location = New System.Drawing.Point(6, 76)
+        Me.domeniul.Name = Resources.GetText(2131588369)
+        Me.domeniul.Size = New System.Drawing.Size(137, 21)
+        Me.domeniul.TabIndex = 1
         '
-        'exitBtn
+        'addall
         '
-        Me.exitBtn.BackColor = System.Drawing.SystemColors.Control
-        Me.exitBtn.Enabled = False
-        Me.exitBtn.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.exitBtn.Location = New System.Drawing.Point(32, 176)
-        Me.exitBtn.Name = Resources.GetText(2131588358)
-        Me.exitBtn.Size = New System.Drawing.Size(85, 29)
-        Me.exitBtn.TabIndex = 5
-        Me.exitBtn.Text = Resources.GetText(2131587828)
-        Me.exitBtn.UseVisualStyleBackColor = True
+        Me.addall.BackColor = System.Drawing.SystemColors.Control
+        Me.addall.Enabled = False
+        Me.addall.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.addall.Location = New System.Drawing.Point(32, 176)
+        Me.addall.Name = Resources.GetText(2131588358)
+        Me.addall.Size = New System.Drawing.Size(85, 29)
+        Me.addall.TabIndex = 5
+        Me.addall.Text = Resources.GetText(2131587828)
+        Me.addall.UseVisualStyleBackColor = True
         '
-        'qGoBtn
+        'extrage
         '
-        Me.qGoBtn.BackColor = System.Drawing.SystemColors.Control
-        Me.qGoBtn.Enabled = False
-        Me.qGoBtn.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.qGoBtn.Location = New System.Drawing.Point(164, 180)
-        Me.qGoBtn.Name = Resources.GetText(2131587815)
-        Me.qGoBtn.Size = New System.Drawing.Size(72, 24)
-        Me.qGoBtn.TabIndex = 6
-        Me.qGoBtn.Text = Resources.GetText(2131587816)
-        Me.qGoBtn.UseVisualStyleBackColor = True
+        Me.extrage.BackColor = System.Drawing.SystemColors.Control
+        Me.extrage.Enabled = False
+        Me.extrage.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.extrage.Location = New System.Drawing.Point(164, 180)
+        Me.extrage.Name = Resources.GetText(2131587815)
+        Me.extrage.Size = New System.Drawing.Size(72, 24)
+        Me.extrage.TabIndex = 6
+        Me.extrage.Text = Resources.GetText(2131587816)
+        Me.extrage.UseVisualStyleBackColor = True
         '
-        'nNext
+        'view
         '
-        Me.nNext.BackColor = System.Drawing.SystemColors.Control
-        Me.nNext.Enabled = False
-        Me.nNext.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.nNext.Location = New System.Drawing.Point(164, 151)
-        Me.nNext.Name = Resources.GetText(2131587803)
-        Me.nNext.Size = New System.Drawing.Size(72, 24)
-        Me.nNext.TabIndex = 3
-        Me.nNext.Text = Resources.GetText(2131587784)
-        Me.nNext.UseVisualStyleBackColor = True
+        Me.view.BackColor = System.Drawing.SystemColors.Control
+        Me.view.Enabled = False
+        Me.view.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.view.Location = New System.Drawing.Point(164, 151)
+        Me.view.Name = Resources.GetText(2131587803)
+        Me.view.Size = New System.Drawing.Size(72, 24)
+        Me.view.TabIndex = 3
+        Me.view.Text = Resources.GetText(2131587784)
+        Me.view.UseVisualStyleBackColor = True
         '
-        'nPrev
+        'salveaza
         '
-        Me.nPrev.BackColor = System.Drawing.SystemColors.Control
-        Me.nPrev.Enabled = False
-        Me.nPrev.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.nPrev.Location = New System.Drawing.Point(85, 151)
-        Me.nPrev.Name = Resources.GetText(2131587745)
-        Me.nPrev.Size = New System.Drawing.Size(72, 24)
-        Me.nPrev.TabIndex = 2
-        Me.nPrev.Text = Resources.GetText(2131587732)
-        Me.nPrev.UseVisualStyleBackColor = True
+        Me.salveaza.BackColor = System.Drawing.SystemColors.Control
+        Me.salveaza.Enabled = False
+        Me.salveaza.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.salveaza.Location = New System.Drawing.Point(85, 151)
+        Me.salveaza.Name = Resources.GetText(2131587745)
+        Me.salveaza.Size = New System.Drawing.Size(72, 24)
+        Me.salveaza.TabIndex = 2
+        Me.salveaza.Text = Resources.GetText(2131587732)
+        Me.salveaza.UseVisualStyleBackColor = True
         '
-        'UpdateBtn
+        'delall
         '
-        Me.UpdateBtn.BackColor = System.Drawing.SystemColors.Control
-        Me.UpdateBtn.Enabled = False
-        Me.UpdateBtn.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.UpdateBtn.Location = New System.Drawing.Point(85, 180)
-        Me.UpdateBtn.Name = Resources.GetText(2131587715)
-        Me.UpdateBtn.Size = New System.Drawing.Size(72, 24)
-        Me.UpdateBtn.TabIndex = 5
-        Me.UpdateBtn.Text = Resources.GetText(2131587702)
-        Me.UpdateBtn.UseVisualStyleBackColor = True
+        Me.delall.BackColor = System.Drawing.SystemColors.Control
+        Me.delall.Enabled = False
+        Me.delall.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.delall.Location = New System.Drawing.Point(85, 180)
+        Me.delall.Name = Resources.GetText(2131587715)
+        Me.delall.Size = New System.Drawing.Size(72, 24)
+        Me.delall.TabIndex = 5
+        Me.delall.Text = Resources.GetText(2131587702)
+        Me.delall.UseVisualStyleBackColor = True
         '
-        'findL
+        'BmkList
         '
-        Me.findL.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.BmkList.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.findL.ColumnWidth = 99
-        Me.findL.FormattingEnabled = True
-        Me.findL.Location = New System.Drawing.Point(6, 21)
-        Me.findL.MinimumSize = New System.Drawing.Size(202, 121)
-        Me.findL.MultiColumn = True
-        Me.findL.Name = Resources.GetText(2131587686)
-        Me.findL.Size = New System.Drawing.Size(204, 121)
-        Me.findL.TabIndex = 0
+        Me.BmkList.ColumnWidth = 99
+        Me.BmkList.FormattingEnabled = True
+        Me.BmkList.Location = New System.Drawing.Point(6, 21)
+        Me.BmkList.MinimumSize = New System.Drawing.Size(202, 121)
+        Me.BmkList.MultiColumn = True
+        Me.BmkList.Name = Resources.GetText(2131587686)
+        Me.BmkList.Size = New System.Drawing.Size(204, 121)
+        Me.BmkList.TabIndex = 0
         '
-        'seedBtn
+        'incarca
         '
-        Me.seedBtn.BackColor = System.Drawing.SystemColors.Control
-        Me.seedBtn.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.seedBtn.Location = New System.Drawing.Point(6, 151)
-        Me.seedBtn.Name = Resources.GetText(2131587668)
-        Me.seedBtn.Size = New System.Drawing.Size(72, 24)
-        Me.seedBtn.TabIndex = 1
-        Me.seedBtn.Text = Resources.GetText(2131587674)
-        Me.seedBtn.UseVisualStyleBackColor = True
+        Me.incarca.BackColor = System.Drawing.SystemColors.Control
+        Me.incarca.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.incarca.Location = New System.Drawing.Point(6, 151)
+        Me.incarca.Name = Resources.GetText(2131587668)
+        Me.incarca.Size = New System.Drawing.Size(72, 24)
+        Me.incarca.TabIndex = 1
+        Me.incarca.Text = Resources.GetText(2131587674)
+        Me.incarca.UseVisualStyleBackColor = True
         '
-        'pinned
+        'MoveUp
         '
-        Me.pinned.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.pinned.BackColor = System.Drawing.SystemColors.Control
-        Me.pinned.Enabled = False
-        Me.pinned.Font = New System.Drawing.Font(Resources.GetText(2131587633), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.pinned.Location = New System.Drawing.Point(215, 19)
-        Me.pinned.Name = Resources.GetText(2131587617)
-        Me.pinned.Size = New System.Drawing.Size(21, 25)
-        Me.pinned.TabIndex = 7
-        Me.pinned.Text = Resources.GetText(2131587604)
-        Me.pinned.UseVisualStyleBackColor = True
+        Me.MoveUp.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MoveUp.BackColor = System.Drawing.SystemColors.Control
+        Me.MoveUp.Enabled = False
+        Me.MoveUp.Font = New System.Drawing.Font(Resources.GetText(2131587633), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.MoveUp.Location = New System.Drawing.Point(215, 19)
+        Me.MoveUp.Name = Resources.GetText(2131587617)
+        Me.MoveUp.Size = New System.Drawing.Size(21, 25)
+        Me.MoveUp.TabIndex = 7
+        Me.MoveUp.Text = Resources.GetText(2131587604)
+        Me.MoveUp.UseVisualStyleBackColor = True
         '
-        'unpin
+        'MoveDn
         '
-        Me.unpin.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.unpin.BackColor = System.Drawing.SystemColors.Control
-        Me.unpin.Enabled = False
-        Me.unpin.Font = New System.Drawing.Font(Resources.GetText(2131587633), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.unpin.Location = New System.Drawing.Point(215, 116)
-        Me.unpin.Name = Resources.GetText(2131587612)
-        Me.unpin.Size = New System.Drawing.Size(21, 25)
-        Me.unpin.TabIndex = 9
-        Me.unpin.Text = Resources.GetText(2131587587)
-        Me.unpin.UseVisualStyleBackColor = True
+        Me.MoveDn.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MoveDn.BackColor = System.Drawing.SystemColors.Control
+        Me.MoveDn.Enabled = False
+        Me.MoveDn.Font = New System.Drawing.Font(Resources.GetText(2131587633), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.MoveDn.Location = New System.Drawing.Point(215, 116)
+        Me.MoveDn.Name = Resources.GetText(2131587612)
+        Me.MoveDn.Size = New System.Drawing.Size(21, 25)
+        Me.MoveDn.TabIndex = 9
+        Me.MoveDn.Text = Resources.GetText(2131587587)
+        Me.MoveDn.UseVisualStyleBackColor = True
         '
-        'clr_savedL
+        'adauga
         '
-        Me.clr_savedL.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.clr_savedL.BackColor = System.Drawing.SystemColors.Control
-        Me.clr_savedL.Font = New System.Drawing.Font(Resources.GetText(2131587595), 9.75!, System.Drawing.FontStyle.Bold)
-        Me.clr_savedL.Location = New System.Drawing.Point(215, 67)
-        Me.clr_savedL.Name = Resources.GetText(2131588094)
-        Me.clr_savedL.Size = New System.Drawing.Size(21, 25)
-        Me.clr_savedL.TabIndex = 8
-        Me.clr_savedL.Text = Resources.GetText(2131588076)
-        Me.clr_savedL.UseVisualStyleBackColor = True
+        Me.adauga.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.adauga.BackColor = System.Drawing.SystemColors.Control
+        Me.adauga.Font = New System.Drawing.Font(Resources.GetText(2131587595), 9.75!, System.Drawing.FontStyle.Bold)
+        Me.adauga.Location = New System.Drawing.Point(215, 67)
+        Me.adauga.Name = Resources.GetText(2131588094)
+        Me.adauga.Size = New System.Drawing.Size(21, 25)
+        Me.adauga.TabIndex = 8
+        Me.adauga.Text = Resources.GetText(2131588076)
+        Me.adauga.UseVisualStyleBackColor = True
         '
         'remove_savedL
         '
@@ -554,15 +554,15 @@ Partial Class RBForm
         Me.remove_savedL.Text = Resources.GetText(2131588059)
         Me.remove_savedL.UseVisualStyleBackColor = True
         '
-        'savedL
+        'traducere
         '
-        Me.savedL.Font = New System.Drawing.Font(Resources.GetText(2131589111), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.savedL.FormattingEnabled = True
-        Me.savedL.ItemHeight = 15
-        Me.savedL.Location = New System.Drawing.Point(6, 36)
-        Me.savedL.Name = Resources.GetText(2131588020)
-        Me.savedL.Size = New System.Drawing.Size(120, 64)
-        Me.savedL.TabIndex = 0
+        Me.traducere.Font = New System.Drawing.Font(Resources.GetText(2131589111), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.traducere.FormattingEnabled = True
+        Me.traducere.ItemHeight = 15
+        Me.traducere.Location = New System.Drawing.Point(6, 36)
+        Me.traducere.Name = Resources.GetText(2131588020)
+        Me.traducere.Size = New System.Drawing.Size(120, 64)
+        Me.traducere.TabIndex = 0
         '
         'Label1
         '
@@ -575,43 +575,43 @@ Partial Class RBForm
         Me.Label1.TabIndex = 5
         Me.Label1.Text = Resources.GetText(2131588011)
         '
-        'clr_f
+        'ajutor
         '
-        Me.clr_f.BackColor = System.Drawing.SystemColors.Control
-        Me.clr_f.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.clr_f.Location = New System.Drawing.Point(23, 176)
-        Me.clr_f.Name = Resources.GetText(2131587968)
-        Me.clr_f.Size = New System.Drawing.Size(85, 29)
-        Me.clr_f.TabIndex = 3
-        Me.clr_f.Text = Resources.GetText(2131587957)
-        Me.clr_f.UseVisualStyleBackColor = True
+        Me.ajutor.BackColor = System.Drawing.SystemColors.Control
+        Me.ajutor.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.ajutor.Location = New System.Drawing.Point(23, 176)
+        Me.ajutor.Name = Resources.GetText(2131587968)
+        Me.ajutor.Size = New System.Drawing.Size(85, 29)
+        Me.ajutor.TabIndex = 3
+        Me.ajutor.Text = Resources.GetText(2131587957)
+        Me.ajutor.UseVisualStyleBackColor = True
         '
-        'findW
+        'RefSrc
         '
-        Me.findW.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.RefSrc.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.findW.BackColor = System.Drawing.Color.Linen
-        Me.findW.Font = New System.Drawing.Font(Resources.GetText(2131588699), 14.25!, System.Drawing.FontStyle.Bold)
-        Me.findW.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.findW.Location = New System.Drawing.Point(7, 228)
-        Me.findW.Name = Resources.GetText(2131587950)
-        Me.findW.ReadOnly = True
-        Me.findW.Size = New System.Drawing.Size(853, 30)
-        Me.findW.TabIndex = 1
-        Me.findW.TabStop = False
-        Me.findW.WordWrap = False
+        Me.RefSrc.BackColor = System.Drawing.Color.Linen
+        Me.RefSrc.Font = New System.Drawing.Font(Resources.GetText(2131588699), 14.25!, System.Drawing.FontStyle.Bold)
+        Me.RefSrc.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.RefSrc.Location = New System.Drawing.Point(7, 228)
+        Me.RefSrc.Name = Resources.GetText(2131587950)
+        Me.RefSrc.ReadOnly = True
+        Me.RefSrc.Size = New System.Drawing.Size(853, 30)
+        Me.RefSrc.TabIndex = 1
+        Me.RefSrc.TabStop = False
+        Me.RefSrc.WordWrap = False
         '
-        'quickGo
+        'cautare
         '
-        Me.quickGo.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.quickGo.BackColor = System.Drawing.SystemColors.Control
-        Me.quickGo.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.quickGo.Location = New System.Drawing.Point(867, 228)
-        Me.quickGo.Name = Resources.GetText(2131587934)
-        Me.quickGo.Size = New System.Drawing.Size(70, 29)
-        Me.quickGo.TabIndex = 7
-        Me.quickGo.Text = Resources.GetText(2131587917)
-        Me.quickGo.UseVisualStyleBackColor = True
+        Me.cautare.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cautare.BackColor = System.Drawing.SystemColors.Control
+        Me.cautare.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.cautare.Location = New System.Drawing.Point(867, 228)
+        Me.cautare.Name = Resources.GetText(2131587934)
+        Me.cautare.Size = New System.Drawing.Size(70, 29)
+        Me.cautare.TabIndex = 7
+        Me.cautare.Text = Resources.GetText(2131587917)
+        Me.cautare.UseVisualStyleBackColor = True
         '
         'Browser_New
         '
@@ -657,7 +657,7 @@ Partial Class RBForm
         '
         'Dn_Status
         '
-        Me.Dn_Status.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Dn_SLabel, Me.Dn_Progress, Me.UpdateLabel})
+        Me.Dn_Status.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.Dn_SLabel, Me.Dn_Progress, Me.WebAddress})
         Me.Dn_Status.Location = New System.Drawing.Point(0, 674)
         Me.Dn_Status.Name = Resources.GetText(2131587187)
         Me.Dn_Status.Size = New System.Drawing.Size(1016, 22)
@@ -679,45 +679,45 @@ Partial Class RBForm
         Me.Dn_Progress.Size = New System.Drawing.Size(100, 16)
         Me.Dn_Progress.Visible = False
         '
-        'UpdateLabel
+        'WebAddress
         '
-        Me.UpdateLabel.IsLink = True
-        Me.UpdateLabel.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
-        Me.UpdateLabel.Name = Resources.GetText(2131587147)
-        Me.UpdateLabel.Size = New System.Drawing.Size(133, 17)
-        Me.UpdateLabel.Text = Resources.GetText(2131587130)
-        Me.UpdateLabel.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.WebAddress.IsLink = True
+        Me.WebAddress.LinkBehavior = System.Windows.Forms.LinkBehavior.HoverUnderline
+        Me.WebAddress.Name = Resources.GetText(2131587147)
+        Me.WebAddress.Size = New System.Drawing.Size(133, 17)
+        Me.WebAddress.Text = Resources.GetText(2131587130)
+        Me.WebAddress.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         '
-        'Dn_Mods
+        'forward
         '
-        Me.Dn_Mods.BackColor = System.Drawing.SystemColors.Control
-        Me.Dn_Mods.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Dn_Mods.Location = New System.Drawing.Point(72, 176)
-        Me.Dn_Mods.Name = Resources.GetText(2131587098)
-        Me.Dn_Mods.Size = New System.Drawing.Size(62, 26)
-        Me.Dn_Mods.TabIndex = 2
-        Me.Dn_Mods.Text = Resources.GetText(2131587080)
-        Me.Dn_Mods.UseVisualStyleBackColor = True
+        Me.forward.BackColor = System.Drawing.SystemColors.Control
+        Me.forward.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.forward.Location = New System.Drawing.Point(72, 176)
+        Me.forward.Name = Resources.GetText(2131587098)
+        Me.forward.Size = New System.Drawing.Size(62, 26)
+        Me.forward.TabIndex = 2
+        Me.forward.Text = Resources.GetText(2131587080)
+        Me.forward.UseVisualStyleBackColor = True
         '
-        'Dn_Back
+        'back
         '
-        Me.Dn_Back.BackColor = System.Drawing.SystemColors.Control
-        Me.Dn_Back.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
-        Me.Dn_Back.Location = New System.Drawing.Point(8, 177)
-        Me.Dn_Back.Name = Resources.GetText(2131587582)
-        Me.Dn_Back.Size = New System.Drawing.Size(60, 26)
-        Me.Dn_Back.TabIndex = 1
-        Me.Dn_Back.Text = Resources.GetText(2131587555)
-        Me.Dn_Back.UseVisualStyleBackColor = True
+        Me.back.BackColor = System.Drawing.SystemColors.Control
+        Me.back.Font = New System.Drawing.Font(Resources.GetText(2131588699), 9.0!, System.Drawing.FontStyle.Bold)
+        Me.back.Location = New System.Drawing.Point(8, 177)
+        Me.back.Name = Resources.GetText(2131587582)
+        Me.back.Size = New System.Drawing.Size(60, 26)
+        Me.back.TabIndex = 1
+        Me.back.Text = Resources.GetText(2131587555)
+        Me.back.UseVisualStyleBackColor = True
         '
-        'Dn_Boxes
+        'HistList
         '
-        Me.Dn_Boxes.FormattingEnabled = True
-        Me.Dn_Boxes.HorizontalScrollbar = True
-        Me.Dn_Boxes.Location = New System.Drawing.Point(8, 21)
-        Me.Dn_Boxes.Name = Resources.GetText(2131587542)
-        Me.Dn_Boxes.Size = New System.Drawing.Size(126, 147)
-        Me.Dn_Boxes.TabIndex = 0
+        Me.HistList.FormattingEnabled = True
+        Me.HistList.HorizontalScrollbar = True
+        Me.HistList.Location = New System.Drawing.Point(8, 21)
+        Me.HistList.Name = Resources.GetText(2131587542)
+        Me.HistList.Size = New System.Drawing.Size(126, 147)
+        Me.HistList.TabIndex = 0
         '
         'Dn_Panel_01
         '
@@ -725,12 +725,12 @@ Partial Class RBForm
         Me.Dn_Panel_01.BackgroundImage = My.Resources.Resources._328989
         Me.Dn_Panel_01.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Dn_Panel_01.Controls.Add(Me.Label1)
-        Me.Dn_Panel_01.Controls.Add(Me.savedL)
-        Me.Dn_Panel_01.Controls.Add(Me.clr_f)
+        Me.Dn_Panel_01.Controls.Add(Me.traducere)
+        Me.Dn_Panel_01.Controls.Add(Me.ajutor)
         Me.Dn_Panel_01.Controls.Add(Me.Label19)
-        Me.Dn_Panel_01.Controls.Add(Me.CheckBox_opt6)
-        Me.Dn_Panel_01.Controls.Add(Me.CheckBox_opt1)
-        Me.Dn_Panel_01.Controls.Add(Me.CheckBox_opt2)
+        Me.Dn_Panel_01.Controls.Add(Me.note)
+        Me.Dn_Panel_01.Controls.Add(Me.titluri)
+        Me.Dn_Panel_01.Controls.Add(Me.paragrafe)
         Me.Dn_Panel_01.Location = New System.Drawing.Point(7, 8)
         Me.Dn_Panel_01.Name = Resources.GetText(2131587527)
         Me.Dn_Panel_01.Size = New System.Drawing.Size(133, 212)
@@ -749,38 +749,38 @@ Partial Class RBForm
         Me.Label19.Text = Resources.GetText(2131587503)
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'CheckBox_opt6
+        'note
         '
-        Me.CheckBox_opt6.AutoSize = True
-        Me.CheckBox_opt6.BackColor = System.Drawing.Color.Transparent
-        Me.CheckBox_opt6.Location = New System.Drawing.Point(6, 152)
-        Me.CheckBox_opt6.Name = Resources.GetText(2131587485)
-        Me.CheckBox_opt6.Size = New System.Drawing.Size(97, 17)
-        Me.CheckBox_opt6.TabIndex = 2
-        Me.CheckBox_opt6.Text = Resources.GetText(2131587462)
-        Me.CheckBox_opt6.UseVisualStyleBackColor = False
+        Me.note.AutoSize = True
+        Me.note.BackColor = System.Drawing.Color.Transparent
+        Me.note.Location = New System.Drawing.Point(6, 152)
+        Me.note.Name = Resources.GetText(2131587485)
+        Me.note.Size = New System.Drawing.Size(97, 17)
+        Me.note.TabIndex = 2
+        Me.note.Text = Resources.GetText(2131587462)
+        Me.note.UseVisualStyleBackColor = False
         '
-        'CheckBox_opt1
+        'titluri
         '
-        Me.CheckBox_opt1.AutoSize = True
-        Me.CheckBox_opt1.BackColor = System.Drawing.Color.Transparent
-        Me.CheckBox_opt1.Location = New System.Drawing.Point(6, 129)
-        Me.CheckBox_opt1.Name = Resources.GetText(2131587453)
-        Me.CheckBox_opt1.Size = New System.Drawing.Size(96, 17)
-        Me.CheckBox_opt1.TabIndex = 2
-        Me.CheckBox_opt1.Text = Resources.GetText(2131587427)
-        Me.CheckBox_opt1.UseVisualStyleBackColor = False
+        Me.titluri.AutoSize = True
+        Me.titluri.BackColor = System.Drawing.Color.Transparent
+        Me.titluri.Location = New System.Drawing.Point(6, 129)
+        Me.titluri.Name = Resources.GetText(2131587453)
+        Me.titluri.Size = New System.Drawing.Size(96, 17)
+        Me.titluri.TabIndex = 2
+        Me.titluri.Text = Resources.GetText(2131587427)
+        Me.titluri.UseVisualStyleBackColor = False
         '
-        'CheckBox_opt2
+        'paragrafe
         '
-        Me.CheckBox_opt2.AutoSize = True
-        Me.CheckBox_opt2.BackColor = System.Drawing.Color.Transparent
-        Me.CheckBox_opt2.Location = New System.Drawing.Point(6, 106)
-        Me.CheckBox_opt2.Name = Resources.GetText(2131587419)
-        Me.CheckBox_opt2.Size = New System.Drawing.Size(122, 17)
-        Me.CheckBox_opt2.TabIndex = 2
-        Me.CheckBox_opt2.Text = Resources.GetText(2131587403)
-        Me.CheckBox_opt2.UseVisualStyleBackColor = False
+        Me.paragrafe.AutoSize = True
+        Me.paragrafe.BackColor = System.Drawing.Color.Transparent
+        Me.paragrafe.Location = New System.Drawing.Point(6, 106)
+        Me.paragrafe.Name = Resources.GetText(2131587419)
+        Me.paragrafe.Size = New System.Drawing.Size(122, 17)
+        Me.paragrafe.TabIndex = 2
+        Me.paragrafe.Text = Resources.GetText(2131587403)
+        Me.paragrafe.UseVisualStyleBackColor = False
         '
         'Dn_Panel_02
         '
@@ -790,16 +790,16 @@ Partial Class RBForm
         Me.Dn_Panel_02.Controls.Add(Me.D_L)
         Me.Dn_Panel_02.Controls.Add(Me.T_L)
         Me.Dn_Panel_02.Controls.Add(Me.C_L)
-        Me.Dn_Panel_02.Controls.Add(Me.Book_f)
+        Me.Dn_Panel_02.Controls.Add(Me.cap)
         Me.Dn_Panel_02.Controls.Add(Me.O_L)
-        Me.Dn_Panel_02.Controls.Add(Me.ConfD_f)
-        Me.Dn_Panel_02.Controls.Add(Me.Conf_f)
+        Me.Dn_Panel_02.Controls.Add(Me.NextCap)
+        Me.Dn_Panel_02.Controls.Add(Me.PrevCap)
         Me.Dn_Panel_02.Controls.Add(Me.Dn_Up_F)
-        Me.Dn_Panel_02.Controls.Add(Me.Button5)
+        Me.Dn_Panel_02.Controls.Add(Me.afiseaza)
         Me.Dn_Panel_02.Controls.Add(Me.Dn_f)
-        Me.Dn_Panel_02.Controls.Add(Me.Version_f)
-        Me.Dn_Panel_02.Controls.Add(Me.LoadBox_f)
-        Me.Dn_Panel_02.Controls.Add(Me.Search_F)
+        Me.Dn_Panel_02.Controls.Add(Me.carte)
+        Me.Dn_Panel_02.Controls.Add(Me.Referinta)
+        Me.Dn_Panel_02.Controls.Add(Me.ver)
         Me.Dn_Panel_02.Controls.Add(Me.Label9)
         Me.Dn_Panel_02.Location = New System.Drawing.Point(146, 8)
         Me.Dn_Panel_02.Name = Resources.GetText(2131587354)
@@ -827,8 +827,8 @@ Partial Class RBForm
         Me.Dn_Edit_Cat.Controls.Add(Me.VerseLM_l)
         Me.Dn_Edit_Cat.Controls.Add(Me.fullSearch)
         Me.Dn_Edit_Cat.Controls.Add(Me.Parables_l)
-        Me.Dn_Edit_Cat.Controls.Add(Me.exitBtn)
-        Me.Dn_Edit_Cat.Controls.Add(Me.classCombo)
+        Me.Dn_Edit_Cat.Controls.Add(Me.addall)
+        Me.Dn_Edit_Cat.Controls.Add(Me.domeniul)
         Me.Dn_Edit_Cat.Controls.Add(Me.caseCb)
         Me.Dn_Edit_Cat.Controls.Add(Me.charsCb)
         Me.Dn_Edit_Cat.Controls.Add(Me.wordsCb)
@@ -857,15 +857,15 @@ Partial Class RBForm
         Me.Dn_Edit_Bk.BackgroundImage = My.Resources.Resources._328989
         Me.Dn_Edit_Bk.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Dn_Edit_Bk.Controls.Add(Me.CMVers_l)
-        Me.Dn_Edit_Bk.Controls.Add(Me.Chapter_f)
+        Me.Dn_Edit_Bk.Controls.Add(Me.SursaCpy)
         Me.Dn_Edit_Bk.Controls.Add(Me.Score_l)
-        Me.Dn_Edit_Bk.Controls.Add(Me.Button6)
+        Me.Dn_Edit_Bk.Controls.Add(Me.copiaza)
         Me.Dn_Edit_Bk.Controls.Add(Me.Search_l)
-        Me.Dn_Edit_Bk.Controls.Add(Me.vc_f)
+        Me.Dn_Edit_Bk.Controls.Add(Me.ver2)
         Me.Dn_Edit_Bk.Controls.Add(Me.Goto_l)
-        Me.Dn_Edit_Bk.Controls.Add(Me.bc_f)
-        Me.Dn_Edit_Bk.Controls.Add(Me.Verses_f)
-        Me.Dn_Edit_Bk.Controls.Add(Me.Tools_l)
+        Me.Dn_Edit_Bk.Controls.Add(Me.ver1)
+        Me.Dn_Edit_Bk.Controls.Add(Me.FormaCpy)
+        Me.Dn_Edit_Bk.Controls.Add(Me.RefCopy)
         Me.Dn_Edit_Bk.Controls.Add(Me.Label16)
         Me.Dn_Edit_Bk.Location = New System.Drawing.Point(453, 8)
         Me.Dn_Edit_Bk.Name = Resources.GetText(2131590834)
@@ -891,9 +891,9 @@ Partial Class RBForm
         Me.Dn_Edit_Chp.BackColor = System.Drawing.Color.RosyBrown
         Me.Dn_Edit_Chp.BackgroundImage = My.Resources.Resources._328989
         Me.Dn_Edit_Chp.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Dn_Edit_Chp.Controls.Add(Me.Dn_Mods)
-        Me.Dn_Edit_Chp.Controls.Add(Me.Dn_Boxes)
-        Me.Dn_Edit_Chp.Controls.Add(Me.Dn_Back)
+        Me.Dn_Edit_Chp.Controls.Add(Me.forward)
+        Me.Dn_Edit_Chp.Controls.Add(Me.HistList)
+        Me.Dn_Edit_Chp.Controls.Add(Me.back)
         Me.Dn_Edit_Chp.Controls.Add(Me.Label18)
         Me.Dn_Edit_Chp.Location = New System.Drawing.Point(867, 8)
         Me.Dn_Edit_Chp.Name = Resources.GetText(2131590789)
@@ -921,16 +921,16 @@ Partial Class RBForm
         Me.Dn_Edit_Par.BackgroundImage = My.Resources.Resources._328989
         Me.Dn_Edit_Par.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Dn_Edit_Par.Controls.Add(Me.Label17)
-        Me.Dn_Edit_Par.Controls.Add(Me.qGoBtn)
-        Me.Dn_Edit_Par.Controls.Add(Me.findL)
-        Me.Dn_Edit_Par.Controls.Add(Me.nNext)
+        Me.Dn_Edit_Par.Controls.Add(Me.extrage)
+        Me.Dn_Edit_Par.Controls.Add(Me.BmkList)
+        Me.Dn_Edit_Par.Controls.Add(Me.view)
         Me.Dn_Edit_Par.Controls.Add(Me.remove_savedL)
-        Me.Dn_Edit_Par.Controls.Add(Me.nPrev)
-        Me.Dn_Edit_Par.Controls.Add(Me.clr_savedL)
-        Me.Dn_Edit_Par.Controls.Add(Me.UpdateBtn)
-        Me.Dn_Edit_Par.Controls.Add(Me.unpin)
-        Me.Dn_Edit_Par.Controls.Add(Me.pinned)
-        Me.Dn_Edit_Par.Controls.Add(Me.seedBtn)
+        Me.Dn_Edit_Par.Controls.Add(Me.salveaza)
+        Me.Dn_Edit_Par.Controls.Add(Me.adauga)
+        Me.Dn_Edit_Par.Controls.Add(Me.delall)
+        Me.Dn_Edit_Par.Controls.Add(Me.MoveDn)
+        Me.Dn_Edit_Par.Controls.Add(Me.MoveUp)
+        Me.Dn_Edit_Par.Controls.Add(Me.incarca)
         Me.Dn_Edit_Par.Location = New System.Drawing.Point(616, 8)
         Me.Dn_Edit_Par.Name = Resources.GetText(2131590764)
         Me.Dn_Edit_Par.Size = New System.Drawing.Size(244, 212)
@@ -983,9 +983,9 @@ Partial Class RBForm
         Me.Controls.Add(Me.Dn_Panel_02)
         Me.Controls.Add(Me.Dn_Panel_01)
         Me.Controls.Add(Me.Dn_Status)
-        Me.Controls.Add(Me.findW)
-        Me.Controls.Add(Me.quickGo)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.RefSrc)
+        Me.Controls.Add(Me.cautare)
+        Me.Controls.Add(Me.inchide)
         Me.DoubleBuffered = True
         Me.Icon = CType(formResources.GetObject(Resources.GetText(2131590703)), System.Drawing.Icon)
         Me.MinimumSize = New System.Drawing.Size(459, 420)

@@ -30,44 +30,44 @@ Partial Public Class RBForm
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button5 As System.Windows.Forms.Button
-    Friend WithEvents Book_f As System.Windows.Forms.ComboBox
-    Friend WithEvents bc_f As System.Windows.Forms.TextBox
-    Friend WithEvents vc_f As System.Windows.Forms.TextBox
-    Friend WithEvents Chapter_f As System.Windows.Forms.ComboBox
-    Friend WithEvents Conf_f As System.Windows.Forms.Button
-    Friend WithEvents ConfD_f As System.Windows.Forms.Button
-    Friend WithEvents Button6 As System.Windows.Forms.Button
-    Friend WithEvents LoadBox_f As System.Windows.Forms.TextBox
-    Friend WithEvents quickGo As System.Windows.Forms.Button
-    Friend WithEvents clr_f As System.Windows.Forms.Button
-    Friend WithEvents findL As System.Windows.Forms.ListBox
-    Friend WithEvents seedBtn As System.Windows.Forms.Button
-    Friend WithEvents qGoBtn As System.Windows.Forms.Button
-    Friend WithEvents exitBtn As System.Windows.Forms.Button
-    Friend WithEvents clr_savedL As System.Windows.Forms.Button
-    Friend WithEvents UpdateBtn As System.Windows.Forms.Button
-    Friend WithEvents nPrev As System.Windows.Forms.Button
-    Friend WithEvents nNext As System.Windows.Forms.Button
-    Friend WithEvents pinned As System.Windows.Forms.Button
-    Friend WithEvents unpin As System.Windows.Forms.Button
-    Friend WithEvents classCombo As System.Windows.Forms.ComboBox
-    Friend WithEvents Version_f As System.Windows.Forms.ComboBox
+    Friend WithEvents inchide As System.Windows.Forms.Button
+    Friend WithEvents afiseaza As System.Windows.Forms.Button
+    Friend WithEvents cap As System.Windows.Forms.ComboBox
+    Friend WithEvents ver1 As System.Windows.Forms.TextBox
+    Friend WithEvents ver2 As System.Windows.Forms.TextBox
+    Friend WithEvents SursaCpy As System.Windows.Forms.ComboBox
+    Friend WithEvents PrevCap As System.Windows.Forms.Button
+    Friend WithEvents NextCap As System.Windows.Forms.Button
+    Friend WithEvents copiaza As System.Windows.Forms.Button
+    Friend WithEvents Referinta As System.Windows.Forms.TextBox
+    Friend WithEvents cautare As System.Windows.Forms.Button
+    Friend WithEvents ajutor As System.Windows.Forms.Button
+    Friend WithEvents BmkList As System.Windows.Forms.ListBox
+    Friend WithEvents incarca As System.Windows.Forms.Button
+    Friend WithEvents extrage As System.Windows.Forms.Button
+    Friend WithEvents addall As System.Windows.Forms.Button
+    Friend WithEvents adauga As System.Windows.Forms.Button
+    Friend WithEvents delall As System.Windows.Forms.Button
+    Friend WithEvents salveaza As System.Windows.Forms.Button
+    Friend WithEvents view As System.Windows.Forms.Button
+    Friend WithEvents MoveUp As System.Windows.Forms.Button
+    Friend WithEvents MoveDn As System.Windows.Forms.Button
+    Friend WithEvents domeniul As System.Windows.Forms.ComboBox
+    Friend WithEvents carte As System.Windows.Forms.ComboBox
     Friend WithEvents charsCb As System.Windows.Forms.CheckBox
     Friend WithEvents wordsCb As System.Windows.Forms.CheckBox
     Friend WithEvents caseCb As System.Windows.Forms.CheckBox
     Friend WithEvents remove_savedL As System.Windows.Forms.Button
     Friend WithEvents Dn_Status As System.Windows.Forms.StatusStrip
     Friend WithEvents Dn_SLabel As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents Dn_Back As System.Windows.Forms.Button
-    Friend WithEvents Dn_Mods As System.Windows.Forms.Button
-    Friend WithEvents Dn_Boxes As System.Windows.Forms.ListBox
-    Friend WithEvents Tools_l As System.Windows.Forms.Label
-    Friend WithEvents Verses_f As System.Windows.Forms.CheckedListBox
-    Friend WithEvents Search_F As System.Windows.Forms.TextBox
+    Friend WithEvents back As System.Windows.Forms.Button
+    Friend WithEvents forward As System.Windows.Forms.Button
+    Friend WithEvents HistList As System.Windows.Forms.ListBox
+    Friend WithEvents RefCopy As System.Windows.Forms.Label
+    Friend WithEvents FormaCpy As System.Windows.Forms.CheckedListBox
+    Friend WithEvents ver As System.Windows.Forms.TextBox
     Friend WithEvents Dn_Progress As System.Windows.Forms.ToolStripProgressBar
-    Friend WithEvents findW As System.Windows.Forms.TextBox
+    Friend WithEvents RefSrc As System.Windows.Forms.TextBox
     Friend WithEvents fullSearch As System.Windows.Forms.TextBox
     Friend WithEvents BrowserMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents Detach_B As System.Windows.Forms.ToolStripMenuItem
@@ -87,7 +87,7 @@ Partial Public Class RBForm
     Friend WithEvents CMVers_l As System.Windows.Forms.Label
     Friend WithEvents Score_l As System.Windows.Forms.Label
     Friend WithEvents Search_l As System.Windows.Forms.Label
-    Friend WithEvents savedL As System.Windows.Forms.ListBox
+    Friend WithEvents traducere As System.Windows.Forms.ListBox
     Friend WithEvents Dn_Panel_01 As System.Windows.Forms.Panel
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Dn_Panel_02 As System.Windows.Forms.Panel
@@ -100,12 +100,12 @@ Partial Public Class RBForm
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Dn_Edit_Chp As System.Windows.Forms.Panel
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents UpdateLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents WebAddress As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents BkTips_toolTip As System.Windows.Forms.ToolTip
     Friend WithEvents Panel18 As System.Windows.Forms.Panel
-    Friend WithEvents CheckBox_opt2 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox_opt1 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox_opt6 As System.Windows.Forms.CheckBox
+    Friend WithEvents paragrafe As System.Windows.Forms.CheckBox
+    Friend WithEvents titluri As System.Windows.Forms.CheckBox
+    Friend WithEvents note As System.Windows.Forms.CheckBox
 
   ''' <summary>
   ''' One connection, command and reader are shared. Close dbReader before running another command

@@ -42,8 +42,8 @@ Public Class RBFormTests
     Private Shared Sub OneBook(ByVal form As RBForm)
         form.Cartile(0, 0) = "Genesis" : form.Cartile(0, 2) = "50" : form.Cartile(0, 3) = "Gen" : form.Cartile(0, 4) = "1"
         form.MaxCarti = 0
-        form.Version_f.Items.Add("Genesis")
-        form.Version_f.SelectedIndex = 0
+        form.carte.Items.Add("Genesis")
+        form.carte.SelectedIndex = 0
     End Sub
 
     ' Raises a control's event as the control itself does, e.g. OnClick.
@@ -56,11 +56,11 @@ Public Class RBFormTests
         Bible("LaunchSplash=1" & vbLf & "LaunchHelpSearch=0" & vbLf & "HelpReadingLaunch=-1", True, "KJV")
         Using form As RBForm = Start()
             Assert.True(form.Visible)
-            Assert.Equal({"KJV"}, form.savedL.Items.Cast(Of String)())
-            Assert.Equal(4, form.classCombo.Items.Count)
-            Assert.Equal(3, form.Chapter_f.Items.Count)
-            Assert.Equal({True, False, False, True, False, False, True, True, False}, Enumerable.Range(0, form.Verses_f.Items.Count).Select(Function(k) form.Verses_f.GetItemChecked(k)))
-            Assert.Equal({True, False, True}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
+            Assert.Equal({"KJV"}, form.traducere.Items.Cast(Of String)())
+            Assert.Equal(4, form.domeniul.Items.Count)
+            Assert.Equal(3, form.SursaCpy.Items.Count)
+            Assert.Equal({True, False, False, True, False, False, True, True, False}, Enumerable.Range(0, form.FormaCpy.Items.Count).Select(Function(k) form.FormaCpy.GetItemChecked(k)))
+            Assert.Equal({True, False, True}, {form.paragrafe.Checked, form.titluri.Checked, form.note.Checked})
             ' KJV.ROB holds no database, so the program says that it can't open it.
             Assert.Equal(1, messages.Count)
         End Using
@@ -82,7 +82,7 @@ Public Class RBFormTests
     Public Sub StartWithASavedBookSwitchesToAsvWhenItIsThere()
         Bible("LastBibleSelected=KJV" & vbLf & "LastBookCol=1", True, "KJV", "ASV")
         Using form As RBForm = Start()
-            Assert.Equal("ASV", form.savedL.Text)
+            Assert.Equal("ASV", form.traducere.Text)
         End Using
     End Sub
 
@@ -91,17 +91,17 @@ Public Class RBFormTests
         Bible("", True, "KJV", "ASV")
         Using form As RBForm = Start()
             ' With no launch keys saved yet, the display options start on.
-            Assert.Equal({True, True, True}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
-            CloseMessages(Sub() form.savedL.Text = "ASV")
-            form.CheckBox_opt2.Checked = True
-            form.CheckBox_opt1.Checked = True
-            form.CheckBox_opt6.Checked = False
-            form.Button1.PerformClick()
+            Assert.Equal({True, True, True}, {form.paragrafe.Checked, form.titluri.Checked, form.note.Checked})
+            CloseMessages(Sub() form.traducere.Text = "ASV")
+            form.paragrafe.Checked = True
+            form.titluri.Checked = True
+            form.note.Checked = False
+            form.inchide.PerformClick()
             Assert.False(form.Visible)
         End Using
         Using form As RBForm = Start()
-            Assert.Equal("ASV", form.savedL.Text)
-            Assert.Equal({True, True, False}, {form.CheckBox_opt2.Checked, form.CheckBox_opt1.Checked, form.CheckBox_opt6.Checked})
+            Assert.Equal("ASV", form.traducere.Text)
+            Assert.Equal({True, True, False}, {form.paragrafe.Checked, form.titluri.Checked, form.note.Checked})
         End Using
     End Sub
 
@@ -112,14 +112,14 @@ Public Class RBFormTests
             OneBook(form)
             ' ASV.ROB holds no database: its book list is emptied, so copying and searching do nothing.
             messages.Clear()
-            CloseMessages(Sub() form.savedL.Text = "ASV")
+            CloseMessages(Sub() form.traducere.Text = "ASV")
             Assert.Equal(1, messages.Count)
-            Assert.Empty(form.Version_f.Items)
-            form.bc_f.Text = "1"
-            Raise(form.Button6, "OnClick", EventArgs.Empty)
+            Assert.Empty(form.carte.Items)
+            form.ver1.Text = "1"
+            Raise(form.copiaza, "OnClick", EventArgs.Empty)
             form.fullSearch.Text = "lumina"
-            Raise(form.quickGo, "OnClick", EventArgs.Empty)
-            Assert.Equal("", form.findW.Text)
+            Raise(form.cautare, "OnClick", EventArgs.Empty)
+            Assert.Equal("", form.RefSrc.Text)
         End Using
     End Sub
 
@@ -137,10 +137,10 @@ Public Class RBFormTests
     Public Sub CopySourceOtherThanVersesDisablesTheCopyOptionsAndVerseBoxes()
         Bible("", True, "KJV")
         Using form As RBForm = Start()
-            Dim copyControls As Control() = {form.Verses_f, form.bc_f, form.vc_f}
-            form.Chapter_f.SelectedIndex = 1
+            Dim copyControls As Control() = {form.FormaCpy, form.ver1, form.ver2}
+            form.SursaCpy.SelectedIndex = 1
             Assert.All(copyControls, Sub(c) Assert.False(c.Enabled))
-            form.Chapter_f.SelectedIndex = 0
+            form.SursaCpy.SelectedIndex = 0
             Assert.All(copyControls, Sub(c) Assert.True(c.Enabled))
         End Using
     End Sub
@@ -163,7 +163,7 @@ Public Class RBFormTests
     <Fact>
     Public Sub QuickReferenceBoxColoursEmptyOneCharacterAndUnknownBook()
         Using form As New RBForm
-            Dim box As TextBox = form.LoadBox_f
+            Dim box As TextBox = form.Referinta
             box.Text = "G"
             Assert.Equal(Color.FromArgb(255, 160, 160), box.BackColor)
             box.Text = ""
@@ -180,22 +180,22 @@ Public Class RBFormTests
             OneBook(form)
             For Each chapter As String In {"1", "2", "3"}
                 ' Verse 0 is the whole chapter: the label names the chapter alone.
-                form.Book_f.Text = chapter : form.Search_F.Text = "0"
-                Raise(form.clr_savedL, "OnClick", EventArgs.Empty)
+                form.cap.Text = chapter : form.ver.Text = "0"
+                Raise(form.adauga, "OnClick", EventArgs.Empty)
             Next
-            Dim rows = Function() Enumerable.Range(0, form.findL.Items.Count).Select(Function(k) form.BmkTab(k, 2)).ToArray()
-            Dim inStep = Sub() Assert.All(Enumerable.Range(0, form.findL.Items.Count), Sub(k) Assert.Contains(ChrW(0) & form.BmkTab(k, 2) & " ; KJV", form.findL.Items(k).ToString()))
-            Assert.Equal({True, False}, {form.pinned.Enabled, form.unpin.Enabled})
-            Raise(form.pinned, "OnClick", EventArgs.Empty)
+            Dim rows = Function() Enumerable.Range(0, form.BmkList.Items.Count).Select(Function(k) form.BmkTab(k, 2)).ToArray()
+            Dim inStep = Sub() Assert.All(Enumerable.Range(0, form.BmkList.Items.Count), Sub(k) Assert.Contains(ChrW(0) & form.BmkTab(k, 2) & " ; KJV", form.BmkList.Items(k).ToString()))
+            Assert.Equal({True, False}, {form.MoveUp.Enabled, form.MoveDn.Enabled})
+            Raise(form.MoveUp, "OnClick", EventArgs.Empty)
             Assert.Equal({"1", "3", "2"}, rows())
             inStep()
-            Assert.Equal({1, True, True}, {form.findL.SelectedIndex, form.pinned.Enabled, form.unpin.Enabled})
-            form.findL.SelectedIndex = 0
-            Assert.Equal({False, True}, {form.pinned.Enabled, form.unpin.Enabled})
-            Raise(form.unpin, "OnClick", EventArgs.Empty)
+            Assert.Equal({1, True, True}, {form.BmkList.SelectedIndex, form.MoveUp.Enabled, form.MoveDn.Enabled})
+            form.BmkList.SelectedIndex = 0
+            Assert.Equal({False, True}, {form.MoveUp.Enabled, form.MoveDn.Enabled})
+            Raise(form.MoveDn, "OnClick", EventArgs.Empty)
             Assert.Equal({"3", "1", "2"}, rows())
             inStep()
-            Raise(form.qGoBtn, "OnClick", EventArgs.Empty)
+            Raise(form.extrage, "OnClick", EventArgs.Empty)
             Assert.Equal({"3", "2"}, rows())
             inStep()
         End Using
