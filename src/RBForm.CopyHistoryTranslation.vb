@@ -271,7 +271,7 @@ Partial Public Class RBForm
 
     Private Sub HistList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HistList.KeyPress
         status = RM.GetString("dstBoxStat")
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             ' Marking Enter as handled stops the key from being processed further, and the
             ' selected history entry is opened instead.
             e.Handled = True

@@ -127,7 +127,7 @@ Partial Public Class RBForm
         End If
     End Sub
     Private Sub carte_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles carte.KeyPress
-        If e.KeyChar = Chr(13) Then e.Handled = True : cap.Focus()
+        If e.KeyChar = ControlChars.Cr Then e.Handled = True : cap.Focus()
     End Sub
     Private Sub carte_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles carte.SelectedIndexChanged
         If carte.SelectedIndex = -1 Then Exit Sub
@@ -140,11 +140,11 @@ Partial Public Class RBForm
         cap.SelectedIndex = 0 : ver.Text = String.Empty : RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text
     End Sub
     Private Sub ver_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ver.KeyPress
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
+        If e.KeyChar = ControlChars.Cr Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
     End Sub
     Private Sub cap_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cap.KeyPress
         RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text
-        If e.KeyChar = Chr(13) Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
+        If e.KeyChar = ControlChars.Cr Then e.Handled = True : afiseaza_Click(afiseaza, Nothing)
     End Sub
     Private Sub cap_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cap.SelectedIndexChanged
         ver.Text = String.Empty : Referinta.Text = String.Empty : RefCopy.Text = carte.Text & i18n.ai(2131586522) & cap.Text

@@ -232,19 +232,19 @@ Partial Public Class RBForm
         ' Ctrl with these keys inserts a substitute character, and Shift selects the second one.
         If e.Control = True Then
             Select Case e.KeyCode
-                Case 219
+                Case Keys.OemOpenBrackets
                     If (e.Shift = False) Then key = ChrW(ascii(46))
                     If (e.Shift = True) Then key = ChrW(ascii(30))
-                Case 221
+                Case Keys.OemCloseBrackets
                     If (e.Shift = False) Then key = ChrW(ascii(31))
                     If (e.Shift = True) Then key = ChrW(ascii(32))
-                Case 186
+                Case Keys.OemSemicolon
                     If (e.Shift = False) Then key = "["
                     If (e.Shift = True) Then key = ";"
-                Case 222
+                Case Keys.OemQuotes
                     If (e.Shift = False) Then key = "]"
                     If (e.Shift = True) Then key = "'"
-                Case 220
+                Case Keys.OemPipe
                     If (e.Shift = False) Then key = ChrW(ascii(35))
                     If (e.Shift = True) Then key = ChrW(ascii(47))
             End Select

@@ -13,11 +13,10 @@ Partial Public Class RBForm
     Private Sub AddResultsToList(ByVal sender As Object, ByVal e As EventArgs) Handles addall.Click
         If gasite > 0 And gasite < 2001 Then
             If BmkList.Items.Count > 0 Then
-                ' The two button styles add up to 3, the Yes/No/Cancel set, so 2 is Cancel and 6
-                ' is Yes. No clears the list without saving.
-                r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
-                If r = 2 Then GoTo FocusText
-                If r = 6 Then SaveList(salveaza, Nothing)
+                ' No clears the list without saving.
+                r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, ai(2131590669))
+                If r = vbCancel Then GoTo FocusText
+                If r = vbYes Then SaveList(salveaza, Nothing)
                 BmkList.Items.Clear()
             End If
             ' Row x of BmkTab must describe list item x. ShowList, SaveList and the move handlers
@@ -150,11 +149,11 @@ FocusText:
         Dim fols As String
         Dim myString() As String
         If BmkList.Items.Count > 0 Then
-            r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel, ai(2131590669))
+            r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, ai(2131590669))
             ' Cancel leaves the list and its buttons as they were. Any other answer clears the
             ' list, even if the file dialog is then cancelled.
-            If r = 2 Then Exit Sub
-            If r = 6 Then SaveList(salveaza, Nothing)
+            If r = vbCancel Then Exit Sub
+            If r = vbYes Then SaveList(salveaza, Nothing)
             BmkList.Items.Clear()
         End If
         salveaza.Enabled = False : view.Enabled = False : delall.Enabled = False : extrage.Enabled = False : MoveDn.Enabled = False : MoveUp.Enabled = False
@@ -368,7 +367,7 @@ ListLoaded:
         status = ai(2131580431)
         ' Enter is marked handled so the list box does not process it, then it acts like a
         ' double-click.
-        If e.KeyChar = ChrW(13) Then e.Handled = True : BookmarkList_DoubleClick(BmkList, Nothing)
+        If e.KeyChar = ControlChars.Cr Then e.Handled = True : BookmarkList_DoubleClick(BmkList, Nothing)
     End Sub
     Private Sub BookmarkList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles BmkList.SelectedIndexChanged
         poz = BmkList.SelectedIndex
