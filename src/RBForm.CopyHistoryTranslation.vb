@@ -33,8 +33,7 @@ Partial Public Class RBForm
     Private Sub copiaza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles copiaza.Click
         If carte.SelectedIndex = -1 Then Exit Sub
         Dim vb() As Byte
-        Dim xxx As Integer
-        xxx = 1
+        Dim xxx As Integer = 1
         ' v is filled from index 1, so v(n) is verse n of the chapter. Indices up to 200 are
         ' available.
         Dim v(200) As String
@@ -48,7 +47,7 @@ Partial Public Class RBForm
                 cp = cap.Text
                 vs = ver1.Text
                 Dim vs2 As String = ver2.Text
-                b = CInt(Cartile(carte.SelectedIndex, 4))
+                b = Cartile(carte.SelectedIndex, 4)
                 ' Val gives 0 for empty or non-numeric text, so a missing chapter or start verse
                 ' is rejected here.
                 If Val(cp) = 0 Or Val(vs) = 0 Then
@@ -68,7 +67,7 @@ Partial Public Class RBForm
                 dbReader = dbCommand.ExecuteReader
                 If dbReader.HasRows Then
                     Do While dbReader.Read
-                        v(xxx) = CStr(dbReader.Item(0).ToString)
+                        v(xxx) = dbReader.Item(0).ToString
                         xxx = xxx + 1
                     Loop
                     dbReader.Close()
@@ -93,12 +92,12 @@ Partial Public Class RBForm
                 If vs <> vs2 Then
                     ref = ref & RM.GetString("cratax") & vs2
                 End If
-                For xxx = CInt(Val(vs)) To CInt(Val(vs2))
+                For xxx = Val(vs) To Val(vs2)
                     If FormaCpy.GetItemChecked(2) = True Then
                         If FormaCpy.GetItemChecked(1) = True Then
-                            script = script & CStr(xxx) & RM.GetString("char9")
+                            script = script & xxx & RM.GetString("char9")
                         Else
-                            script = script & RM.GetString("char3") & CStr(xxx) & RM.GetString("char4")
+                            script = script & RM.GetString("char3") & xxx & RM.GetString("char4")
                         End If
                     End If
                     script = script & v(xxx)
@@ -308,7 +307,7 @@ Partial Public Class RBForm
                 hstmf = Split(HistTab(poz, 1), RM.GetString("char2"), 3)
                 tr = HistTab(poz, 2)
                 setTranslation()
-                b = CInt(Val(hstmf(0)))
+                b = Val(hstmf(0))
                 setBook()
                 ' When r is -1, the book, chapter and verse boxes keep their previous values.
                 If r <> -1 Then
@@ -324,13 +323,7 @@ Partial Public Class RBForm
                 Dim tmph() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
                 tr = tmph(0)
                 setTranslation()
-                domeniul.SelectedIndex = CInt(Val(tmph(1)))
-                Dim chk1 As Boolean
-                Dim chk2 As Boolean
-                Dim chk3 As Boolean
-                chk1 = Convert.ToBoolean(tmph(2))
-                chk2 = Convert.ToBoolean(tmph(3))
-                chk3 = Convert.ToBoolean(tmph(4))
+                domeniul.SelectedIndex = Val(tmph(1))
                 ' CBool accepts only "True"/"False" or numeric text. Anything else throws.
                 wordsCb.Checked = CBool(tmph(2))
                 caseCb.Checked = CBool(tmph(3))
@@ -377,7 +370,7 @@ Partial Public Class RBForm
     Private Sub traducere_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles traducere.SelectedIndexChanged
         Dim rt, cnt As Integer
         cautare.Text = RM.GetString("wait")
-        If carte.SelectedIndex <> -1 Then b = CInt(Cartile(carte.SelectedIndex, 4))
+        If carte.SelectedIndex <> -1 Then b = Cartile(carte.SelectedIndex, 4)
         cp = cap.Text
         vs = ver.Text
         tr = traducere.Text
@@ -404,7 +397,7 @@ Partial Public Class RBForm
                 InfoTab(cnt, 0) = dbReader.Item(1).ToString
                 InfoTab(cnt, 1) = dbReader.Item(2).ToString
                 If dbReader.Item(1) = "FullName" Then BibleFullName = dbReader.Item(2).ToString
-                If dbReader.Item(1) = "NewTest" Then rt = CInt(Val(dbReader.Item(2)))
+                If dbReader.Item(1) = "NewTest" Then rt = Val(dbReader.Item(2))
                 ' These values are converted implicitly from text to Boolean, so they must read
                 ' True or False.
                 If dbReader.Item(1) = "BtnLeft" Then note.Enabled = dbReader.Item(2).ToString

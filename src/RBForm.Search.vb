@@ -28,7 +28,7 @@ Partial Public Class RBForm
             ' Cache key for the last search, for example "A" & "lumina" & "1" & "False" & "True" &
             ' "False". Under Option Compare Text, a repeat that differs only in letter case also
             ' matches. In that case the query is skipped and the previous SrcTxt is redrawn.
-            cheie = tr & cuv & CStr(domeniul.SelectedIndex) & CStr(caseCb.Checked) & CStr(wordsCb.Checked) & CStr(charsCb.Checked)
+            cheie = tr & cuv & domeniul.SelectedIndex & caseCb.Checked & wordsCb.Checked & charsCb.Checked
             If cheie = SrcOld Then
             Else
                 SrcOld = cheie
@@ -86,7 +86,7 @@ Partial Public Class RBForm
                             End If
                         End While
                     End If
-                    gasite = k.ToString
+                    gasite = k
                 Finally
                     dbReader.Close()
                 End Try
@@ -135,8 +135,8 @@ Partial Public Class RBForm
                     ' No history is recorded while status is "first_load". History is capped at
                     ' 2000 entries.
                     If status <> "first_load" And HistList.Items.Count < 2000 Then
-                        HistTab(HistList.Items.Count, 0) = "script" : HistTab(HistList.Items.Count, 1) = cuv : HistTab(HistList.Items.Count, 2) = tr & ChrW(ascii(4)) & CStr(domeniul.SelectedIndex) & ChrW(ascii(4)) & CStr(wordsCb.Checked) & ChrW(ascii(4)) & CStr(caseCb.Checked) & ChrW(ascii(4)) & CStr(charsCb.Checked)
-                        HistList.Items.Add(cuv & " ; " & tr & " ; " & CStr(gasite))
+                        HistTab(HistList.Items.Count, 0) = "script" : HistTab(HistList.Items.Count, 1) = cuv : HistTab(HistList.Items.Count, 2) = tr & ChrW(ascii(4)) & domeniul.SelectedIndex & ChrW(ascii(4)) & wordsCb.Checked & ChrW(ascii(4)) & caseCb.Checked & ChrW(ascii(4)) & charsCb.Checked
+                        HistList.Items.Add(cuv & " ; " & tr & " ; " & gasite)
                         HistList.SelectedIndex = HistList.Items.Count - 1
                     End If
                     ' Remembers which translation produced the shown results.
@@ -167,7 +167,7 @@ Partial Public Class RBForm
                 If gasite = 2000 Then
                     Dn_SLabel.Text = "Mai mult de 2000 de verset corespund criteriilor impuse !"
                 Else
-                    Dn_SLabel.Text = "Cautare completa ! [ " & CStr(gasite) & h
+                    Dn_SLabel.Text = "Cautare completa ! [ " & gasite & h
                 End If
                 status = "done" : cautare.Text = "Afiseaza" : addall.Enabled = True
             Else
@@ -223,7 +223,7 @@ Partial Public Class RBForm
     End Sub
 
     Private Sub cuvint_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles fullSearch.KeyDown
-        Dim key As String = String.Empty, pos As String = String.Empty, lung As String
+        Dim key As String = String.Empty, pos As Integer, lung As Integer
         ' The button caption is replaced on every key press.
         cautare.Text = "CTRL+Z (Undo)    CTRL+Y (Redo)"
         ' Enter starts the search and is not typed into the box.
@@ -275,7 +275,7 @@ Partial Public Class RBForm
     End Sub
 
     Private Sub bmk_delete(ByVal sender As Object, ByVal e As System.EventArgs) Handles extrage.Click
-        Dim k As Integer, bmk As String
+        Dim k As Integer, bmk As Integer
         ' Setting "first_load" stops history entries from being recorded while the selection
         ' moves.
         status = "first_load" : bmk = BmkList.SelectedIndex
