@@ -33,7 +33,7 @@ Partial Public Class RBForm
     Private Sub copiaza_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles copiaza.Click
         If carte.SelectedIndex = -1 Then Exit Sub
         Dim vb() As Byte
-        Dim xxx As Integer = 1
+        Dim verseNr As Integer = 1
         ' v is filled from index 1, so v(n) is verse n of the chapter. Indices up to 200 are
         ' available.
         Dim v(200) As String
@@ -67,8 +67,8 @@ Partial Public Class RBForm
                 dbReader = dbCommand.ExecuteReader
                 If dbReader.HasRows Then
                     Do While dbReader.Read
-                        v(xxx) = dbReader.Item(0).ToString
-                        xxx = xxx + 1
+                        v(verseNr) = dbReader.Item(0).ToString
+                        verseNr = verseNr + 1
                     Loop
                     dbReader.Close()
                 Else
@@ -76,9 +76,9 @@ Partial Public Class RBForm
                     Dn_SLabel.Text = RM.GetString("nuexista")
                     Exit Sub
                 End If
-                ' After reading, xxx - 1 is the verse count. An end verse past the chapter end is
+                ' After reading, verseNr - 1 is the verse count. An end verse past the chapter end is
                 ' cut down to the last verse, e.g. 5-99 in a 31-verse chapter becomes 5-31.
-                If Val(vs2) > (xxx - 1) Then vs2 = Trim(Str(xxx - 1))
+                If Val(vs2) > (verseNr - 1) Then vs2 = Trim(Str(verseNr - 1))
                 ' This check runs after clamping, so it rejects a start verse beyond the chapter
                 ' end.
                 If Val(vs2) < Val(vs) Then
@@ -92,17 +92,17 @@ Partial Public Class RBForm
                 If vs <> vs2 Then
                     ref = ref & RM.GetString("cratax") & vs2
                 End If
-                For xxx = Val(vs) To Val(vs2)
+                For verseNr = Val(vs) To Val(vs2)
                     If FormaCpy.GetItemChecked(2) = True Then
                         If FormaCpy.GetItemChecked(1) = True Then
-                            script = script & xxx & RM.GetString("char9")
+                            script = script & verseNr & RM.GetString("char9")
                         Else
-                            script = script & RM.GetString("char3") & xxx & RM.GetString("char4")
+                            script = script & RM.GetString("char3") & verseNr & RM.GetString("char4")
                         End If
                     End If
-                    script = script & v(xxx)
+                    script = script & v(verseNr)
                     ' A separator goes only between verses, never after the last one.
-                    If xxx < Val(vs2) Then
+                    If verseNr < Val(vs2) Then
                         If FormaCpy.GetItemChecked(1) = True Then
                             script = script & RM.GetString("charP")
                         Else
@@ -302,32 +302,32 @@ Partial Public Class RBForm
         poz = HistList.SelectedIndex
         If poz <> -1 Then
             If HistTab(poz, 0) = "versete" Then
-                Dim hstmf() As String
+                Dim verseParts() As String
                 ' The limit of 3 parts means any further char2 stays inside the verse part.
-                hstmf = Split(HistTab(poz, 1), RM.GetString("char2"), 3)
+                verseParts = Split(HistTab(poz, 1), RM.GetString("char2"), 3)
                 tr = HistTab(poz, 2)
                 setTranslation()
-                b = Val(hstmf(0))
+                b = Val(verseParts(0))
                 setBook()
                 ' When r is -1, the book, chapter and verse boxes keep their previous values.
                 If r <> -1 Then
                     carte.Text = bk
-                    cap.Text = hstmf(1)
-                    ver.Text = hstmf(2)
+                    cap.Text = verseParts(1)
+                    ver.Text = verseParts(2)
                 End If
             End If
             If HistTab(poz, 0) = "script" Then
                 fullSearch.Text = HistTab(poz, 1)
                 ' A script entry stores the translation, the mode index and three booleans in that
                 ' order, joined by char2.
-                Dim tmph() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
-                tr = tmph(0)
+                Dim searchParts() As String = Split(HistTab(poz, 2), RM.GetString("char2"), 5)
+                tr = searchParts(0)
                 setTranslation()
-                domeniul.SelectedIndex = Val(tmph(1))
+                domeniul.SelectedIndex = Val(searchParts(1))
                 ' CBool accepts only "True"/"False" or numeric text. Anything else throws.
-                wordsCb.Checked = CBool(tmph(2))
-                caseCb.Checked = CBool(tmph(3))
-                charsCb.Checked = CBool(tmph(4))
+                wordsCb.Checked = CBool(searchParts(2))
+                caseCb.Checked = CBool(searchParts(3))
+                charsCb.Checked = CBool(searchParts(4))
             End If
             If HistTab(poz, 0) = "http" Then
                 UrlStr = HistTab(poz, 1)
@@ -368,7 +368,7 @@ Partial Public Class RBForm
     End Sub
 
     Private Sub traducere_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles traducere.SelectedIndexChanged
-        Dim rt, cnt As Integer
+        Dim newTest, cnt As Integer
         cautare.Text = RM.GetString("wait")
         If carte.SelectedIndex <> -1 Then b = Cartile(carte.SelectedIndex, 4)
         cp = cap.Text
@@ -397,7 +397,7 @@ Partial Public Class RBForm
                 InfoTab(cnt, 0) = dbReader.Item(1).ToString
                 InfoTab(cnt, 1) = dbReader.Item(2).ToString
                 If dbReader.Item(1) = "FullName" Then BibleFullName = dbReader.Item(2).ToString
-                If dbReader.Item(1) = "NewTest" Then rt = Val(dbReader.Item(2))
+                If dbReader.Item(1) = "NewTest" Then newTest = Val(dbReader.Item(2))
                 ' These values are converted implicitly from text to Boolean, so they must read
                 ' True or False.
                 If dbReader.Item(1) = "BtnLeft" Then note.Enabled = dbReader.Item(2).ToString
@@ -410,7 +410,7 @@ Partial Public Class RBForm
         MaxParam = cnt - 1
         ' Only a database whose NewTest value is 3 gets its books loaded. Any other value clears
         ' the book list.
-        If rt <> 3 Then
+        If newTest <> 3 Then
             carte.Items.Clear()
             MsgBox(RM.GetString("msg2") & tr & RM.GetString("msg2b"), MsgBoxStyle.Exclamation)
         Else

@@ -9,26 +9,25 @@ Partial Public Class RBForm
     ''' </summary>
     Private Sub Referinta_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Referinta.TextChanged
 
-        Dim carti1 As Integer
+        Dim matchedBook As Integer
         Dim s As String
-        Dim maxChapter As Integer, versLim As Integer, Faza As Integer
-        Dim chflag As Integer
-        Dim schData As String = String.Empty, strCustom As String = String.Empty
+        Dim maxChapter As Integer, charBase As Integer, Faza As Integer
+        Dim bookMatches As Integer
+        Dim chapterText As String = String.Empty, verseText As String = String.Empty
 
         ' Faza is the part being read: 1 book, 2 chapter, 3 verse, 4 done.
         Faza = 1
         s = Referinta.Text
 
-        ' versLim serves here only as the base 530, so the four replaced code points below are 536
-        ' to 539.
-        versLim = 530
+        ' The four replaced code points below are 536 to 539.
+        charBase = 530
 
         ' These replacements run before any character test, so the parser only sees the
         ' replacement text, never these four code points.
-        s = s.Replace(ChrW(versLim + 7), i.ai(2131580908))
-        s = s.Replace(ChrW(versLim + 9), i.ai(2131580887))
-        s = s.Replace(ChrW(versLim + 6), i.ai(2131580894))
-        s = s.Replace(ChrW(versLim + 8), i.ai(2131580865))
+        s = s.Replace(ChrW(charBase + 7), i.ai(2131580908))
+        s = s.Replace(ChrW(charBase + 9), i.ai(2131580887))
+        s = s.Replace(ChrW(charBase + 6), i.ai(2131580894))
+        s = s.Replace(ChrW(charBase + 8), i.ai(2131580865))
 
         ' Colors: white for empty or valid input, strong red for a lone character or an unknown
         ' book, pale red for a chapter out of range.
@@ -42,40 +41,40 @@ Partial Public Class RBForm
                 ' leading 1.
                 Dim strBookVal As String = Microsoft.VisualBasic.Left(s, 1)
                 s = Microsoft.VisualBasic.Right(s, Len(s) - 1)
-                Dim ii As Integer, teAsc As Integer
+                Dim ii As Integer, charCode As Integer
                 Dim s1 As String
 
                 For ii = 1 To Len(s)
                     s1 = Mid(s, ii, 1)
-                    teAsc = Asc(s1)
+                    charCode = Asc(s1)
                     ' In phase 1 any character above code 64 (letters and a few symbols) extends
                     ' the book; letters typed in later phases are ignored.
-                    If Faza = 1 And teAsc > 64 Then strBookVal += s1
+                    If Faza = 1 And charCode > 64 Then strBookVal += s1
                     ' A digit starts the chapter only once the book has at least two characters,
                     ' so in "12" the second digit is dropped. Phase 1 is accepted too, so "Gen3"
                     ' begins the chapter with no separator.
-                    If Faza < 3 And teAsc > 47 And teAsc < 58 And Len(strBookVal) > 1 Then
-                        schData += s1
+                    If Faza < 3 And charCode > 47 And charCode < 58 And Len(strBookVal) > 1 Then
+                        chapterText += s1
                         Faza = 2
                     End If
-                    If Faza = 3 And teAsc > 47 And teAsc < 58 Then strCustom += s1
+                    If Faza = 3 And charCode > 47 And charCode < 58 Then verseText += s1
 
                     ' Codes 1 to 47 and 58 to 64 (space, punctuation, colon) are separators. One
                     ' only advances the phase when the current part is non-empty, so doubled
                     ' separators change nothing. Example: "Gen 3:16" gives book "Gen", chapter
                     ' "3", verse "16"; anything after the verse is ignored.
-                    If teAsc > 0 And teAsc < 48 Or teAsc > 57 And teAsc < 65 Then
+                    If charCode > 0 And charCode < 48 Or charCode > 57 And charCode < 65 Then
                         If Faza = 1 And Len(strBookVal) > 1 Then
                             Faza = 2
-                        ElseIf Faza = 2 And Len(schData) > 0 Then
+                        ElseIf Faza = 2 And Len(chapterText) > 0 Then
                             Faza = 3
-                        ElseIf Faza = 3 And Len(strCustom) > 0 Then
+                        ElseIf Faza = 3 And Len(verseText) > 0 Then
                             Faza = 4
                         End If
                     End If
                 Next ii
 
-                chflag = 0
+                bookMatches = 0
                 Dim s2 As String
                 For ii = 0 To MaxCarti
                     s2 = Cartile(ii, 0)
@@ -84,12 +83,12 @@ Partial Public Class RBForm
                     If Mid(s2, 2, 1) = " " Then s2 = Microsoft.VisualBasic.Left(s2, 1) + Microsoft.VisualBasic.Right(s2, Len(s2) - 2)
                     ' Under Option Compare Text this Like is a case-insensitive prefix test. Typed
                     ' pattern characters are bracketed, so they match only themselves.
-                    ' carti1 keeps the last match, but it is used only when exactly one book
+                    ' matchedBook keeps the last match, but it is used only when exactly one book
                     ' matched.
-                    If s2 Like System.Text.RegularExpressions.Regex.Replace(strBookVal, "[\[?*#]", "[$0]") & "*" Then chflag += 1 : carti1 = ii
+                    If s2 Like System.Text.RegularExpressions.Regex.Replace(strBookVal, "[\[?*#]", "[$0]") & "*" Then bookMatches += 1 : matchedBook = ii
                 Next ii
-                If chflag = 1 Then
-                    carte.Text = Cartile(carti1, 0)
+                If bookMatches = 1 Then
+                    carte.Text = Cartile(matchedBook, 0)
                 Else
                     ' Reached when the prefix matched no book or several; the typed book is then
                     ' looked up among fixed abbreviations, also case-insensitively.
@@ -245,8 +244,8 @@ Partial Public Class RBForm
 
                 ' Chapter and verse are copied even when out of range; only the color below
                 ' reports the problem.
-                cap.Text = schData
-                ver.Text = strCustom
+                cap.Text = chapterText
+                ver.Text = verseText
 
                 ' Column 2 of the row at carte.SelectedIndex is read as the highest allowed
                 ' chapter.
@@ -254,7 +253,7 @@ Partial Public Class RBForm
 
                 ' Val("") is 0, so a missing chapter is flagged like an out-of-range one; with a
                 ' limit of 50, chapter "51" is flagged too. The verse is not range-checked here.
-                If Val(schData) > maxChapter Or Val(schData) < 1 Then
+                If Val(chapterText) > maxChapter Or Val(chapterText) < 1 Then
                     Referinta.BackColor = Drawing.Color.FromArgb(255, 224, 224)
                 Else
                     Referinta.BackColor = Drawing.Color.FromArgb(255, 255, 255)

@@ -10,16 +10,16 @@ Partial Public Class RBForm
     ''' the search in the history list.
     ''' </summary>
     Private Sub cauta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cautare.Click
-        Dim k As Integer = 0, i As Integer, j As Integer, h As String, topag As String, tosag As String, keyw As Integer, cheie As String
+        Dim k As Integer = 0, i As Integer, j As Integer, h As String, pattern As String, tableName As String, charBase As Integer, cheie As String
         Dim gol As Boolean = False
         ' Four typed characters are mapped to bracket, semicolon and apostrophe. The result is
         ' written back so the box shows the text that was searched.
         cuv = Trim(fullSearch.Text)
-        keyw = 530
-        cuv = cuv.Replace(ChrW(keyw + 7), "[")
-        cuv = cuv.Replace(ChrW(keyw + 9), "]")
-        cuv = cuv.Replace(ChrW(keyw + 6), ";")
-        cuv = cuv.Replace(ChrW(keyw + 8), "'")
+        charBase = 530
+        cuv = cuv.Replace(ChrW(charBase + 7), "[")
+        cuv = cuv.Replace(ChrW(charBase + 9), "]")
+        cuv = cuv.Replace(ChrW(charBase + 6), ";")
+        cuv = cuv.Replace(ChrW(charBase + 8), "'")
         fullSearch.Text = cuv
         ' With no books loaded (the translation could not be opened) nothing is searched.
         If cuv = String.Empty Or carte.Items.Count = 0 Then
@@ -32,36 +32,36 @@ Partial Public Class RBForm
             If cheie = SrcOld Then
             Else
                 SrcOld = cheie
-                ' tosag becomes the table name in the query and topag the regex pattern. They get
-                ' different rewrites, and the rewrites also depend on exact-match mode.
-                tosag = cuv : topag = cuv
-                tosag = Replace(tosag, Chr(34), ChrW(ascii(0)))
-                tosag = Replace(tosag, Chr(39), ChrW(ascii(1)))
-                topag = Replace(topag, Chr(34), ChrW(ascii(0)))
-                topag = Replace(topag, ChrW(ascii(33)), ChrW(ascii(34)))
-                topag = Replace(topag, ChrW(ascii(2)), ChrW(ascii(3)))
-                topag = Replace(topag, ChrW(ascii(36)), ChrW(ascii(37)))
-                topag = Replace(topag, ChrW(ascii(6)), ChrW(ascii(7)))
-                topag = Replace(topag, ChrW(ascii(8)), ChrW(ascii(9)))
-                topag = Replace(topag, ChrW(ascii(10)), ChrW(ascii(11)))
+                ' The table name and the regex pattern get different rewrites, and the rewrites
+                ' also depend on exact-match mode.
+                tableName = cuv : pattern = cuv
+                tableName = Replace(tableName, Chr(34), ChrW(ascii(0)))
+                tableName = Replace(tableName, Chr(39), ChrW(ascii(1)))
+                pattern = Replace(pattern, Chr(34), ChrW(ascii(0)))
+                pattern = Replace(pattern, ChrW(ascii(33)), ChrW(ascii(34)))
+                pattern = Replace(pattern, ChrW(ascii(2)), ChrW(ascii(3)))
+                pattern = Replace(pattern, ChrW(ascii(36)), ChrW(ascii(37)))
+                pattern = Replace(pattern, ChrW(ascii(6)), ChrW(ascii(7)))
+                pattern = Replace(pattern, ChrW(ascii(8)), ChrW(ascii(9)))
+                pattern = Replace(pattern, ChrW(ascii(10)), ChrW(ascii(11)))
                 If charsCb.Checked = True Then
-                    tosag = Replace(tosag, ChrW(ascii(12)), ChrW(ascii(13)))
-                    tosag = Replace(tosag, ChrW(ascii(14)), ChrW(ascii(38)))
-                    tosag = Replace(tosag, ChrW(ascii(16)), ChrW(ascii(38)))
-                    tosag = Replace(tosag, ChrW(ascii(39)), ChrW(ascii(38)))
-                    topag = Replace(topag, ChrW(ascii(12)), ChrW(ascii(33)))
-                    topag = Replace(topag, ChrW(ascii(14)), ChrW(ascii(40)))
-                    topag = Replace(topag, ChrW(ascii(16)), ChrW(ascii(5)))
-                    topag = Replace(topag, ChrW(ascii(39)), ChrW(ascii(5)))
+                    tableName = Replace(tableName, ChrW(ascii(12)), ChrW(ascii(13)))
+                    tableName = Replace(tableName, ChrW(ascii(14)), ChrW(ascii(38)))
+                    tableName = Replace(tableName, ChrW(ascii(16)), ChrW(ascii(38)))
+                    tableName = Replace(tableName, ChrW(ascii(39)), ChrW(ascii(38)))
+                    pattern = Replace(pattern, ChrW(ascii(12)), ChrW(ascii(33)))
+                    pattern = Replace(pattern, ChrW(ascii(14)), ChrW(ascii(40)))
+                    pattern = Replace(pattern, ChrW(ascii(16)), ChrW(ascii(5)))
+                    pattern = Replace(pattern, ChrW(ascii(39)), ChrW(ascii(5)))
                 Else
-                    tosag = Replace(tosag, ChrW(ascii(13)), ChrW(ascii(15)))
-                    tosag = Replace(tosag, ChrW(ascii(38)), ChrW(ascii(41)))
-                    topag = Replace(topag, ChrW(ascii(12)), ChrW(ascii(42)))
-                    topag = Replace(topag, ChrW(ascii(14)), ChrW(ascii(43)))
+                    tableName = Replace(tableName, ChrW(ascii(13)), ChrW(ascii(15)))
+                    tableName = Replace(tableName, ChrW(ascii(38)), ChrW(ascii(41)))
+                    pattern = Replace(pattern, ChrW(ascii(12)), ChrW(ascii(42)))
+                    pattern = Replace(pattern, ChrW(ascii(14)), ChrW(ascii(43)))
                 End If
                 ' Row columns used: 1 is the book number, 2 the chapter, 3 the verse and 4 the
                 ' verse text.
-                dbCommand = New OleDb.OleDbCommand("Select * FROM [" & tosag & "]", dbConnection)
+                dbCommand = New OleDb.OleDbCommand("Select * FROM [" & tableName & "]", dbConnection)
                 dbReader = dbCommand.ExecuteReader
                 Try
                     If dbReader.HasRows Then
@@ -76,10 +76,10 @@ Partial Public Class RBForm
                                 If domeniul.SelectedIndex = 2 And (b < 40 Or b > 66) Then Continue While
                                 If domeniul.SelectedIndex = 3 And b < 67 Then Continue While
                                 If charsCb.Checked = False Then
-                                    If wordsCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), ChrW(ascii(5)) & topag & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
-                                    If caseCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                    If wordsCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), ChrW(ascii(5)) & pattern & ChrW(ascii(5)), RegexOptions.IgnoreCase).Count = 0 Then Continue While
+                                    If caseCb.Checked = True And Regex.Matches(dbReader.Item(4).ToString(), pattern).Count = 0 Then Continue While
                                 Else
-                                    If Regex.Matches(dbReader.Item(4).ToString(), topag).Count = 0 Then Continue While
+                                    If Regex.Matches(dbReader.Item(4).ToString(), pattern).Count = 0 Then Continue While
                                 End If
                                 FoundTab(k, 0) = dbReader.Item(1).ToString : FoundTab(k, 1) = dbReader.Item(2).ToString : FoundTab(k, 2) = dbReader.Item(3).ToString : FoundTab(k, 3) = dbReader.Item(4).ToString
                                 k += 1
@@ -94,7 +94,7 @@ Partial Public Class RBForm
                 SrcTxt = String.Empty
                 If gasite > 0 Then
                     If wordsCb.Checked = True And charsCb.Checked = False Then
-                        topag = ChrW(ascii(5)) & topag & ChrW(ascii(5))
+                        pattern = ChrW(ascii(5)) & pattern & ChrW(ascii(5))
                     End If
                     For i = 0 To gasite - 1
                         ' Percent done, for example row 5 of 20 gives 25.
@@ -104,9 +104,9 @@ Partial Public Class RBForm
                         ' include the markers inserted earlier. Each hit is wrapped as vbLf & hit
                         ' & ChrW(2). For example, "abc xyz" with hit "xyz" at 4 becomes "abc " &
                         ' vbLf & "xyz" & ChrW(2).
-                        For k = 0 To Regex.Matches(script, topag, RegexOptions.IgnoreCase).Count - 1
-                            poz = Regex.Matches(script, topag, RegexOptions.IgnoreCase).Item(k).Index
-                            h = Regex.Matches(script, topag, RegexOptions.IgnoreCase).Item(k).Captures.Item(0).Value
+                        For k = 0 To Regex.Matches(script, pattern, RegexOptions.IgnoreCase).Count - 1
+                            poz = Regex.Matches(script, pattern, RegexOptions.IgnoreCase).Item(k).Index
+                            h = Regex.Matches(script, pattern, RegexOptions.IgnoreCase).Item(k).Captures.Item(0).Value
                             script = Strings.Left(script, poz) & vbLf & h & ChrW(2) & Strings.Right(script, Len(script) - Len(h) - poz)
                         Next
                         ' Maps the book number to its display name. With no match, bk keeps its

@@ -50,11 +50,11 @@ Partial Public Class RBForm
     End Function
 
     Private Sub RBForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim TempText As String
-        Dim dirInfo As String()
+        Dim readError As String
+        Dim files As String()
         Dim contor As Integer = 0
-        Dim T1 As String
-        Dim Verificare As Integer = 0
+        Dim translation As String
+        Dim asvFound As Integer = 0
         cale = (My.Application.Info.DirectoryPath + "\Bible\")
         IniFile = cale + "Configuration.ini"
         NumeFont = ReadIniData(IniFile, "Fonts", "Name")
@@ -83,7 +83,7 @@ Partial Public Class RBForm
         Try
             ' With a three-character extension pattern, GetFiles also matches longer extensions
             ' that start with .ROB.
-            dirInfo = Directory.GetFiles(cale + "Bibles\", "*.ROB")
+            files = Directory.GetFiles(cale + "Bibles\", "*.ROB")
         Catch ex As Exception
             MsgBox(Microsoft.VisualBasic.ChrW(32) & "N" & "u " & "am g" & "a" & "sit " & "can" & "tit" _
  & "atile " & "Bi" & "blie", MsgBoxStyle.Exclamation, "R" & "oBible" & Microsoft.VisualBasic.ChrW(32) & "En" & "gl" & "is" & "h")
@@ -93,19 +93,19 @@ Partial Public Class RBForm
         End Try
         Dim szItem As String
         flg = 0
-        For Each szItem In dirInfo
+        For Each szItem In files
             ' Example: "kjv.rob" gives "KJV" in column 1 and "kjv.rob" in column 0. contor is the
             ' next free row of BibTab.
-            T1 = Trim(UCase(Path.GetFileNameWithoutExtension(szItem)))
+            translation = Trim(UCase(Path.GetFileNameWithoutExtension(szItem)))
             BibTab(contor, 0) = Path.GetFileName(szItem)
-            BibTab(contor, 1) = T1
+            BibTab(contor, 1) = translation
             contor += 1
-            traducere.Items.Add(T1)
-            If T1 = "KJV" Then
+            traducere.Items.Add(translation)
+            If translation = "KJV" Then
                 flg = 1
             End If
-            If T1 = "ASV" Then
-                Verificare = 1
+            If translation = "ASV" Then
+                asvFound = 1
             End If
         Next
         ' KJV is the required translation; without it the form closes. This also guarantees the
@@ -126,11 +126,11 @@ Partial Public Class RBForm
             tr = "KJV"
         End If
 
-        TempText = String.Empty
-        JScontent = GetFileContents(cale + "PopTitle.ini", TempText)
-        ' Failure is detected through TempText, which GetFileContents fills only when reading
+        readError = String.Empty
+        JScontent = GetFileContents(cale + "PopTitle.ini", readError)
+        ' Failure is detected through readError, which GetFileContents fills only when reading
         ' throws.
-        If TempText <> String.Empty Then
+        If readError <> String.Empty Then
             MsgBox(Microsoft.VisualBasic.ChrW(32) & "N" & "u " & "am g" & "a" & "sit " & "fi" _
  & "si" & "ce" & "l" & "e " & "RB" & " n" & "ec" & "es" & "ar" _
  & "e " & "RoB" & "i" & "bl" & "e", MsgBoxStyle.Exclamation, "R" & "oBible" & Microsoft.VisualBasic.ChrW(32) & "En" & "gl" & "is" & "h")
@@ -225,7 +225,7 @@ Partial Public Class RBForm
         Else
             ' When an ASV file is installed, this branch replaces the saved translation with ASV
             ' and calls Referinta_TextChanged instead of showing the passage.
-            If Verificare = 1 Then
+            If asvFound = 1 Then
                 tr = "ASV"
                 setTranslation()
                 setBook()

@@ -112,7 +112,7 @@ FocusText:
         Bmks = BmkList.Items.Count
         If Bmks > 0 Then
             Dim sfd As New SaveFileDialog()
-            Dim vvvx As String
+            Dim translation As String
             sfd.CreatePrompt = True
             ' The default file name is the current date and time.
             sfd.FileName = DateTime.Now.ToString(ai(2131579711))
@@ -132,8 +132,8 @@ FocusText:
                 ' translation, book, chapter and verse with one separator, the layout OpenList
                 ' splits back into four parts.
                 For x As Integer = 0 To BmkList.Items.Count - 1
-                    vvvx = BmkTab(x, 0) : bk = BmkTab(x, 1) : cp = BmkTab(x, 2) : vs = BmkTab(x, 3)
-                    WriteIniData(fis, ai(2131579665), ai(2131579117) & x, vvvx + ai(2131586142) + bk + ai(2131586142) + cp + ai(2131586142) + vs)
+                    translation = BmkTab(x, 0) : bk = BmkTab(x, 1) : cp = BmkTab(x, 2) : vs = BmkTab(x, 3)
+                    WriteIniData(fis, ai(2131579665), ai(2131579117) & x, translation + ai(2131586142) + bk + ai(2131586142) + cp + ai(2131586142) + vs)
                 Next
                 ' The combined-format reader stops at the first empty value, so this entry marks
                 ' the end even if higher-numbered keys exist in the file.
@@ -146,8 +146,8 @@ FocusText:
     Private Sub OpenList(ByVal sender As Object, ByVal e As EventArgs) Handles incarca.Click
         Dim open As New OpenFileDialog()
         Dim lin As Integer = 0
-        Dim fols As String
-        Dim myString() As String
+        Dim bookName As String
+        Dim fields() As String
         If BmkList.Items.Count > 0 Then
             r = MsgBox(ai(2131579861), MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, ai(2131590669))
             ' Cancel leaves the list and its buttons as they were. Any other answer clears the
@@ -169,8 +169,8 @@ ReadNext:
             ' Each index is first tried in the per-field format, with a book name here and chapter
             ' and verse under their own keys. No value, or a name with no match, falls through to
             ' the combined four-field format that SaveList writes.
-            fols = ReadIniData(fis, ai(2131579665), ai(2131579046) & lin)
-            If Not fols = String.Empty Then
+            bookName = ReadIniData(fis, ai(2131579665), ai(2131579046) & lin)
+            If Not bookName = String.Empty Then
 
                 ' This format stores no translation, so every entry read this way gets the same
                 ' fixed one.
@@ -178,7 +178,7 @@ ReadNext:
                 status = ai(2131580431)
                 setTranslation()
 
-                bk = fols
+                bk = bookName
 
                 ' Option Compare Text makes these matches ignore case.
                 Select Case bk
@@ -331,13 +331,13 @@ ReadVersion:
             If ref = String.Empty Then GoTo ListLoaded
             ' The limit of 4 keeps any further separators inside the verse field. The value must
             ' hold at least four fields for the reads below.
-            myString = Split(ref, ai(2131586142), 4, CompareMethod.Text)
-            tr = myString(0)
+            fields = Split(ref, ai(2131586142), 4, CompareMethod.Text)
+            tr = fields(0)
             status = ai(2131580431)
             setTranslation()
-            bk = myString(1)
-            cp = myString(2)
-            vs = myString(3)
+            bk = fields(1)
+            cp = fields(2)
+            vs = fields(3)
 AddEntry:
             BmkTab(lin, 0) = tr
             BmkTab(lin, 1) = bk
@@ -404,54 +404,54 @@ ListLoaded:
     End Sub
     Private Sub MoveUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MoveUp.Click
         If BmkList.Items.Count > 1 Then
-            Dim pox As Integer
-            pox = BmkList.SelectedIndex
+            Dim selected As Integer
+            selected = BmkList.SelectedIndex
             status = ai(2131580431)
-            ' pox > 0 rules out both no selection (-1) and the top item.
-            If pox > 0 Then
+            ' selected > 0 rules out both no selection (-1) and the top item.
+            If selected > 0 Then
                 ' tr, bk, cp, vs and ref are shared fields used here as swap temporaries, so their
                 ' earlier values are lost.
-                tr = BmkTab(pox, 0) : bk = BmkTab(pox, 1) : cp = BmkTab(pox, 2) : vs = BmkTab(pox, 3)
+                tr = BmkTab(selected, 0) : bk = BmkTab(selected, 1) : cp = BmkTab(selected, 2) : vs = BmkTab(selected, 3)
 
-                BmkTab(pox, 0) = BmkTab(pox - 1, 0)
-                BmkTab(pox, 1) = BmkTab(pox - 1, 1)
-                BmkTab(pox, 2) = BmkTab(pox - 1, 2)
-                BmkTab(pox, 3) = BmkTab(pox - 1, 3)
-                BmkTab(pox - 1, 0) = tr
-                BmkTab(pox - 1, 1) = bk
-                BmkTab(pox - 1, 2) = cp
-                BmkTab(pox - 1, 3) = vs
+                BmkTab(selected, 0) = BmkTab(selected - 1, 0)
+                BmkTab(selected, 1) = BmkTab(selected - 1, 1)
+                BmkTab(selected, 2) = BmkTab(selected - 1, 2)
+                BmkTab(selected, 3) = BmkTab(selected - 1, 3)
+                BmkTab(selected - 1, 0) = tr
+                BmkTab(selected - 1, 1) = bk
+                BmkTab(selected - 1, 2) = cp
+                BmkTab(selected - 1, 3) = vs
 
                 ' The list item moves with its BmkTab row to keep both in the same order, and the
                 ' selection follows the moved item.
-                ref = BmkList.Items(pox)
-                BmkList.Items(pox) = BmkList.Items(pox - 1)
-                BmkList.Items(pox - 1) = ref
-                BmkList.SelectedIndex = pox - 1
+                ref = BmkList.Items(selected)
+                BmkList.Items(selected) = BmkList.Items(selected - 1)
+                BmkList.Items(selected - 1) = ref
+                BmkList.SelectedIndex = selected - 1
             End If
         End If
     End Sub
     Private Sub MoveDn_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MoveDn.Click
         If BmkList.Items.Count > 1 Then
-            Dim pox As Integer
-            pox = BmkList.SelectedIndex
+            Dim selected As Integer
+            selected = BmkList.SelectedIndex
             status = ai(2131580431)
             ' This needs a selection that is not the last item; -1 means nothing is selected.
-            If pox >= 0 And pox < BmkList.Items.Count - 1 Then
-                tr = BmkTab(pox, 0) : bk = BmkTab(pox, 1) : cp = BmkTab(pox, 2) : vs = BmkTab(pox, 3)
-                BmkTab(pox, 0) = BmkTab(pox + 1, 0)
-                BmkTab(pox, 1) = BmkTab(pox + 1, 1)
-                BmkTab(pox, 2) = BmkTab(pox + 1, 2)
-                BmkTab(pox, 3) = BmkTab(pox + 1, 3)
-                BmkTab(pox + 1, 0) = tr
-                BmkTab(pox + 1, 1) = bk
-                BmkTab(pox + 1, 2) = cp
-                BmkTab(pox + 1, 3) = vs
+            If selected >= 0 And selected < BmkList.Items.Count - 1 Then
+                tr = BmkTab(selected, 0) : bk = BmkTab(selected, 1) : cp = BmkTab(selected, 2) : vs = BmkTab(selected, 3)
+                BmkTab(selected, 0) = BmkTab(selected + 1, 0)
+                BmkTab(selected, 1) = BmkTab(selected + 1, 1)
+                BmkTab(selected, 2) = BmkTab(selected + 1, 2)
+                BmkTab(selected, 3) = BmkTab(selected + 1, 3)
+                BmkTab(selected + 1, 0) = tr
+                BmkTab(selected + 1, 1) = bk
+                BmkTab(selected + 1, 2) = cp
+                BmkTab(selected + 1, 3) = vs
 
-                ref = BmkList.Items(pox)
-                BmkList.Items(pox) = BmkList.Items(pox + 1)
-                BmkList.Items(pox + 1) = ref
-                BmkList.SelectedIndex = pox + 1
+                ref = BmkList.Items(selected)
+                BmkList.Items(selected) = BmkList.Items(selected + 1)
+                BmkList.Items(selected + 1) = ref
+                BmkList.SelectedIndex = selected + 1
             End If
         End If
     End Sub
