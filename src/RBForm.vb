@@ -130,14 +130,14 @@ Partial Public Class RBForm
   ''' columns 0 to 3, and HistTab has columns 0 to 2. Any index past 2000 throws
   ''' IndexOutOfRangeException, so callers must cap the count.
   ''' </summary>
-  Public BmkTab(2000, 3), FoundTab(2000, 3), HistTab(2000, 2), Bmks, numefis, fis, cale, ref As String
+  Public BmkTab(2000, 3), FoundTab(2000, 3), HistTab(2000, 2), numefis, fis, cale, ref As String
   Public SrcOld As String
   ''' <summary>
   ''' BibTab holds rows 0 to 10 and InfoTab rows 0 to 30, each with columns 0 and 1.
   ''' </summary>
   Public BibTab(10, 1), InfoTab(30, 1) As String
   Public DimFont, MaxParam, flg, b, c, v, poz, _
-  r, gasite, MaxCarti As Integer
+  r, gasite, MaxCarti, Bmks As Integer
   Public HtmlDoc As HtmlDocument
 
 End Class
